@@ -1,0 +1,97 @@
+Public Class frmBuscaCliente
+
+    Private ColunaSelecionada As Integer
+
+    ''' <summary>
+    ''' Fires on both the button being unchecked and the one being checked; only optPlaca is read,
+    ''' so either order ends the same. Name and product share txtNome.
+    ''' </summary>
+    Private Sub optPlaca_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optPlaca.CheckedChanged, optProduto.CheckedChanged, optPessoas.CheckedChanged
+        If optPlaca.Checked Then
+            txtPlaca.Visible = True
+            txtNome.Visible = False
+            txtPlaca.Focus()
+        Else
+            txtPlaca.Visible = False
+            txtNome.Visible = True
+            txtNome.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Only works because KeyPreview is set, so Escape arrives even while a child control has
+    ''' focus.
+    ''' </summary>
+    Private Sub frmBuscaCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Escape
+                Me.Close()
+        End Select
+    End Sub
+
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnBusca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBusca.Click
+
+        If optPlaca.Checked Then
+            ' The mask keeps its "-" literal in Text, so an untouched plate reads as "-" once
+            ' trimmed; a partly typed plate passes this check.
+            If txtPlaca.Text.Trim = "-" Then
+                MsgBox("Preencha com a placa do carro a ser pesquisado!", MsgBoxStyle.Critical)
+
+                txtPlaca.Focus()
+                Exit Sub
+            End If
+        ElseIf optPessoas.Checked Then
+            If txtNome.Text = "" Then
+                MsgBox("Preencha com o nome do cliente a ser pesquisado!", MsgBoxStyle.Critical)
+
+                txtNome.Focus()
+                Exit Sub
+            End If
+        Else
+            If txtNome.Text = "" Then
+                MsgBox("Preencha com o nome do produto a ser pesquisado!", MsgBoxStyle.Critical)
+
+                txtNome.Focus()
+                Exit Sub
+            End If
+        End If
+
+        Dim sSQL As String
+
+        sSQL = ""
+    End Sub
+
+    Private Sub frmBuscaCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtPlaca.Text = ""
+        txtNome.Text = ""
+        optPlaca.Checked = True
+        ' Designer already checks optPlaca, so setting it again raises no CheckedChanged; the
+        ' direct call sets visibility and focus.
+        optPlaca_CheckedChanged(Nothing, Nothing)
+    End Sub
+
+    Private Sub optProduto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optProduto.CheckedChanged
+
+    End Sub
+
+    Private Sub ListViewResult_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewResult.ColumnClick
+
+        ' A new column always starts ascending; clicking the same column again flips the order.
+        If e.Column <> ColunaSelecionada Then
+            ColunaSelecionada = e.Column
+            ListViewResult.Sorting = SortOrder.Ascending
+        Else
+            If ListViewResult.Sorting = SortOrder.Ascending Then
+                ListViewResult.Sorting = SortOrder.Descending
+            Else
+                ListViewResult.Sorting = SortOrder.Ascending
+            End If
+        End If
+        ListViewResult.Sort()
+
+    End Sub
+End Class

@@ -1,0 +1,71 @@
+Public Class frmCancelarComanda
+    Dim sRotBox As String
+    Dim sRotPatio As String
+
+    Public Sub CarregaConfigInicial()
+        sRotBox = "Box"
+        sRotPatio = "Patio"
+    End Sub
+
+    Private Sub frmCancelarComanda_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Puts back the main window's screen label that Load replaced.
+        Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
+    End Sub
+
+    Private Sub frmCancelarComanda_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        ' This only fires for key presses inside the combo or the buttons because KeyPreview is
+        ' set on the form.
+        Dim KeyFeed As Short = e.KeyCode
+        If KeyFeed = System.Windows.Forms.Keys.Escape Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frmCancelarComanda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Inicial.lblTelaAtiva.Text = "Cancelar comandas abertas"
+        ' Must run before the check below, whose message uses sRotPatio.
+        CarregaConfigInicial()
+        ' The label text from the main window is compared as a number, so a count of zero stops
+        ' the dialog.
+        If Inicial.lblQtdPatio.Text = 0 Then
+            MsgBox("Não há clientes no " & sRotPatio & ", impossivel efetuar cancelamento de comanda", MsgBoxStyle.Critical)
+            Me.Close()
+        Else
+            Try
+                'chamar methodo para preenchimento dos combos
+                AtualizaCombos()
+            Catch exp As Exception
+                Dim oUtil As New oUtil
+                oUtil.GravaErro("Cancelar Comanda - Load", exp.Message, exp.StackTrace)
+                MsgBox("Ocorreu um erro: " & exp.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
+        End If
+    End Sub
+
+    Private Sub AtualizaCombos()
+
+    End Sub
+
+    Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
+
+        'PASSO 1
+        'verificar se foi selecionada uma comanda
+        If cboPatioDe.SelectedIndex = -1 Then
+            MsgBox("Selecione a comanda a ser cancelada", MsgBoxStyle.Critical)
+            cboPatioDe.Focus()
+            Exit Sub
+        End If
+
+        'confirmar o cancelamento
+        If MsgBox("Deseja realmente cancelar comanda? esta ação nao terá volta", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = vbYes Then
+
+        End If
+
+
+    End Sub
+
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+End Class

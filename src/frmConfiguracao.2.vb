@@ -1,0 +1,5 @@
+Partial Public Class frmConfiguracao
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,149 @@
+Imports System.Drawing.Printing
+Imports System.Windows.Forms
+Public Class frmDesativarBox
+
+    Dim sRotBox As String
+    Dim sRotPatio As String
+
+    ''' <summary>
+    ''' Must run before any message that uses sRotBox; until then it is Nothing and joins as empty
+    ''' text.
+    ''' </summary>
+    Public Sub CarregaConfigInicial()
+        'sempre usar este procedimento para facilitar publicação
+
+        Me.Text = "Ativar / Desativar Box"
+
+        Inicial.lblTelaAtiva.Text = "Ativar / Desativar Box"
+
+        sRotBox = "Box"
+        sRotPatio = "Patio"
+
+        lblRot1.Text = sRotPatio + " / " + sRotBox
+        lblRot2.Text = sRotPatio + " / " + sRotBox
+
+        btnAtivar.Text = "Ativar " + sRotBox
+        btnGravar.Text = "Desativar " + sRotBox
+
+        GroupBox1.Text = "Desativar " + sRotBox
+        GroupBox2.Text = "Ativar " + sRotBox
+
+    End Sub
+
+    Private Sub frmCancelarComanda_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Resets the main window's label on every close, including the one from Load.
+        Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
+
+    End Sub
+
+    Private Sub frmCancelarComanda_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+
+        ' KeyPreview on the form lets Escape close it even while a combo has focus.
+        Dim A As Short = CShort(e.KeyCode)
+
+        Select Case A
+            Case Keys.Escape
+                Me.Close()
+
+        End Select
+
+    End Sub
+
+    Private Sub frmCancelarComanda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Inicial.lblTelaAtiva.Text = "Ativar / Desativar Box"
+
+        Try
+            CarregaConfigInicial()
+
+
+        Catch ex As Exception
+            Dim util As New oUtil
+            util.GravaErro("Tela Desativar Box - Carrega Config Inicial - Form Load", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            ' Leaves before the bay check and the combo fill, so the form stays open but empty.
+            Exit Sub
+        End Try
+
+        ' Only the exact text "0" counts as no free bays; Close inside Load still raises
+        ' FormClosed.
+        If Inicial.lblBoxDisponivel.Text = "0" Then
+            MsgBox("Não há " + sRotBox + " disponivel para ser desativado!", MsgBoxStyle.Critical)
+            Me.Close()
+        Else
+            Try
+                AtualizaCombos()
+
+            Catch ex As Exception
+                Dim Util As New oUtil
+                Util.GravaErro("Desativar Box - Form Load", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
+        End If
+
+    End Sub
+
+    Private Sub AtualizaCombos()
+
+    End Sub
+
+    Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
+
+
+        ' -1 means no item is picked; text typed into the combo does not count.
+        If cboPatioDe.SelectedIndex = -1 Then
+            MsgBox("Selecione o(a) " + sRotBox + " a ser desativado", MsgBoxStyle.Critical)
+            cboPatioDe.Focus()
+            Exit Sub
+        End If
+
+
+        If MsgBox("Deseja realmente desativar este(a) " + sRotBox + " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+
+
+        End If
+
+    End Sub
+
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnAtivar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtivar.Click
+
+        If cboPatioPara.SelectedIndex = -1 Then
+            MsgBox("Selecione o(a) " + sRotBox + " a ser ativado ", MsgBoxStyle.Critical)
+            cboPatioPara.Focus()
+            Exit Sub
+        End If
+
+        If MsgBox("Deseja realmente ativar este(a) " + sRotBox + " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+
+
+            Try
+                Dim s As String = cboPatioPara.SelectedValue.ToString
+                Dim lista() As String = s.Split("|"c)
+
+                Dim iPatio, iBox As Integer
+
+                ' The value is split on "|" as box then patio: "5|2" gives iBox 5 and iPatio 2. A
+                ' value with no "|" fails on lista(1) and ends in the Catch below.
+                iPatio = CInt(lista(1))
+                iBox = CInt(lista(0))
+
+                Inicial.Atualizar()
+                AtualizaCombos()
+            Catch ex As Exception
+                Dim Util As New oUtil
+                Util.GravaErro("Ativar Box - btnAtivar Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
+
+
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,242 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmEstoque
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Ele pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmEstoque))
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.dtgPesquisa = New System.Windows.Forms.DataGridView
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.btnExibir = New System.Windows.Forms.Button
+        Me.btnGravar = New System.Windows.Forms.Button
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.cboItens = New System.Windows.Forms.ComboBox
+        Me.btnSair = New System.Windows.Forms.Button
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.lblQtdAtual = New System.Windows.Forms.Label
+        Me.lblCodHistorico = New System.Windows.Forms.Label
+        Me.btnExcluir = New System.Windows.Forms.Button
+        Me.txtValor = New System.Windows.Forms.TextBox
+        Me.Panel1.SuspendLayout()
+        CType(Me.dtgPesquisa, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.dtgPesquisa)
+        Me.Panel1.Location = New System.Drawing.Point(9, 185)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(362, 171)
+        Me.Panel1.TabIndex = 21
+        '
+        'dtgPesquisa
+        '
+        Me.dtgPesquisa.AllowUserToAddRows = False
+        Me.dtgPesquisa.AllowUserToDeleteRows = False
+        Me.dtgPesquisa.AllowUserToResizeRows = False
+        Me.dtgPesquisa.BackgroundColor = System.Drawing.Color.White
+        Me.dtgPesquisa.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.dtgPesquisa.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.dtgPesquisa.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dtgPesquisa.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.dtgPesquisa.Location = New System.Drawing.Point(0, 3)
+        Me.dtgPesquisa.MultiSelect = False
+        Me.dtgPesquisa.Name = "dtgPesquisa"
+        Me.dtgPesquisa.ReadOnly = True
+        Me.dtgPesquisa.RowHeadersVisible = False
+        Me.dtgPesquisa.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
+        Me.dtgPesquisa.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.dtgPesquisa.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dtgPesquisa.ShowEditingIcon = False
+        Me.dtgPesquisa.Size = New System.Drawing.Size(362, 168)
+        Me.dtgPesquisa.TabIndex = 12
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(21, 58)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(39, 20)
+        Me.Label3.TabIndex = 18
+        Me.Label3.Text = "Qtd:"
+        '
+        'btnExibir
+        '
+        Me.btnExibir.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnExibir.Image = Global.Manager.Demo.My.Resources.Resources.Cancelar
+        Me.btnExibir.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnExibir.Location = New System.Drawing.Point(264, 138)
+        Me.btnExibir.Name = "btnExibir"
+        Me.btnExibir.Size = New System.Drawing.Size(107, 41)
+        Me.btnExibir.TabIndex = 5
+        Me.btnExibir.Text = "Cancelar"
+        Me.btnExibir.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnExibir.UseVisualStyleBackColor = True
+        '
+        'btnGravar
+        '
+        Me.btnGravar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnGravar.Image = Global.Manager.Demo.My.Resources.Resources.Gravar_1
+        Me.btnGravar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnGravar.Location = New System.Drawing.Point(9, 138)
+        Me.btnGravar.Name = "btnGravar"
+        Me.btnGravar.Size = New System.Drawing.Size(101, 41)
+        Me.btnGravar.TabIndex = 3
+        Me.btnGravar.Text = "Incluir"
+        Me.btnGravar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnGravar.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(12, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(49, 20)
+        Me.Label1.TabIndex = 12
+        Me.Label1.Text = "Itens:"
+        '
+        'cboItens
+        '
+        Me.cboItens.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboItens.FormattingEnabled = True
+        Me.cboItens.Location = New System.Drawing.Point(74, 21)
+        Me.cboItens.Name = "cboItens"
+        Me.cboItens.Size = New System.Drawing.Size(297, 28)
+        Me.cboItens.TabIndex = 1
+        '
+        'btnSair
+        '
+        Me.btnSair.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSair.Image = Global.Manager.Demo.My.Resources.Resources.Sairw2
+        Me.btnSair.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSair.Location = New System.Drawing.Point(263, 362)
+        Me.btnSair.Name = "btnSair"
+        Me.btnSair.Size = New System.Drawing.Size(108, 41)
+        Me.btnSair.TabIndex = 6
+        Me.btnSair.Text = "&Sair"
+        Me.btnSair.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnSair.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(22, 93)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(80, 20)
+        Me.Label2.TabIndex = 23
+        Me.Label2.Text = "Qtd Atual:"
+        '
+        'lblQtdAtual
+        '
+        Me.lblQtdAtual.AutoSize = True
+        Me.lblQtdAtual.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblQtdAtual.Location = New System.Drawing.Point(106, 93)
+        Me.lblQtdAtual.Name = "lblQtdAtual"
+        Me.lblQtdAtual.Size = New System.Drawing.Size(18, 20)
+        Me.lblQtdAtual.TabIndex = 24
+        Me.lblQtdAtual.Text = "0"
+        '
+        'lblCodHistorico
+        '
+        Me.lblCodHistorico.AutoSize = True
+        Me.lblCodHistorico.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodHistorico.Location = New System.Drawing.Point(219, 58)
+        Me.lblCodHistorico.Name = "lblCodHistorico"
+        Me.lblCodHistorico.Size = New System.Drawing.Size(18, 20)
+        Me.lblCodHistorico.TabIndex = 25
+        Me.lblCodHistorico.Text = "0"
+        Me.lblCodHistorico.Visible = False
+        '
+        'btnExcluir
+        '
+        Me.btnExcluir.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnExcluir.Image = Global.Manager.Demo.My.Resources.Resources.excluir
+        Me.btnExcluir.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnExcluir.Location = New System.Drawing.Point(135, 138)
+        Me.btnExcluir.Name = "btnExcluir"
+        Me.btnExcluir.Size = New System.Drawing.Size(102, 41)
+        Me.btnExcluir.TabIndex = 26
+        Me.btnExcluir.Text = "Retirar"
+        Me.btnExcluir.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnExcluir.UseVisualStyleBackColor = True
+        '
+        'txtValor
+        '
+        Me.txtValor.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtValor.Location = New System.Drawing.Point(74, 55)
+        Me.txtValor.MaxLength = 10
+        Me.txtValor.Name = "txtValor"
+        Me.txtValor.Size = New System.Drawing.Size(115, 26)
+        Me.txtValor.TabIndex = 27
+        Me.txtValor.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'frmEstoque
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(383, 406)
+        Me.Controls.Add(Me.txtValor)
+        Me.Controls.Add(Me.btnExcluir)
+        Me.Controls.Add(Me.lblCodHistorico)
+        Me.Controls.Add(Me.lblQtdAtual)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.btnSair)
+        Me.Controls.Add(Me.cboItens)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.btnExibir)
+        Me.Controls.Add(Me.btnGravar)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmEstoque"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Estoque de Itens"
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.dtgPesquisa, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents dtgPesquisa As System.Windows.Forms.DataGridView
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnExibir As System.Windows.Forms.Button
+    Friend WithEvents btnGravar As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboItens As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSair As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblQtdAtual As System.Windows.Forms.Label
+    Friend WithEvents lblCodHistorico As System.Windows.Forms.Label
+    Friend WithEvents btnExcluir As System.Windows.Forms.Button
+    Friend WithEvents txtValor As System.Windows.Forms.TextBox
+End Class
