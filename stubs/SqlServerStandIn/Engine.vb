@@ -1,0 +1,558 @@
+' Stands in for SQL Server for the Manager program: runs the statements of a session against SQLite
+' (one file per database in the data folder), keeps the logins in master's file and answers with
+' result sets, row counts and SQL Server's errors.
+Namespace SqlServerStandIn
+
+    Public Class SqlError
+        Inherits Exception
+        Public Number As Integer
+        Public Sub New(number As Integer, message As String)
+            MyBase.New(message)
+            Me.Number = number
+        End Sub
+    End Class
+
+    Public Class Engine
+        Public ReadOnly Gate As New Object()
+        Private ReadOnly _settings As Settings
+        Private ReadOnly _sessions As New List(Of Session)
+        Private ReadOnly _master As SqliteConnection
+        Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
+
+        Public Sub New(settings As Settings)
+            _settings = settings
+            _master = New SqliteConnection("Data Source=" & DbPath("master") & ";Mode=ReadWriteCreate;Pooling=False")
+            _master.Open()
+            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_logins (name TEXT PRIMARY KEY COLLATE NOCASE, password_hash TEXT, default_db TEXT)")
+            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_users (db TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, login TEXT COLLATE NOCASE, PRIMARY KEY (db, name))")
+            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_role_members (db TEXT COLLATE NOCASE, role TEXT COLLATE NOCASE, member TEXT COLLATE NOCASE, PRIMARY KEY (db, role, member))")
+        End Sub
+
+        Private Shared Function Exec(con As SqliteConnection, sql As String, ParamArray values As Object()) As Integer
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = sql
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("$" & (i + 1), If(values(i), DBNull.Value))
+                Next
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Function
+
+        Private Shared Function Scalar(con As SqliteConnection, sql As String, ParamArray values As Object()) As Object
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = sql
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("$" & (i + 1), If(values(i), DBNull.Value))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Function
+
+        Public Function DbPath(name As String) As String
+            Return Path.Combine(_settings.DataFolder, name & ".sqlite")
+        End Function
+
+        Public Function DatabaseNames() As List(Of String)
+            Dim names = Directory.GetFiles(_settings.DataFolder, "*.sqlite").Select(Function(f) Path.GetFileNameWithoutExtension(f)).Where(Function(n) Not n.Equals("master", StringComparison.OrdinalIgnoreCase)).OrderBy(Function(n) n, StringComparer.OrdinalIgnoreCase).ToList()
+            names.Insert(0, "master")
+            Return names
+        End Function
+
+        ''' <summary>The stored name of a database, found without regard to case; Nothing when there is none.</summary>
+        Public Function FindDatabase(name As String) As String
+            Return DatabaseNames().FirstOrDefault(Function(n) n.Equals(name.Trim(), StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        Public Function DatabaseId(name As String) As Object
+            Dim i = DatabaseNames().FindIndex(Function(n) n.Equals(name, StringComparison.OrdinalIgnoreCase))
+            Return If(i < 0, Nothing, CObj(CLng(If(i = 0, 1, i + 4))))
+        End Function
+
+        Private Shared Function Hash(password As String) As String
+            Return Convert.ToHexString(Security.Cryptography.SHA256.HashData(Encoding.UTF8.GetBytes(password)))
+        End Function
+
+        Public Function CheckLogin(user As String, password As String, ByRef defaultDb As String) As Boolean
+            SyncLock Gate
+                If user.Equals("sa", StringComparison.OrdinalIgnoreCase) Then Return password = _settings.SaPassword
+                Using cmd = _master.CreateCommand()
+                    cmd.CommandText = "SELECT password_hash, default_db FROM standin_logins WHERE name = $1"
+                    cmd.Parameters.AddWithValue("$1", user)
+                    Using r = cmd.ExecuteReader()
+                        If Not r.Read() Then Return False
+                        If Not r.IsDBNull(1) Then defaultDb = r.GetString(1)
+                        Return r.GetString(0) = Hash(password)
+                    End Using
+                End Using
+            End SyncLock
+        End Function
+
+        Public Sub CloseSession(s As Session)
+            SyncLock Gate
+                _sessions.Remove(s)
+                If s.Connection IsNot Nothing Then s.Connection.Dispose() : s.Connection = Nothing
+            End SyncLock
+        End Sub
+
+        Public Shared Function Literal(v As Object) As String
+            If Functions.IsNull(v) Then Return "NULL"
+            If TypeOf v Is String Then Return "N'" & CStr(v).Replace("'", "''") & "'"
+            If TypeOf v Is DateTime Then Return "'" & Functions.Iso(CDate(v)) & "'"
+            Return Convert.ToString(v, Inv)
+        End Function
+
+        ' ---------- batches ----------
+
+        Public Sub RunBatch(s As Session, text As String, pars As List(Of RpcParam), w As TokenWriter, inProc As Boolean)
+            SyncLock Gate
+                If Not _sessions.Contains(s) Then _sessions.Add(s)
+                Dim ctx As New Tsql.Context()
+                Dim values As New Dictionary(Of String, Object)
+                If pars IsNot Nothing Then
+                    For Each p In pars
+                        Dim name = If(p.Name.StartsWith("@"), p.Name, "@" & p.Name).ToLowerInvariant()
+                        ctx.ParamKinds(name) = p.Kind
+                        values(name) = p.Value
+                    Next
+                End If
+                Dim before = w.Buf.Length
+                For Each part In Tsql.SplitGo(text)
+                    Dim stmts = Tsql.Parse(Tsql.Tokenize(part))
+                    If Not ExecList(s, stmts, ctx, values, w, inProc) Then Exit For
+                Next
+                If w.Buf.Length = before AndAlso Not inProc Then w.Done(&HFD, 0, 0, 0)
+            End SyncLock
+        End Sub
+
+        Private Function ExecList(s As Session, stmts As List(Of Stmt), ctx As Tsql.Context, values As Dictionary(Of String, Object), w As TokenWriter, inProc As Boolean) As Boolean
+            Dim doneToken = If(inProc, &HFF, &HFD)
+            For Each st In stmts
+                Try
+                    Select Case st.Kind
+                        Case "block"
+                            If Not ExecList(s, st.Body, ctx, values, w, inProc) Then Return False
+                        Case "if"
+                            Dim cond = Tsql.Translate(st.Cond, ctx)
+                            Dim res = QueryValue(s, "SELECT CASE WHEN " & cond & " THEN 1 ELSE 0 END", ctx, values)
+                            Dim branch = If(Convert.ToInt64(res) = 1, st.Body, st.ElseBody)
+                            If Not ExecList(s, branch, ctx, values, w, inProc) Then Return False
+                        Case Else
+                            If st.Toks.Count > 0 Then ExecSimple(s, st.Toks, ctx, values, w, doneToken)
+                    End Select
+                Catch ex As SqlError
+                    w.ErrorToken(ex.Number, 1, 16, ex.Message)
+                    w.Done(doneToken, 3, 0, 0)
+                    Return False
+                Catch ex As SqliteException
+                    Dim e = MapError(ex)
+                    w.ErrorToken(e.Number, 1, 16, e.Message)
+                    w.Done(doneToken, 3, 0, 0)
+                    Return False
+                End Try
+            Next
+            Return True
+        End Function
+
+        Private Shared Function MapError(ex As SqliteException) As SqlError
+            Dim m = ex.Message
+            Dim msg = m
+            If msg.StartsWith("SQLite Error ") AndAlso msg.Contains(": ") Then msg = msg.Substring(msg.IndexOf(": ") + 2).TrimEnd("."c).Trim("'"c)
+            Dim after = Function(prefix As String) msg.Substring(msg.IndexOf(prefix) + prefix.Length).Trim()
+            If msg.Contains("no such table: ") Then Return New SqlError(208, "Invalid object name '" & after("no such table: ").Replace("main.", "") & "'.")
+            If msg.Contains("no such column: ") Then Return New SqlError(207, "Invalid column name '" & after("no such column: ").Split("."c).Last() & "'.")
+            If msg.Contains(" has no column named ") Then Return New SqlError(207, "Invalid column name '" & after(" has no column named ") & "'.")
+            If msg.Contains("already exists") AndAlso msg.StartsWith("table ") Then Return New SqlError(2714, "There is already an object named '" & msg.Split(" "c)(1) & "' in the database.")
+            If msg.Contains("UNIQUE constraint failed: ") Then Return New SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" & after("UNIQUE constraint failed: ") & ").")
+            If msg.Contains("NOT NULL constraint failed: ") Then
+                Dim tc = after("NOT NULL constraint failed: ").Split("."c)
+                Return New SqlError(515, "Cannot insert the value NULL into column '" & tc.Last() & "', table '" & tc.First() & "'; column does not allow nulls. INSERT fails.")
+            End If
+            If msg.Contains("FOREIGN KEY constraint failed") Then Return New SqlError(547, "The statement conflicted with a FOREIGN KEY constraint.")
+            If msg.Contains("syntax error") Then
+                Dim near = If(msg.Contains("near """), msg.Substring(msg.IndexOf("near """) + 6).Split(""""c)(0), "")
+                Return New SqlError(102, "Incorrect syntax near '" & near & "'.")
+            End If
+            Return New SqlError(50000, msg)
+        End Function
+
+        Private Function Conn(s As Session) As SqliteConnection
+            If s.Connection IsNot Nothing AndAlso s.ConnectionDatabase = s.Database Then Return s.Connection
+            If s.Connection IsNot Nothing Then s.Connection.Dispose() : s.Connection = Nothing
+            Dim name = FindDatabase(s.Database)
+            If name Is Nothing Then Throw New SqlError(911, "Database '" & s.Database & "' does not exist. Make sure that the name is entered correctly.")
+            Dim con As New SqliteConnection("Data Source=" & DbPath(name) & ";Mode=ReadWrite;Pooling=False;Foreign Keys=True")
+            con.Open()
+            Functions.Register(con, Me, s)
+            s.Connection = con
+            s.ConnectionDatabase = s.Database
+            Return con
+        End Function
+
+        Private Function Command(s As Session, sql As String, ctx As Tsql.Context, values As Dictionary(Of String, Object)) As SqliteCommand
+            Dim con = Conn(s)
+            If ctx.UsesSys Then FillSys(s, con)
+            Dim cmd = con.CreateCommand()
+            cmd.CommandText = sql
+            For Each kv In values
+                Dim v = kv.Value
+                If TypeOf v Is Decimal Then v = CDbl(v)
+                If TypeOf v Is DateTime Then v = Functions.Iso(CDate(v))
+                cmd.Parameters.AddWithValue(kv.Key, If(v, DBNull.Value))
+            Next
+            Return cmd
+        End Function
+
+        Private Function QueryValue(s As Session, sql As String, ctx As Tsql.Context, values As Dictionary(Of String, Object)) As Object
+            Using cmd = Command(s, sql, ctx, values)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Function
+
+        ''' <summary>Temp tables in the session's connection that answer sys.databases, sys.server_principals, sys.objects and the like.</summary>
+        Private Sub FillSys(s As Session, con As SqliteConnection)
+            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_databases (name TEXT COLLATE NOCASE, database_id INTEGER, state INTEGER, state_desc TEXT)")
+            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_logins (name TEXT COLLATE NOCASE, principal_id INTEGER, type TEXT, type_desc TEXT, default_database_name TEXT, loginname TEXT COLLATE NOCASE)")
+            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_users (name TEXT COLLATE NOCASE, principal_id INTEGER, type TEXT, type_desc TEXT)")
+            Exec(con, "CREATE TEMP VIEW IF NOT EXISTS sys_objects AS SELECT name, name AS object_id, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'IX' ELSE 'TR' END AS type, CASE type WHEN 'table' THEN 'USER_TABLE' WHEN 'view' THEN 'VIEW' ELSE upper(type) END AS type_desc, 'U' AS xtype FROM main.sqlite_master WHERE name NOT LIKE 'sqlite_%'")
+            Exec(con, "CREATE TEMP VIEW IF NOT EXISTS sys_itables AS SELECT DB_NAME() AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite_%'")
+            Exec(con, "DELETE FROM temp.sys_databases")
+            For Each n In DatabaseNames()
+                Exec(con, "INSERT INTO temp.sys_databases VALUES ($1, $2, 0, 'ONLINE')", n, DatabaseId(n))
+            Next
+            Exec(con, "DELETE FROM temp.sys_logins")
+            Exec(con, "INSERT INTO temp.sys_logins VALUES ('sa', 1, 'S', 'SQL_LOGIN', 'master', 'sa')")
+            Using cmd = _master.CreateCommand()
+                cmd.CommandText = "SELECT name, default_db FROM standin_logins ORDER BY rowid"
+                Using r = cmd.ExecuteReader()
+                    Dim id = 256
+                    While r.Read()
+                        Exec(con, "INSERT INTO temp.sys_logins VALUES ($1, $2, 'S', 'SQL_LOGIN', $3, $1)", r.GetString(0), id, If(r.IsDBNull(1), "master", r.GetString(1)))
+                        id += 1
+                    End While
+                End Using
+            End Using
+            Exec(con, "DELETE FROM temp.sys_users")
+            Exec(con, "INSERT INTO temp.sys_users VALUES ('dbo', 1, 'S', 'SQL_USER')")
+            Using cmd = _master.CreateCommand()
+                cmd.CommandText = "SELECT name FROM standin_users WHERE db = $1 ORDER BY rowid"
+                cmd.Parameters.AddWithValue("$1", s.Database)
+                Using r = cmd.ExecuteReader()
+                    Dim id = 5
+                    While r.Read()
+                        Exec(con, "INSERT INTO temp.sys_users VALUES ($1, $2, 'S', 'SQL_USER')", r.GetString(0), id)
+                        id += 1
+                    End While
+                End Using
+            End Using
+        End Sub
+
+        ' ---------- one statement ----------
+
+        Private Shared Function NameAt(t As List(Of Tok), i As Integer) As String
+            If i >= t.Count Then Throw New SqlError(102, "Incorrect syntax near the end of the statement.")
+            Return t(i).Value
+        End Function
+
+        ''' <summary>The value after "KEY =" in a WITH list (CREATE LOGIN ... WITH PASSWORD = '...').</summary>
+        Private Shared Function OptionValue(t As List(Of Tok), key As String) As String
+            For i = 0 To t.Count - 3
+                If t(i).U = key AndAlso t(i + 1).U = "=" Then Return t(i + 2).Value
+            Next
+            Return Nothing
+        End Function
+
+        Private Shared Function ValidName(name As String) As String
+            If name = "" OrElse name.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 OrElse name.Contains("..") Then
+                Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
+            End If
+            Return name
+        End Function
+
+        Private Sub ExecSimple(s As Session, t As List(Of Tok), ctx As Tsql.Context, values As Dictionary(Of String, Object), w As TokenWriter, doneToken As Integer)
+            Dim u0 = t(0).U
+            Dim u1 = If(t.Count > 1, t(1).U, "")
+            Dim quiet = Sub() w.Done(doneToken, 1, 0, 0)
+            Select Case True
+                Case u0 = "USE"
+                    Dim name = FindDatabase(NameAt(t, 1))
+                    If name Is Nothing Then Throw New SqlError(911, "Database '" & NameAt(t, 1) & "' does not exist. Make sure that the name is entered correctly.")
+                    Dim old = s.Database
+                    s.Database = name
+                    w.EnvChange(1, name, old)
+                    w.ErrorToken(5701, 2, 0, "Changed database context to '" & name & "'.", True)
+                    quiet()
+                Case u0 = "CREATE" AndAlso u1 = "DATABASE"
+                    Dim name = ValidName(NameAt(t, 2))
+                    If FindDatabase(name) IsNot Nothing Then Throw New SqlError(1801, "Database '" & name & "' already exists. Choose a different database name.")
+                    Using con As New SqliteConnection("Data Source=" & DbPath(name) & ";Mode=ReadWriteCreate;Pooling=False")
+                        con.Open()
+                        Exec(con, "PRAGMA user_version = 1")
+                    End Using
+                    quiet()
+                Case u0 = "DROP" AndAlso u1 = "DATABASE"
+                    Dim i = 2
+                    If t.Count > 4 AndAlso t(2).U = "IF" AndAlso t(3).U = "EXISTS" Then i = 4
+                    Dim ifExists = i = 4
+                    While i < t.Count
+                        If t(i).U = "," Then i += 1 : Continue While
+                        Dim name = FindDatabase(t(i).Value)
+                        If name Is Nothing Then
+                            If ifExists Then i += 1 : Continue While
+                            Throw New SqlError(3701, "Cannot drop the database '" & t(i).Value & "', because it does not exist or you do not have permission.")
+                        End If
+                        If name = "master" Then Throw New SqlError(3708, "Cannot drop the database 'master' because it is a system database.")
+                        If s.Database.Equals(name, StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(3702, "Cannot drop database """ & name & """ because it is currently in use.")
+                        For Each other In _sessions
+                            If other.Connection IsNot Nothing AndAlso other.ConnectionDatabase.Equals(name, StringComparison.OrdinalIgnoreCase) Then
+                                other.Connection.Dispose() : other.Connection = Nothing
+                            End If
+                        Next
+                        SqliteConnection.ClearAllPools()
+                        For Each f In {DbPath(name), DbPath(name) & "-journal", DbPath(name) & "-wal", DbPath(name) & "-shm"}
+                            If IO.File.Exists(f) Then IO.File.Delete(f)
+                        Next
+                        Exec(_master, "DELETE FROM standin_users WHERE db = $1", name)
+                        Exec(_master, "DELETE FROM standin_role_members WHERE db = $1", name)
+                        i += 1
+                    End While
+                    quiet()
+                Case u0 = "ALTER" AndAlso u1 = "DATABASE"
+                    If FindDatabase(NameAt(t, 2)) Is Nothing Then Throw New SqlError(5011, "User does not have permission to alter database '" & NameAt(t, 2) & "', the database does not exist, or the database is not in a state that allows access checks.")
+                    quiet()
+                Case (u0 = "CREATE" OrElse u0 = "ALTER") AndAlso u1 = "LOGIN"
+                    Dim name = NameAt(t, 2)
+                    Dim pwd = OptionValue(t, "PASSWORD")
+                    Dim defDb = OptionValue(t, "DEFAULT_DATABASE")
+                    Dim exists = Scalar(_master, "SELECT COUNT(*) FROM standin_logins WHERE name = $1", name)
+                    If u0 = "CREATE" Then
+                        If CLng(exists) > 0 OrElse name.Equals("sa", StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(15025, "The server principal '" & name & "' already exists.")
+                        If pwd Is Nothing Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
+                        Exec(_master, "INSERT INTO standin_logins (name, password_hash, default_db) VALUES ($1, $2, $3)", name, Hash(pwd), defDb)
+                    Else
+                        If CLng(exists) = 0 Then Throw New SqlError(15151, "Cannot alter the login '" & name & "', because it does not exist or you do not have permission.")
+                        If pwd IsNot Nothing Then Exec(_master, "UPDATE standin_logins SET password_hash = $2 WHERE name = $1", name, Hash(pwd))
+                        If defDb IsNot Nothing Then Exec(_master, "UPDATE standin_logins SET default_db = $2 WHERE name = $1", name, defDb)
+                    End If
+                    quiet()
+                Case u0 = "DROP" AndAlso u1 = "LOGIN"
+                    If Exec(_master, "DELETE FROM standin_logins WHERE name = $1", NameAt(t, 2)) = 0 Then Throw New SqlError(15151, "Cannot drop the login '" & NameAt(t, 2) & "', because it does not exist or you do not have permission.")
+                    quiet()
+                Case u0 = "CREATE" AndAlso u1 = "USER"
+                    Dim name = NameAt(t, 2)
+                    Dim login = name
+                    Dim li = t.FindIndex(Function(x) x.U = "LOGIN")
+                    If li > 0 AndAlso li + 1 < t.Count Then login = t(li + 1).Value
+                    If CLng(Scalar(_master, "SELECT COUNT(*) FROM standin_users WHERE db = $1 AND name = $2", s.Database, name)) > 0 Then Throw New SqlError(15023, "User, group, or role '" & name & "' already exists in the current database.")
+                    If Not login.Equals("sa", StringComparison.OrdinalIgnoreCase) AndAlso CLng(Scalar(_master, "SELECT COUNT(*) FROM standin_logins WHERE name = $1", login)) = 0 Then
+                        Throw New SqlError(15007, "'" & login & "' is not a valid login or you do not have permission.")
+                    End If
+                    Exec(_master, "INSERT INTO standin_users (db, name, login) VALUES ($1, $2, $3)", s.Database, name, login)
+                    quiet()
+                Case u0 = "DROP" AndAlso u1 = "USER"
+                    If Exec(_master, "DELETE FROM standin_users WHERE db = $1 AND name = $2", s.Database, NameAt(t, 2)) = 0 Then Throw New SqlError(15151, "Cannot drop the user '" & NameAt(t, 2) & "', because it does not exist or you do not have permission.")
+                    quiet()
+                Case u0 = "ALTER" AndAlso (u1 = "ROLE" OrElse u1 = "SERVER")
+                    Dim ri = If(u1 = "SERVER", 3, 2)
+                    Dim mi = t.FindIndex(Function(x) x.U = "MEMBER")
+                    If mi < 0 OrElse mi + 1 >= t.Count Then Throw New SqlError(102, "Incorrect syntax near '" & NameAt(t, ri) & "'.")
+                    AddRoleMember(If(u1 = "SERVER", "", s.Database), NameAt(t, ri), t(mi + 1).Value, t(mi - 1).U = "DROP")
+                    quiet()
+                Case u0 = "EXEC" OrElse u0 = "EXECUTE"
+                    ExecProcedure(s, t, w, doneToken)
+                Case u0 = "SET" AndAlso u1 <> "" AndAlso t(1).Kind <> "V"c, u0 = "GRANT", u0 = "DENY", u0 = "REVOKE"
+                    quiet()
+                Case u0 = "ALTER" AndAlso u1 = "TABLE" AndAlso t.Any(Function(x) x.U = "CONSTRAINT")
+                    quiet() ' constraints added after the table (foreign keys, defaults, checks) are not kept
+                Case u0 = "PRINT"
+                    w.ErrorToken(0, 1, 0, String.Join("", t.Skip(1).Where(Function(x) x.Kind = "S"c).Select(Function(x) x.Value)), True)
+                    quiet()
+                Case u0 = "DECLARE" OrElse u0 = "SET" OrElse u0 = "WHILE" OrElse ((u0 = "CREATE" OrElse u0 = "ALTER") AndAlso (u1 = "PROCEDURE" OrElse u1 = "PROC" OrElse u1 = "FUNCTION" OrElse u1 = "TRIGGER"))
+                    Throw New SqlError(50000, "The SQL Server stand-in does not support " & u0 & " " & u1 & ".")
+                Case Else
+                    ExecSqlite(s, t, ctx, values, w, doneToken)
+            End Select
+        End Sub
+
+        Private Sub AddRoleMember(db As String, role As String, member As String, drop As Boolean)
+            If drop Then
+                Exec(_master, "DELETE FROM standin_role_members WHERE db = $1 AND role = $2 AND member = $3", db, role, member)
+            Else
+                Exec(_master, "INSERT OR IGNORE INTO standin_role_members (db, role, member) VALUES ($1, $2, $3)", db, role, member)
+            End If
+        End Sub
+
+        ''' <summary>EXEC of the system procedures the setup of logins and users uses.</summary>
+        Private Sub ExecProcedure(s As Session, t As List(Of Tok), w As TokenWriter, doneToken As Integer)
+            Dim name = NameAt(t, 1)
+            Dim k = 2
+            While k + 1 < t.Count AndAlso t(k).U = "."
+                name = t(k + 1).Value : k += 2
+            End While
+            Dim args = Tsql.SplitArgs(t.Skip(k).ToList()).Select(Function(a) If(a.Count >= 3 AndAlso a(1).U = "=", a(a.Count - 1).Value, If(a.Count > 0, a(a.Count - 1).Value, ""))).ToList()
+            Dim arg = Function(i As Integer) If(i < args.Count, args(i), Nothing)
+            Select Case name.ToLowerInvariant()
+                Case "sp_addrolemember" : AddRoleMember(s.Database, arg(0), arg(1), False)
+                Case "sp_droprolemember" : AddRoleMember(s.Database, arg(0), arg(1), True)
+                Case "sp_addsrvrolemember" : AddRoleMember("", arg(1), arg(0), False)
+                Case "sp_dropsrvrolemember" : AddRoleMember("", arg(1), arg(0), True)
+                Case "sp_addlogin"
+                    Dim toks = Tsql.Tokenize("CREATE LOGIN x WITH PASSWORD = 'x'")
+                    toks(2) = New Tok("Q"c, "", arg(0), True) : toks(6) = New Tok("S"c, "", If(arg(1), ""), True)
+                    If arg(2) IsNot Nothing Then toks.AddRange({New Tok("P"c, ",", ",", False), New Tok("W"c, "DEFAULT_DATABASE", "DEFAULT_DATABASE", True), New Tok("P"c, "=", "=", True), New Tok("Q"c, "", arg(2), True)})
+                    ExecSimple(s, toks, New Tsql.Context(), New Dictionary(Of String, Object), w, doneToken)
+                    Return
+                Case "sp_droplogin" : Exec(_master, "DELETE FROM standin_logins WHERE name = $1", arg(0))
+                Case "sp_grantdbaccess", "sp_adduser"
+                    Exec(_master, "INSERT OR IGNORE INTO standin_users (db, name, login) VALUES ($1, $2, $3)", s.Database, If(arg(1), arg(0)), arg(0))
+                Case "sp_defaultdb" : Exec(_master, "UPDATE standin_logins SET default_db = $2 WHERE name = $1", arg(0), arg(1))
+                Case "sp_password" : Exec(_master, "UPDATE standin_logins SET password_hash = $2 WHERE name = $1", arg(2), Hash(If(arg(1), "")))
+                Case Else
+                    Throw New SqlError(2812, "Could not find stored procedure '" & name & "'.")
+            End Select
+            w.Done(doneToken, 1, &HE0, 0)
+        End Sub
+
+        ' ---------- statements run by SQLite ----------
+
+        Private Sub ExecSqlite(s As Session, t As List(Of Tok), ctx As Tsql.Context, values As Dictionary(Of String, Object), w As TokenWriter, doneToken As Integer)
+            Dim sql = Tsql.Translate(t, ctx)
+            Dim curCmd = 0
+            Select Case t(0).U
+                Case "SELECT", "WITH" : curCmd = &HC1
+                Case "INSERT" : curCmd = &HC3
+                Case "DELETE", "TRUNCATE" : curCmd = &HC4
+                Case "UPDATE" : curCmd = &HC5
+            End Select
+            Using cmd = Command(s, sql, ctx, values)
+                Using r = cmd.ExecuteReader()
+                    If r.FieldCount = 0 Then
+                        If curCmd = &HC3 OrElse curCmd = &HC4 OrElse curCmd = &HC5 Then
+                            w.Done(doneToken, &H11, curCmd, r.RecordsAffected)
+                        Else
+                            w.Done(doneToken, 1, curCmd, 0)
+                        End If
+                        Return
+                    End If
+                    Dim cols As New List(Of ColumnInfo)
+                    For i = 0 To r.FieldCount - 1
+                        Dim decl = ""
+                        Try
+                            decl = r.GetDataTypeName(i)
+                        Catch
+                        End Try
+                        cols.Add(KindOf(r.GetName(i), decl))
+                    Next
+                    Dim rows As New List(Of Object())
+                    While r.Read()
+                        Dim vals(r.FieldCount - 1) As Object
+                        r.GetValues(vals)
+                        rows.Add(vals)
+                    End While
+                    For i = 0 To cols.Count - 1
+                        Resolve(cols(i), rows, i)
+                    Next
+                    w.ColMetadata(cols)
+                    For Each row In rows
+                        w.Row(cols, row)
+                    Next
+                    w.Done(doneToken, &H11, &HC1, rows.Count)
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>The SQL Server type of a column from its SQLite declared type; "auto" when the values decide.</summary>
+        Private Shared Function KindOf(name As String, decl As String) As ColumnInfo
+            Dim c As New ColumnInfo With {.Name = name, .Kind = "auto"}
+            Dim d = If(decl, "").ToUpperInvariant()
+            If d = "INTEGER" OrElse d = "REAL" OrElse d = "TEXT" OrElse d = "BLOB" OrElse d = "" Then Return c
+            If d.Contains("BIGINT") Then
+                c.Kind = "bigint"
+            ElseIf d.Contains("SMALLINT") Then
+                c.Kind = "smallint"
+            ElseIf d.Contains("TINYINT") Then
+                c.Kind = "tinyint"
+            ElseIf d.Contains("BIT") Then
+                c.Kind = "bit"
+            ElseIf d.Contains("INT") Then
+                c.Kind = "int"
+            ElseIf d.Contains("MONEY") Then
+                c.Kind = "money"
+            ElseIf d.Contains("DEC") OrElse d.Contains("NUMERIC") Then
+                c.Kind = "decimal" : c.Precision = 18 : c.Scale = 0
+                If d.Contains("(") Then
+                    Dim a = d.Substring(d.IndexOf("(") + 1).TrimEnd(")"c, " "c).Split(","c)
+                    Integer.TryParse(a(0).Trim(), c.Precision)
+                    If a.Length > 1 Then Integer.TryParse(a(1).Trim(), c.Scale)
+                End If
+            ElseIf d.Contains("FLOAT") OrElse d.Contains("DOUBLE") OrElse d.Contains("REAL") Then
+                c.Kind = "float"
+            ElseIf d.Contains("DATE") OrElse d.Contains("TIME") Then
+                c.Kind = "datetime"
+            ElseIf d.Contains("CHAR") OrElse d.Contains("TEXT") OrElse d.Contains("CLOB") OrElse d.Contains("XML") OrElse d.Contains("UNIQUEIDENTIFIER") OrElse d.Contains("SYSNAME") Then
+                c.Kind = "nvarchar"
+            ElseIf d.Contains("BINARY") OrElse d.Contains("IMAGE") OrElse d.Contains("BLOB") Then
+                c.Kind = "varbinary"
+            End If
+            Return c
+        End Function
+
+        Private Shared ReadOnly IsoDate As New System.Text.RegularExpressions.Regex("^\d{4}-\d{2}-\d{2}([ T]\d{2}:\d{2}(:\d{2}(\.\d+)?)?)?$")
+
+        ''' <summary>Settles the column's type (from the values when "auto") and converts the values to it.</summary>
+        Private Shared Sub Resolve(c As ColumnInfo, rows As List(Of Object()), i As Integer)
+            Dim vals = rows.Select(Function(r) r(i)).Where(Function(v) Not Functions.IsNull(v)).ToList()
+            If c.Kind = "auto" Then
+                If vals.Count = 0 Then
+                    c.Kind = "int"
+                ElseIf vals.All(Function(v) TypeOf v Is Long) Then
+                    c.Kind = If(vals.All(Function(v) CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue), "int", "bigint")
+                ElseIf vals.All(Function(v) TypeOf v Is Long OrElse TypeOf v Is Double) Then
+                    c.Kind = "decimal" : c.Precision = 38
+                    c.Scale = vals.Select(Function(v) Math.Min(10, BitConverter.GetBytes(Decimal.GetBits(Convert.ToDecimal(v, Inv))(3))(2))).Max()
+                ElseIf vals.All(Function(v) TypeOf v Is String AndAlso IsoDate.IsMatch(CStr(v))) Then
+                    c.Kind = "datetime"
+                ElseIf vals.All(Function(v) TypeOf v Is Byte()) Then
+                    c.Kind = "varbinary"
+                Else
+                    c.Kind = "nvarchar"
+                End If
+            End If
+            For Each r In rows
+                r(i) = Coerce(r(i), c)
+            Next
+            If c.Kind = "nvarchar" Then c.IsMax = rows.Any(Function(r) TypeOf r(i) Is String AndAlso CStr(r(i)).Length > 4000)
+        End Sub
+
+        Private Shared Function Coerce(v As Object, c As ColumnInfo) As Object
+            If Functions.IsNull(v) Then Return DBNull.Value
+            Try
+                Select Case c.Kind
+                    Case "int", "bigint", "smallint", "tinyint"
+                        If TypeOf v Is String Then Return CLng(Math.Truncate(Double.Parse(CStr(v), Inv)))
+                        Return Convert.ToInt64(If(TypeOf v Is Double, Math.Truncate(CDbl(v)), v), Inv)
+                    Case "bit"
+                        If TypeOf v Is String Then Return CStr(v) = "1" OrElse CStr(v).Equals("true", StringComparison.OrdinalIgnoreCase)
+                        Return Convert.ToDouble(v, Inv) <> 0
+                    Case "float"
+                        Return Convert.ToDouble(v, Inv)
+                    Case "decimal", "money"
+                        If TypeOf v Is String Then Return Decimal.Parse(CStr(v), NumberStyles.Float, Inv)
+                        Return Convert.ToDecimal(v, Inv)
+                    Case "datetime"
+                        Dim d = Functions.ToDate(v)
+                        Return If(d Is Nothing, CObj(DBNull.Value), CObj(d.Value))
+                    Case "varbinary"
+                        Return If(TypeOf v Is Byte(), v, Encoding.UTF8.GetBytes(Convert.ToString(v, Inv)))
+                    Case Else
+                        If TypeOf v Is Double Then Return CDbl(v).ToString("0.############", Inv)
+                        If TypeOf v Is Byte() Then Return Encoding.UTF8.GetString(CType(v, Byte()))
+                        Return Convert.ToString(v, Inv)
+                End Select
+            Catch ex As FormatException
+                Throw New SqlError(245, "Conversion failed when converting the value '" & Convert.ToString(v, Inv) & "' to data type " & c.Kind & ".")
+            End Try
+        End Function
+
+    End Class
+
+End Namespace
