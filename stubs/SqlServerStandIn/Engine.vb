@@ -143,6 +143,8 @@ Namespace SqlServerStandIn
                     w.ErrorToken(ex.Number, 1, 16, ex.Message)
                     w.Done(doneToken, 3, 0, 0)
                     Return False
+                Catch ex As SqliteException When ex.SqliteErrorCode = 9
+                    Return False ' interrupted by the client's attention, which is answered next
                 Catch ex As SqliteException
                     Dim e = MapError(ex)
                     w.ErrorToken(e.Number, 1, 16, e.Message)
@@ -442,6 +444,7 @@ Namespace SqlServerStandIn
                         End Try
                         cols.Add(KindOf(r.GetName(i), decl))
                     Next
+                    If cols.Any(Function(c) c.Kind = "decimal") Then DecimalScales(cmd.Connection, r, cols)
                     Dim rows As New List(Of Object())
                     While r.Read()
                         Dim vals(r.FieldCount - 1) As Object
@@ -458,6 +461,28 @@ Namespace SqlServerStandIn
                     w.Done(doneToken, &H11, &HC1, rows.Count)
                 End Using
             End Using
+        End Sub
+
+        ''' <summary>Precision and scale of decimal columns from their table's declared types (the reader gives the bare type name).</summary>
+        Private Shared Sub DecimalScales(con As SqliteConnection, r As SqliteDataReader, cols As List(Of ColumnInfo))
+            Dim schema = r.GetSchemaTable()
+            For i = 0 To cols.Count - 1
+                If cols(i).Kind <> "decimal" Then Continue For
+                Dim row = schema.Rows(i)
+                If Functions.IsNull(row("BaseTableName")) OrElse Functions.IsNull(row("BaseColumnName")) Then Continue For
+                Dim catalog = If(Functions.IsNull(row("BaseCatalogName")), "main", CStr(row("BaseCatalogName")))
+                Using cmd = con.CreateCommand()
+                    cmd.CommandText = "SELECT type FROM pragma_table_info($1, $2) WHERE name = $3"
+                    cmd.Parameters.AddWithValue("$1", CStr(row("BaseTableName")))
+                    cmd.Parameters.AddWithValue("$2", catalog)
+                    cmd.Parameters.AddWithValue("$3", CStr(row("BaseColumnName")))
+                    Dim full = cmd.ExecuteScalar()
+                    If Not Functions.IsNull(full) Then
+                        Dim c = KindOf(cols(i).Name, CStr(full))
+                        If c.Kind = "decimal" Then cols(i).Precision = c.Precision : cols(i).Scale = c.Scale
+                    End If
+                End Using
+            Next
         End Sub
 
         ''' <summary>The SQL Server type of a column from its SQLite declared type; "auto" when the values decide.</summary>

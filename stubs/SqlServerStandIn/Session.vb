@@ -30,12 +30,43 @@ Namespace SqlServerStandIn
             End Try
         End Sub
 
+        Private ReadOnly _inbox As New Concurrent.BlockingCollection(Of Tuple(Of Byte, Byte, Byte()))
+
+        ''' <summary>Reads the client's messages on a second thread, so that an attention stops a running statement.</summary>
+        Private Sub ReadLoop()
+            Try
+                Do
+                    Dim type As Byte, status As Byte
+                    Dim msg = _tds.ReadMessage(type, status)
+                    If msg Is Nothing Then Exit Do
+                    If type = 6 Then Interrupt()
+                    _inbox.Add(Tuple.Create(type, status, msg))
+                Loop
+            Catch
+            End Try
+            Interrupt() ' the client has gone: stop what it started
+            _inbox.CompleteAdding()
+        End Sub
+
+        Private Sub Interrupt()
+            Try
+                Dim con = Connection
+                If con IsNot Nothing AndAlso con.Handle IsNot Nothing Then SQLitePCL.raw.sqlite3_interrupt(con.Handle)
+            Catch
+            End Try
+        End Sub
+
         Private Sub Serve()
             Dim type As Byte, status As Byte
             Dim loggedIn = False
+            Dim reader As New Thread(AddressOf ReadLoop)
+            reader.IsBackground = True
+            reader.Start()
             Do
-                Dim msg = _tds.ReadMessage(type, status)
-                If msg Is Nothing Then Return
+                Dim item As Tuple(Of Byte, Byte, Byte()) = Nothing
+                If Not _inbox.TryTake(item, Timeout.Infinite) Then Return
+                type = item.Item1 : status = item.Item2
+                Dim msg = item.Item3
                 Select Case type
                     Case &H12 ' pre-login
                         _tds.WriteMessage(4, PreLoginAnswer())
