@@ -287,6 +287,8 @@ Namespace SqlServerStandIn
             If u0 = "TRUNCATE" AndAlso u1 = "TABLE" Then t(0) = W("DELETE", False) : t(1) = W("FROM")
             If (u0 = "BEGIN" OrElse u0 = "COMMIT" OrElse u0 = "ROLLBACK") Then Return u0
             If u0 = "CREATE" AndAlso u1 = "TABLE" Then t = CreateTable(t)
+            If u0 = "UPDATE" Then t = UpdateFrom(t)
+            If u0 = "DELETE" Then t = DeleteFrom(t)
             Return Join(Rewrite(t, ctx))
         End Function
 
@@ -335,6 +337,94 @@ Namespace SqlServerStandIn
                 End If
                 r.Add(t) : i += 1
             End While
+            Return r
+        End Function
+
+        Private Function IndexAtDepth0(t As List(Of Tok), word As String, start As Integer) As Integer
+            Dim d = 0
+            For i = start To t.Count - 1
+                If t(i).U = "(" Then d += 1
+                If t(i).U = ")" Then d -= 1
+                If d = 0 AndAlso t(i).U = word Then Return i
+            Next
+            Return -1
+        End Function
+
+        Private ReadOnly JoinWords As New HashSet(Of String)({"INNER", "LEFT", "RIGHT", "FULL", "CROSS", "JOIN", "WHERE", "OUTER", ",", "ON", "SET"})
+
+        ''' <summary>UPDATE a SET ... FROM t a JOIN u ON c WHERE w becomes UPDATE t AS a SET ... FROM u WHERE c AND w.</summary>
+        Private Function UpdateFrom(t As List(Of Tok)) As List(Of Tok)
+            Dim setIdx = IndexAtDepth0(t, "SET", 1)
+            Dim f = If(setIdx < 0, -1, IndexAtDepth0(t, "FROM", setIdx))
+            If f < 0 OrElse f + 1 >= t.Count Then Return t
+            Dim target = t(1).Value
+            Dim table = t(f + 1)
+            Dim k = f + 2
+            Dim aliasTok As Tok = Nothing
+            If k < t.Count AndAlso t(k).U = "AS" Then k += 1
+            If k < t.Count AndAlso t(k).IsName() AndAlso Not JoinWords.Contains(t(k).U) Then aliasTok = t(k) : k += 1
+            Dim aliasName = If(aliasTok Is Nothing, table.Value, aliasTok.Value)
+            If Not (target.Equals(aliasName, StringComparison.OrdinalIgnoreCase) OrElse target.Equals(table.Value, StringComparison.OrdinalIgnoreCase)) Then Return t
+            Dim r As New List(Of Tok) From {t(0), table}
+            If aliasTok IsNot Nothing Then r.Add(W("AS")) : r.Add(aliasTok)
+            ' SET list without alias qualifiers on the assigned columns
+            Dim i = setIdx
+            While i < f
+                If (t(i - 1).U = "SET" OrElse t(i - 1).U = ",") AndAlso i + 3 < f AndAlso t(i).IsName() AndAlso t(i + 1).U = "." AndAlso t(i + 3).U = "=" Then
+                    r.Add(New Tok(t(i + 2).Kind, t(i + 2).Text, t(i + 2).Value, True)) : i += 3 : Continue While
+                End If
+                r.Add(t(i)) : i += 1
+            End While
+            Dim rest = t.Skip(k).ToList()
+            Dim wIdx = IndexAtDepth0(rest, "WHERE", 0)
+            Dim where As List(Of Tok) = If(wIdx < 0, New List(Of Tok), rest.Skip(wIdx + 1).ToList())
+            Dim joins = If(wIdx < 0, rest, rest.Take(wIdx).ToList())
+            Dim conds As New List(Of List(Of Tok))
+            If joins.Count > 0 AndAlso joins(0).U = "," Then
+                joins.RemoveAt(0)
+            ElseIf joins.Count > 0 Then
+                While joins.Count > 0 AndAlso joins(0).U <> "JOIN" : joins.RemoveAt(0) : End While
+                If joins.Count > 0 Then joins.RemoveAt(0)
+                Dim onIdx = IndexAtDepth0(joins, "ON", 0)
+                If onIdx > 0 Then
+                    Dim e = onIdx + 1, d = 0
+                    While e < joins.Count
+                        If joins(e).U = "(" Then d += 1
+                        If joins(e).U = ")" Then d -= 1
+                        If d = 0 AndAlso JoinWords.Contains(joins(e).U) AndAlso joins(e).U <> "," AndAlso joins(e).U <> "ON" Then Exit While
+                        e += 1
+                    End While
+                    conds.Add(joins.GetRange(onIdx + 1, e - onIdx - 1))
+                    joins.RemoveRange(onIdx, e - onIdx)
+                End If
+            End If
+            If where.Count > 0 Then conds.Add(where)
+            If joins.Count > 0 Then r.Add(W("FROM")) : r.AddRange(joins)
+            If conds.Count > 0 Then
+                r.Add(W("WHERE"))
+                For ci = 0 To conds.Count - 1
+                    If ci > 0 Then r.Add(W("AND"))
+                    r.Add(P("(", True)) : r.AddRange(conds(ci)) : r.Add(P(")"))
+                Next
+            End If
+            Return r
+        End Function
+
+        ''' <summary>DELETE a FROM t a JOIN ... WHERE w becomes DELETE FROM t WHERE rowid IN (SELECT a.rowid FROM t a JOIN ... WHERE w).</summary>
+        Private Function DeleteFrom(t As List(Of Tok)) As List(Of Tok)
+            Dim first = If(t.Count > 1 AndAlso t(1).U = "FROM", 2, 1)
+            Dim f = IndexAtDepth0(t, "FROM", first + 1)
+            If f < 0 OrElse f + 1 >= t.Count Then Return t
+            Dim target = t(first).Value
+            Dim table = t(f + 1)
+            Dim k = f + 2
+            If k < t.Count AndAlso t(k).U = "AS" Then k += 1
+            Dim aliasName = If(k < t.Count AndAlso t(k).IsName() AndAlso Not JoinWords.Contains(t(k).U), t(k).Value, table.Value)
+            Dim tableName = table.Value
+            If Not target.Equals(aliasName, StringComparison.OrdinalIgnoreCase) AndAlso Not target.Equals(tableName, StringComparison.OrdinalIgnoreCase) Then Return t
+            Dim r = Seq(t(0), "FROM", table, "WHERE", "rowid", "IN", P("(", True), "SELECT", New Tok("Q"c, """" & aliasName.Replace("""", """""") & """", aliasName, True), P("."), New Tok("W"c, "rowid", "rowid", False))
+            r.AddRange(t.Skip(f))
+            r.Add(P(")"))
             Return r
         End Function
 
