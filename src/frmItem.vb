@@ -104,7 +104,7 @@ Public Class frmItem
     Private Sub CarregaComboFiltro()
 
         Try
-            cboStatus.Items.Clear()
+            cboFiltro.Items.Clear()
         Catch ex As Exception
 
         End Try

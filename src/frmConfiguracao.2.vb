@@ -1,5 +1,0 @@
-Partial Public Class frmConfiguracao
-    Inherits System.Windows.Forms.Form
-
-
-End Class
