@@ -11,8 +11,19 @@ Namespace Global.Manager.ClassSqlDB
     ''' </summary>
     Public Class ClassSqlDB
 
+        ''' <summary>
+        ''' The appSettings key "StringConexao", read from the .config file itself: Mono's
+        ''' ConfigurationManager.RefreshSection does not refresh ConfigurationManager.AppSettings.
+        ''' </summary>
+        Public Shared Function StringConexao() As String
+            Dim Chave As KeyValueConfigurationElement = _
+                ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).AppSettings.Settings("StringConexao")
+            If Chave Is Nothing Then Return ""
+            Return Chave.Value
+        End Function
+
         Private Shared Function Conexao() As SqlConnection
-            Return New SqlConnection(ConfigurationManager.AppSettings("StringConexao"))
+            Return New SqlConnection(StringConexao())
         End Function
 
         Private Shared Function Comando(ByVal con As SqlConnection, ByVal SQL As String, ByVal Parametros() As SqlParameter) As SqlCommand

@@ -228,7 +228,7 @@ Public Class ConfiguraBD
         ' connection string (SqlDataSourceEnumerator does not work under Mono).
         cboServidor.Items.Clear()
         Try
-            Dim csb As New SqlConnectionStringBuilder(System.Configuration.ConfigurationManager.AppSettings("StringConexao"))
+            Dim csb As New SqlConnectionStringBuilder(Global.Manager.ClassSqlDB.ClassSqlDB.StringConexao())
             If csb.DataSource <> "" Then
                 cboServidor.Items.Add(csb.DataSource)
                 cboServidor.SelectedIndex = 0
