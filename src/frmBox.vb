@@ -1,3 +1,5 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+
 Public Class frmBox
 
     Public Sub CarregaConfigInicial()
@@ -22,6 +24,16 @@ Public Class frmBox
         End If
 
         Try
+            If CInt(lblCodigo.Text) = 0 Then
+                ExecutaComando("INSERT INTO Box (NomBox, StaBox, CodItem, ChkDefault) VALUES (@NomBox, @StaBox, @CodItem, @ChkDefault)",
+                               New SqlClient.SqlParameter("@NomBox", txtBox.Text.Trim), New SqlClient.SqlParameter("@StaBox", cboStatus.SelectedValue),
+                               New SqlClient.SqlParameter("@CodItem", cboItem.SelectedValue), New SqlClient.SqlParameter("@ChkDefault", chkDefault.Checked))
+            Else
+                ExecutaComando("UPDATE Box SET NomBox = @NomBox, StaBox = @StaBox, CodItem = @CodItem, ChkDefault = @ChkDefault WHERE CodBox = @CodBox",
+                               New SqlClient.SqlParameter("@NomBox", txtBox.Text.Trim), New SqlClient.SqlParameter("@StaBox", cboStatus.SelectedValue),
+                               New SqlClient.SqlParameter("@CodItem", cboItem.SelectedValue), New SqlClient.SqlParameter("@ChkDefault", chkDefault.Checked),
+                               New SqlClient.SqlParameter("@CodBox", CInt(lblCodigo.Text)))
+            End If
             Listar()
             Limpar()
         Catch ex As Exception
@@ -54,6 +66,12 @@ Public Class frmBox
     Private Sub Listar()
 
         dtgPesquisa.Columns.Clear()      'limpa o grid, para nao duplicar após pesquisas
+        dtgPesquisa.DataSource = ConsultaTabela("SELECT Box.CodBox, Box.NomBox, Box.StaBox, Item.NomItem FROM Box LEFT JOIN Item ON Item.CodItem = Box.CodItem ORDER BY Box.NomBox")
+        dtgPesquisa.Columns("CodBox").HeaderText = "Codigo"
+        dtgPesquisa.Columns("NomBox").HeaderText = "Descrição"
+        dtgPesquisa.Columns("NomItem").HeaderText = "Tipo"
+        dtgPesquisa.Columns("StaBox").Visible = False
+        CriarColuna()
 
     End Sub
 
@@ -80,7 +98,16 @@ Public Class frmBox
     End Sub
 
     Private Sub Consultar(ByVal Codigo As Integer)
-
+        Dim dt As DataTable = ConsultaTabela("SELECT CodBox, NomBox, StaBox, CodItem, ChkDefault FROM Box WHERE CodBox = @CodBox",
+                                             New SqlClient.SqlParameter("@CodBox", Codigo))
+        If dt.Rows.Count > 0 Then
+            lblCodigo.Text = dt.Rows(0)("CodBox").ToString
+            txtBox.Text = dt.Rows(0)("NomBox").ToString
+            cboStatus.SelectedValue = CInt(dt.Rows(0)("StaBox"))
+            ' Sem item de preço, nada fica selecionado.
+            If IsDBNull(dt.Rows(0)("CodItem")) Then cboItem.SelectedIndex = -1 Else cboItem.SelectedValue = CInt(dt.Rows(0)("CodItem"))
+            chkDefault.Checked = CBool(dt.Rows(0)("ChkDefault"))
+        End If
     End Sub
 
     Private Sub frmBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -121,7 +148,7 @@ Public Class frmBox
         End If
 
         Try
-
+            ExecutaComando("DELETE FROM Box WHERE CodBox = @CodBox", New SqlClient.SqlParameter("@CodBox", CInt(lblCodigo.Text)))
             Listar()
             Limpar()
         Catch ex As Exception
@@ -136,13 +163,34 @@ Public Class frmBox
     End Sub
 
     Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellContentDoubleClick
+        Try
+            ' A RowIndex of -1 is the column header row.
+            If e.RowIndex > -1 Then
+                Consultar(dtgPesquisa.Rows(e.RowIndex).Cells("CodBox").Value)
+            End If
+        Catch ex As Exception
+            Dim objError As New oUtil
+            objError.GravaErro("Cadastro de Box - dtgPesquisa DoubleClick", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub CarregaPrecos()
+        ' Itens com status 4, Preço do Box.
+        cboItem.DataSource = ConsultaTabela("SELECT CodItem, NomItem FROM Item WHERE StaItem = @StaItem ORDER BY NomItem", New SqlClient.SqlParameter("@StaItem", 4))
+        cboItem.DisplayMember = "NomItem"
+        cboItem.ValueMember = "CodItem"
     End Sub
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        ' A coluna Status mostra o texto do codigo StaBox (1 Ativo, 2 Inativo).
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Status" Then
+            If dtgPesquisa.Rows(e.RowIndex).Cells("StaBox").Value.ToString = "1" Then
+                e.Value = "Ativo"
+            Else
+                e.Value = "Inativo"
+            End If
+        End If
     End Sub
 
 

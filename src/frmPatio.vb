@@ -1,3 +1,5 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+
 Public Class frmPatio
     Public Sub New()
         ' Esta chamada é exigida pelo Windows Form Designer.
@@ -22,6 +24,22 @@ Public Class frmPatio
             Exit Sub
         End If
 
+        Try
+            If CInt(lblCodigo.Text) = 0 Then
+                ExecutaComando("INSERT INTO Patio (NomPatio, StaPatio) VALUES (@NomPatio, @StaPatio)",
+                               New SqlClient.SqlParameter("@NomPatio", txtPatio.Text.Trim), New SqlClient.SqlParameter("@StaPatio", cboStatus.SelectedValue))
+            Else
+                ExecutaComando("UPDATE Patio SET NomPatio = @NomPatio, StaPatio = @StaPatio WHERE CodPatio = @CodPatio",
+                               New SqlClient.SqlParameter("@NomPatio", txtPatio.Text.Trim), New SqlClient.SqlParameter("@StaPatio", cboStatus.SelectedValue),
+                               New SqlClient.SqlParameter("@CodPatio", CInt(lblCodigo.Text)))
+            End If
+            Listar()
+            Limpar()
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Patio - btnGravar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
 
     End Sub
 
@@ -61,7 +79,12 @@ Public Class frmPatio
 
     Private Sub Listar()
 
-
+        dtgPesquisa.Columns.Clear()      'limpa o grid, para nao duplicar a coluna Status
+        dtgPesquisa.DataSource = ConsultaTabela("SELECT CodPatio, NomPatio, StaPatio FROM Patio ORDER BY NomPatio")
+        dtgPesquisa.Columns("CodPatio").HeaderText = "Codigo"
+        dtgPesquisa.Columns("NomPatio").HeaderText = "Descrição"
+        dtgPesquisa.Columns("StaPatio").Visible = False
+        CriarColuna()
 
     End Sub
 
@@ -97,7 +120,13 @@ Public Class frmPatio
     End Sub
 
     Private Sub Consultar(ByVal Codigo As Integer)
-
+        Dim dt As DataTable = ConsultaTabela("SELECT CodPatio, NomPatio, StaPatio FROM Patio WHERE CodPatio = @CodPatio",
+                                             New SqlClient.SqlParameter("@CodPatio", Codigo))
+        If dt.Rows.Count > 0 Then
+            lblCodigo.Text = dt.Rows(0)("CodPatio").ToString
+            txtPatio.Text = dt.Rows(0)("NomPatio").ToString
+            cboStatus.SelectedValue = CInt(dt.Rows(0)("StaPatio"))
+        End If
     End Sub
 
     '*********************************************
@@ -150,6 +179,16 @@ Public Class frmPatio
             Exit Sub
         End If
 
+        Try
+            ExecutaComando("DELETE FROM Patio WHERE CodPatio = @CodPatio", New SqlClient.SqlParameter("@CodPatio", CInt(lblCodigo.Text)))
+            Listar()
+            Limpar()
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Patio - btnExcluir Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
+
     End Sub
 
     Private Sub btnExibir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExibir.Click
@@ -158,12 +197,28 @@ Public Class frmPatio
     End Sub
 
     Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellContentDoubleClick
-
+        Try
+            ' A RowIndex of -1 is the column header row.
+            If e.RowIndex > -1 Then
+                Consultar(dtgPesquisa.Rows(e.RowIndex).Cells("CodPatio").Value)
+            End If
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Patio - dtgPesquisa DoubleClick", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        ' A coluna Status mostra o texto do codigo StaPatio (1 Ativo, 2 Inativo).
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Status" Then
+            If dtgPesquisa.Rows(e.RowIndex).Cells("StaPatio").Value.ToString = "1" Then
+                e.Value = "Ativo"
+            Else
+                e.Value = "Inativo"
+            End If
+        End If
 
     End Sub
 

@@ -1,3 +1,5 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+
 Public Class frmtipoPagamento
     Private Sub btnGravar_Click(sender As System.Object, e As System.EventArgs) Handles btnGravar.Click
         ' Trim makes a whitespace-only description count as empty.
@@ -6,6 +8,23 @@ Public Class frmtipoPagamento
             txtTipoPagamento.Focus()
             Exit Sub
         End If
+
+        Try
+            If CInt(lblCodigo.Text) = 0 Then
+                ExecutaComando("INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES (@NomTipoPagamento, @StaTipoPagamento)",
+                               New SqlClient.SqlParameter("@NomTipoPagamento", txtTipoPagamento.Text.Trim), New SqlClient.SqlParameter("@StaTipoPagamento", cboStatus.SelectedValue))
+            Else
+                ExecutaComando("UPDATE TipoPagamento SET NomTipoPagamento = @NomTipoPagamento, StaTipoPagamento = @StaTipoPagamento WHERE CodTipoPagamento = @CodTipoPagamento",
+                               New SqlClient.SqlParameter("@NomTipoPagamento", txtTipoPagamento.Text.Trim), New SqlClient.SqlParameter("@StaTipoPagamento", cboStatus.SelectedValue),
+                               New SqlClient.SqlParameter("@CodTipoPagamento", CInt(lblCodigo.Text)))
+            End If
+            Listar()
+            Limpar()
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Tipo Pagamento - btnGravar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
 
     End Sub
 
@@ -29,7 +48,12 @@ Public Class frmtipoPagamento
     End Sub
 
     Private Sub Listar()
-
+        dtgPesquisa.Columns.Clear()      'limpa o grid, para nao duplicar a coluna Status
+        dtgPesquisa.DataSource = ConsultaTabela("SELECT CodTipoPagamento, NomTipoPagamento, StaTipoPagamento FROM TipoPagamento ORDER BY NomTipoPagamento")
+        dtgPesquisa.Columns("CodTipoPagamento").HeaderText = "Codigo"
+        dtgPesquisa.Columns("NomTipoPagamento").HeaderText = "Descrição"
+        dtgPesquisa.Columns("StaTipoPagamento").Visible = False
+        CriarColuna()
     End Sub
 
     Private Sub CarregaCombo()
@@ -54,7 +78,13 @@ Public Class frmtipoPagamento
     End Sub
 
     Private Sub Consultar(ByVal Codigo As Integer)
-
+        Dim dt As DataTable = ConsultaTabela("SELECT CodTipoPagamento, NomTipoPagamento, StaTipoPagamento FROM TipoPagamento WHERE CodTipoPagamento = @CodTipoPagamento",
+                                             New SqlClient.SqlParameter("@CodTipoPagamento", Codigo))
+        If dt.Rows.Count > 0 Then
+            lblCodigo.Text = dt.Rows(0)("CodTipoPagamento").ToString
+            txtTipoPagamento.Text = dt.Rows(0)("NomTipoPagamento").ToString
+            cboStatus.SelectedValue = CInt(dt.Rows(0)("StaTipoPagamento"))
+        End If
     End Sub
 
     Private Sub frmtipoPagamento_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -98,6 +128,16 @@ Public Class frmtipoPagamento
             Exit Sub
         End If
 
+        Try
+            ExecutaComando("DELETE FROM TipoPagamento WHERE CodTipoPagamento = @CodTipoPagamento", New SqlClient.SqlParameter("@CodTipoPagamento", CInt(lblCodigo.Text)))
+            Listar()
+            Limpar()
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Tipo Pagamento - btnExcluir Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
+
     End Sub
 
     ''' <summary>
@@ -108,10 +148,27 @@ Public Class frmtipoPagamento
     End Sub
 
     Private Sub dtgPesquisa_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellContentDoubleClick
+        Try
+            ' A RowIndex of -1 is the column header row.
+            If e.RowIndex > -1 Then
+                Consultar(dtgPesquisa.Rows(e.RowIndex).Cells("CodTipoPagamento").Value)
+            End If
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Cadastro de Tipo Pagamento - dtgPesquisa DoubleClick", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub dtgPesquisa_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        ' A coluna Status mostra o texto do codigo StaTipoPagamento (1 Ativo, 2 Inativo).
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Status" Then
+            If dtgPesquisa.Rows(e.RowIndex).Cells("StaTipoPagamento").Value.ToString = "1" Then
+                e.Value = "Ativo"
+            Else
+                e.Value = "Inativo"
+            End If
+        End If
 
     End Sub
 
