@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmConsultaEstoque
 
     Private Sub CriarColuna()
@@ -18,6 +20,18 @@ Public Class frmConsultaEstoque
         dtgPesquisa.Columns.Clear()
         Try
             CriarColuna()
+            Dim Tabela As DataTable = ConsultaTabela("SELECT CodItem, NomItem, DesMedida FROM Item WHERE ChkEstoque = 1 AND StaItem = 1 AND NomItem LIKE @NomItem",
+                                                     New SqlParameter("@NomItem", "%" & txtItem.Text.Trim & "%"))
+            ' The stock of each item (ObterEstoque) orders the list: "Menor" first or "Maior" first.
+            Tabela.Columns.Add("QtdEstoque", GetType(Decimal))
+            Dim iQtd As Decimal
+            For Each Linha As DataRow In Tabela.Rows
+                ObterEstoque(Linha("CodItem").ToString, iQtd)
+                Linha("QtdEstoque") = iQtd
+            Next
+            Tabela.DefaultView.Sort = "QtdEstoque " & If(cboOrder.Text = "Maior", "DESC", "ASC") & ", NomItem"
+            dtgPesquisa.DataSource = Tabela.DefaultView
+            dtgPesquisa.Columns("QtdEstoque").Visible = False
         Catch ex As Exception
 
             Dim oUtil As New oUtil
@@ -54,13 +68,17 @@ Public Class frmConsultaEstoque
     End Sub
 
     Private Function ObterEstoque(ByVal Codigo As String, ByRef iQtd As Decimal) As String
-
+        iQtd = Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CInt(Codigo))
+        Return FormatNumber(iQtd, 2)
     End Function
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As Object,
                                            ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) _
     Handles dtgPesquisa.CellFormatting
 
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Qtd" Then
+            e.Value = FormatNumber(dtgPesquisa.Rows(e.RowIndex).Cells("QtdEstoque").Value, 2)
+        End If
 
     End Sub
 

@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmEstoque
 
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
@@ -8,6 +10,15 @@ Public Class frmEstoque
             MsgBox("Selecione uma quantidade", MsgBoxStyle.Critical)
             txtValor.Focus()
         Else
+            Try
+                AlterarEstoque(CInt(lblCodHistorico.Text))
+                txtValor.Text = 0
+                Listar(CInt(lblCodHistorico.Text))
+            Catch ex As Exception
+                Dim oUtil As New oUtil
+                oUtil.GravaErro("Estoque - btnGravar Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
     End Sub
 
@@ -25,10 +36,17 @@ Public Class frmEstoque
         cboItens.Focus()
     End Sub
 
-    Private Sub AlterarEstoque(ByVal Codigo As Integer, Optional ByVal Operacao As Integer = 0, Optional ByVal Retirada As Integer = 0)
+    ''' <summary>Operacao 0 enters the quantity in txtValor ('E'); 1 takes Retirada out ('S').</summary>
+    Private Sub AlterarEstoque(ByVal Codigo As Integer, Optional ByVal Operacao As Integer = 0, Optional ByVal Retirada As Decimal = 0)
+        ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (@CodItem, @QtdItem, @StaAcao, GETDATE())",
+                       New SqlParameter("@CodItem", Codigo), New SqlParameter("@QtdItem", If(Operacao = 1, Retirada, CDec(txtValor.Text))),
+                       New SqlParameter("@StaAcao", If(Operacao = 1, "S", "E")))
     End Sub
 
     Private Sub CarregarItens()
+        cboItens.DataSource = ConsultaTabela("SELECT CodItem, NomItem FROM Item WHERE ChkEstoque = 1 AND StaItem = 1 ORDER BY NomItem")
+        cboItens.DisplayMember = "NomItem"
+        cboItens.ValueMember = "CodItem"
     End Sub
 
     Private Sub CriarColuna()
@@ -45,10 +63,22 @@ Public Class frmEstoque
         ' Clearing first keeps repeated loads from adding a duplicate Estoque column.
         dtgPesquisa.Columns.Clear()
         CriarColuna()
+        Try
+            dtgPesquisa.DataSource = ConsultaTabela("SELECT CodHistorico, CodItem, StaAcao, QtdItem, DatHistorico FROM HistoricoEstoque " &
+                "WHERE CodItem = @CodItem ORDER BY DatHistorico DESC, CodHistorico DESC", New SqlParameter("@CodItem", Codigo))
+            lblCodHistorico.Text = Codigo
+            Dim iQtd As Decimal
+            lblQtdAtual.Text = ObterEstoque(Codigo, iQtd)
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Estoque - Listar", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Function ObterEstoque(ByVal Codigo As String, ByRef iQtd As Decimal) As String
-        Return Nothing
+        iQtd = Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CInt(Codigo))
+        Return FormatNumber(iQtd, 2)
     End Function
 
     Private Sub Consultar(ByVal CodigoPatio As Integer, ByVal CodigoBox As Integer)
@@ -121,8 +151,7 @@ Public Class frmEstoque
 
             If MsgBox("Deseja realmente Retirar do estoque o item " & cboItens.Text & " de " & Me.dtgPesquisa.Rows(Me.dtgPesquisa.SelectedRows(0).Index).Cells("QtdItem").Value.ToString() & " Unidades?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Try
-                    ' CInt rounds the QtdItem value, so a quantity of 2,5 is sent as 2.
-                    AlterarEstoque(CInt(lblCodHistorico.Text), Operacao:=1, Retirada:=CInt(Me.dtgPesquisa.Rows(Me.dtgPesquisa.SelectedRows(0).Index).Cells("QtdItem").Value))
+                    AlterarEstoque(CInt(lblCodHistorico.Text), Operacao:=1, Retirada:=CDec(Me.dtgPesquisa.Rows(Me.dtgPesquisa.SelectedRows(0).Index).Cells("QtdItem").Value))
                     txtValor.Text = 0
                     ' The grid is rebuilt so it shows the stock after the change.
                     Listar(CInt(cboItens.SelectedValue))
@@ -193,5 +222,9 @@ Public Class frmEstoque
     Sub CarregaConfigInicial()
     End Sub
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
+        Dim iQtd As Decimal
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Estoque" Then
+            e.Value = ObterEstoque(dtgPesquisa.Rows(e.RowIndex).Cells("CodItem").Value.ToString, iQtd)
+        End If
     End Sub
 End Class

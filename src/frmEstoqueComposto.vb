@@ -1,7 +1,10 @@
+Imports System.Data.SqlClient
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmEstoqueComposto
 
     Private Function ObterEstoque(ByVal Codigo As String, ByRef iQtd As Decimal) As String
-
+        iQtd = Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CInt(Codigo))
+        Return FormatNumber(iQtd, 2)
     End Function
 
 
@@ -26,10 +29,32 @@ Public Class frmEstoqueComposto
             Exit Sub
         End If
 
+        Try
+            If lblCodComposto.Text = "0" Then
+                If VerificaDuplicidade(cboComposto.SelectedValue, cboItens.SelectedValue) Then
+                    MsgBox("Este item já faz parte deste derivado!", vbCritical)
+                    Exit Sub
+                End If
+                ExecutaComando("INSERT INTO ItemComposto (CodItemDerivado, CodItem, QtdPreparo) VALUES (@CodItemDerivado, @CodItem, @QtdPreparo)",
+                               New SqlParameter("@CodItemDerivado", CInt(cboComposto.SelectedValue)), New SqlParameter("@CodItem", CInt(cboItens.SelectedValue)),
+                               New SqlParameter("@QtdPreparo", CDec(txtValor.Text)))
+            Else
+                ExecutaComando("UPDATE ItemComposto SET QtdPreparo = @QtdPreparo WHERE CodComposto = @CodComposto",
+                               New SqlParameter("@QtdPreparo", CDec(txtValor.Text)), New SqlParameter("@CodComposto", CInt(lblCodComposto.Text)))
+            End If
+            Limpar()
+            Listar(cboItens.SelectedValue)
+        Catch ex As Exception
+            Dim oErros As New oUtil
+            oErros.GravaErro("Estoque de Itens Composto - btnGravar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, vbCritical)
+        End Try
+
     End Sub
 
     Private Function VerificaDuplicidade(ByVal Composto As Integer, ByVal Item As Integer) As Boolean
-
+        Return CInt(ExecutaEscalar("SELECT COUNT(*) FROM ItemComposto WHERE CodItemDerivado = @CodItemDerivado AND CodItem = @CodItem",
+                                   New SqlParameter("@CodItemDerivado", Composto), New SqlParameter("@CodItem", Item))) > 0
     End Function
 
     Private Sub Limpar()
@@ -50,12 +75,16 @@ Public Class frmEstoqueComposto
 
 
     Private Sub CarregarItensAtivo()
-
+        cboItens.DataSource = ConsultaTabela("SELECT CodItem, NomItem FROM Item WHERE StaItem = 1 ORDER BY NomItem")
+        cboItens.DisplayMember = "NomItem"
+        cboItens.ValueMember = "CodItem"
     End Sub
 
 
     Private Sub CarregarItensComposto()
-
+        cboComposto.DataSource = ConsultaTabela("SELECT CodItem, NomItem FROM Item WHERE StaItem = 5 ORDER BY NomItem")
+        cboComposto.DisplayMember = "NomItem"
+        cboComposto.ValueMember = "CodItem"
     End Sub
 
 
@@ -78,11 +107,34 @@ Public Class frmEstoqueComposto
         dtgPesquisa.Columns.Clear()
         CriarColuna()
 
+        Try
+            dtgPesquisa.DataSource = ConsultaTabela("SELECT c.CodComposto, c.CodItemDerivado, d.NomItem AS Derivado, c.CodItem, i.NomItem AS Item, c.QtdPreparo, i.DesMedida " &
+                "FROM ItemComposto c INNER JOIN Item d ON d.CodItem = c.CodItemDerivado INNER JOIN Item i ON i.CodItem = c.CodItem " &
+                "WHERE c.CodItem = @CodItem ORDER BY d.NomItem", New SqlParameter("@CodItem", Codigo))
+            dtgPesquisa.Columns("QtdPreparo").Visible = False
+            dtgPesquisa.Columns("DesMedida").Visible = False
+        Catch ex As Exception
+            Dim oErros As New oUtil
+            oErros.GravaErro("Estoque de Itens Composto - Listar", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, vbCritical)
+        End Try
+
     End Sub
 
 
     Private Sub Consultar(ByVal CodItemDerivado As Integer, ByVal CodItem As Integer)
+        Dim Tabela As DataTable = ConsultaTabela("SELECT CodComposto, QtdPreparo FROM ItemComposto WHERE CodItemDerivado = @CodItemDerivado AND CodItem = @CodItem",
+                                                 New SqlParameter("@CodItemDerivado", CodItemDerivado), New SqlParameter("@CodItem", CodItem))
+        If Tabela.Rows.Count = 0 Then Exit Sub
 
+        cboItens.SelectedValue = CodItem
+        cboComposto.SelectedValue = CodItemDerivado
+        VerificaMedida(CodItemDerivado)
+        txtValor.Text = FormatNumber(Tabela.Rows(0)("QtdPreparo"), 2)
+        lblCodComposto.Text = Tabela.Rows(0)("CodComposto")
+        ' A loaded pair only changes its quantity; Limpar enables the combos again.
+        cboItens.Enabled = False
+        cboComposto.Enabled = False
     End Sub
 
     Private Sub frmPatioBox_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -153,6 +205,22 @@ Public Class frmEstoqueComposto
 
     Private Sub btnExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluir.Click
 
+        If lblCodComposto.Text = "0" Then
+            MsgBox("Selecione um registro", vbCritical)
+            Exit Sub
+        End If
+
+        If MsgBox("Deseja realmente retirar o item " & cboItens.Text & " do derivado " & cboComposto.Text & "?", vbQuestion + vbYesNo) = MsgBoxResult.Yes Then
+            Try
+                ExecutaComando("DELETE FROM ItemComposto WHERE CodComposto = @CodComposto", New SqlParameter("@CodComposto", CInt(lblCodComposto.Text)))
+                Limpar()
+                Listar(cboItens.SelectedValue)
+            Catch ex As Exception
+                Dim oErros As New oUtil
+                oErros.GravaErro("Estoque de Itens Composto - btnExcluir Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, vbCritical)
+            End Try
+        End If
 
     End Sub
 
@@ -220,15 +288,26 @@ Public Class frmEstoqueComposto
     End Sub
 
     Private Sub VerificaMedida(ByVal iCodigo As Integer)
-
+        lblMedida.Text = ExecutaEscalar("SELECT DesMedida FROM Item WHERE CodItem = @CodItem", New SqlParameter("@CodItem", iCodigo)) & ""
     End Sub
 
     Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
 
+        Try
+            If e.RowIndex > -1 Then
+                Consultar(dtgPesquisa.Rows(e.RowIndex).Cells("CodItemDerivado").Value, dtgPesquisa.Rows(e.RowIndex).Cells("CodItem").Value)
+            End If
+        Catch ex As Exception
+            Dim oErros As New oUtil
+            oErros.GravaErro("Estoque de Itens Composto - dtgPesquisa DoubleClick", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, vbCritical)
+        End Try
 
     End Sub
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        If e.RowIndex > -1 AndAlso dtgPesquisa.Columns(e.ColumnIndex).Name = "Preparo" Then
+            e.Value = FormatNumber(dtgPesquisa.Rows(e.RowIndex).Cells("QtdPreparo").Value, 2) & " " & dtgPesquisa.Rows(e.RowIndex).Cells("DesMedida").Value.ToString
+        End If
     End Sub
 End Class

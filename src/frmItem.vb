@@ -1,12 +1,16 @@
 Imports System.Data.SqlClient
 Imports Bematech.Utilitarios.ExportaExcel
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmItem
+    ''' <summary>An item that goes takes its stock rows with it.</summary>
     Private Sub VerificaEstoque(ByVal Codigo As Integer)
-
+        If CInt(ExecutaEscalar("SELECT COUNT(*) FROM HistoricoEstoque WHERE CodItem = @CodItem", New SqlParameter("@CodItem", Codigo))) > 0 Then
+            Call ExcluiEstoque(Codigo)
+        End If
     End Sub
 
     Private Sub ExcluiEstoque(ByVal Codigo As Integer)
-
+        ExecutaComando("DELETE FROM HistoricoEstoque WHERE CodItem = @CodItem", New SqlParameter("@CodItem", Codigo))
     End Sub
 
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
@@ -21,6 +25,25 @@ Public Class frmItem
             txtValor.Focus()
             Exit Sub
         End If
+
+        Try
+            Dim Parametros() As SqlParameter = {New SqlParameter("@NomItem", txtItem.Text.Trim), New SqlParameter("@StaItem", CInt(cboStatus.SelectedValue)),
+                New SqlParameter("@DesMedida", cboMedida.Text), New SqlParameter("@ValItem", CDec(txtValor.Text)), New SqlParameter("@CodBarras", txtCodBarras.Text.Trim),
+                New SqlParameter("@ChkEstoque", ChkEstoque.Checked), New SqlParameter("@ChkItemPendente", chkItemPendente.Checked), New SqlParameter("@CodItem", CInt(lblCodigo.Text))}
+            If CInt(lblCodigo.Text) = 0 Then
+                ExecutaComando("INSERT INTO Item (NomItem, StaItem, DesMedida, ValItem, CodBarras, ChkEstoque, ChkItemPendente) " &
+                               "VALUES (@NomItem, @StaItem, @DesMedida, @ValItem, @CodBarras, @ChkEstoque, @ChkItemPendente)", Parametros)
+            Else
+                ExecutaComando("UPDATE Item SET NomItem = @NomItem, StaItem = @StaItem, DesMedida = @DesMedida, ValItem = @ValItem, CodBarras = @CodBarras, " &
+                               "ChkEstoque = @ChkEstoque, ChkItemPendente = @ChkItemPendente WHERE CodItem = @CodItem", Parametros)
+            End If
+            Call Limpar()
+            Call Listar(cboFiltro.SelectedValue, txtFiltroDescricao.Text)
+        Catch ex As Exception
+            Dim Util As New oUtil
+            Util.GravaErro("Cadastro de Item - btnGravar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub Limpar()
@@ -70,7 +93,13 @@ Public Class frmItem
             ' second Status or Estoque column.
             dtgPesquisa.Columns.Clear()
             Call CriarColuna()
+            dtgPesquisa.DataSource = ConsultaTabela("SELECT CodItem, NomItem, ValItem, DesMedida, CodBarras, ChkEstoque, ChkItemPendente, StaItem FROM Item " &
+                "WHERE (@StaItem = 0 OR StaItem = @StaItem) AND NomItem LIKE @NomItem ORDER BY NomItem",
+                New SqlParameter("@StaItem", CInt(FilterBy)), New SqlParameter("@NomItem", "%" & Nome.Trim & "%"))
+            dtgPesquisa.Columns("StaItem").Visible = False
         Catch ex As Exception
+            Dim Util As New oUtil
+            Util.GravaErro("Cadastro de Item - Listar", ex.Message, ex.StackTrace)
             MsgBox("Atualize novamente!", vbExclamation)
         End Try
 
@@ -125,7 +154,18 @@ Public Class frmItem
     End Sub
 
     Private Sub Consultar(ByVal Codigo As Integer)
-
+        Dim Tabela As DataTable = ConsultaTabela("SELECT * FROM Item WHERE CodItem = @CodItem", New SqlParameter("@CodItem", Codigo))
+        If Tabela.Rows.Count = 0 Then Exit Sub
+        Dim Linha As DataRow = Tabela.Rows(0)
+        lblCodigo.Text = Linha("CodItem")
+        txtItem.Text = Linha("NomItem").ToString
+        cboStatus.SelectedValue = CInt(Linha("StaItem"))
+        Call cboStatus_Leave(Nothing, Nothing)
+        cboMedida.Text = Linha("DesMedida").ToString
+        txtValor.Text = FormatNumber(Linha("ValItem"), 2)
+        txtCodBarras.Text = Linha("CodBarras").ToString
+        ChkEstoque.Checked = CBool(Linha("ChkEstoque"))
+        chkItemPendente.Checked = CBool(Linha("ChkItemPendente"))
     End Sub
 
     Private Sub frmItem_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -171,6 +211,18 @@ Public Class frmItem
             Exit Sub
         End If
 
+        If MsgBox("Deseja realmente desativar o item " & txtItem.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Try
+                Call VerificaEstoque(CInt(lblCodigo.Text))
+                ExecutaComando("UPDATE Item SET StaItem = 2 WHERE CodItem = @CodItem", New SqlParameter("@CodItem", CInt(lblCodigo.Text)))
+                Call Limpar()
+                Call Listar(cboFiltro.SelectedValue, txtFiltroDescricao.Text)
+            Catch ex As Exception
+                Dim Util As New oUtil
+                Util.GravaErro("Cadastro de Item - btnExcluir Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            End Try
+        End If
     End Sub
 
     Private Sub btnExibir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExibir.Click
@@ -194,11 +246,27 @@ Public Class frmItem
     End Sub
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        If e.RowIndex < 0 Then Exit Sub
+        Dim Linha As DataGridViewRow = dtgPesquisa.Rows(e.RowIndex)
+        Dim iQtd As Decimal
+        Select Case dtgPesquisa.Columns(e.ColumnIndex).Name
+            Case "Status"
+                Select Case Linha.Cells("StaItem").Value.ToString
+                    Case "1" : e.Value = "Ativo"
+                    Case "2" : e.Value = "Inativo"
+                    Case "3" : e.Value = "Padrao"
+                    Case "4" : e.Value = "Preço do Box"
+                    Case "5" : e.Value = "Derivado"
+                    Case "6" : e.Value = "Outros"
+                End Select
+            Case "Estoque"
+                If CBool(Linha.Cells("ChkEstoque").Value) Then e.Value = ObterEstoque(Linha.Cells("CodItem").Value.ToString, iQtd)
+        End Select
     End Sub
 
     Private Function ObterEstoque(ByVal Codigo As String, ByRef iQtd As Decimal) As String
-
+        iQtd = Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CInt(Codigo))
+        Return FormatNumber(iQtd, 2)
     End Function
 
     Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
@@ -256,8 +324,16 @@ Public Class frmItem
     End Function
 
     Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
-
-
+        Try
+            ' Written to the user's Documents folder, named after the screen and the time.
+            Dim Arquivo As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Itens_" & Format(Now, "yyyyMMdd_HHmmss") & ".xls")
+            Planilha.Exportar(dtgPesquisa, Arquivo)
+            MsgBox("Planilha gravada em: " & Arquivo, MsgBoxStyle.Information)
+        Catch ex As Exception
+            Dim Util As New oUtil
+            Util.GravaErro("Cadastro de Item - btnExcel Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     ''' <summary>
@@ -296,7 +372,7 @@ Public Class frmItem
     End Sub
 
     Private Sub cboFiltro_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFiltro.Leave
-
+        Call Listar(cboFiltro.SelectedValue, txtFiltroDescricao.Text)
     End Sub
 
     Private Sub btnFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFiltrar.Click
