@@ -19,7 +19,6 @@ Public Class frmConsultaEstoque
         ' outside the Try, so an error here is not logged.
         dtgPesquisa.Columns.Clear()
         Try
-            CriarColuna()
             Dim Tabela As DataTable = ConsultaTabela("SELECT CodItem, NomItem, DesMedida FROM Item WHERE ChkEstoque = 1 AND StaItem = 1 AND NomItem LIKE @NomItem",
                                                      New SqlParameter("@NomItem", "%" & txtItem.Text.Trim & "%"))
             ' The stock of each item (ObterEstoque) orders the list: "Menor" first or "Maior" first.
@@ -31,6 +30,7 @@ Public Class frmConsultaEstoque
             Next
             Tabela.DefaultView.Sort = "QtdEstoque " & If(cboOrder.Text = "Maior", "DESC", "ASC") & ", NomItem"
             dtgPesquisa.DataSource = Tabela.DefaultView
+            CriarColuna()
             dtgPesquisa.Columns("QtdEstoque").Visible = False
         Catch ex As Exception
 

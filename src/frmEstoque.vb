@@ -62,10 +62,10 @@ Public Class frmEstoque
     Private Sub Listar(ByVal Codigo As Integer)
         ' Clearing first keeps repeated loads from adding a duplicate Estoque column.
         dtgPesquisa.Columns.Clear()
-        CriarColuna()
         Try
             dtgPesquisa.DataSource = ConsultaTabela("SELECT CodHistorico, CodItem, StaAcao, QtdItem, DatHistorico FROM HistoricoEstoque " &
                 "WHERE CodItem = @CodItem ORDER BY DatHistorico DESC, CodHistorico DESC", New SqlParameter("@CodItem", Codigo))
+            CriarColuna()
             lblCodHistorico.Text = Codigo
             Dim iQtd As Decimal
             lblQtdAtual.Text = ObterEstoque(Codigo, iQtd)

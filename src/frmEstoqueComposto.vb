@@ -105,12 +105,12 @@ Public Class frmEstoqueComposto
     Private Sub Listar(ByVal Codigo As Integer)
         'Definindo Nome Coluna
         dtgPesquisa.Columns.Clear()
-        CriarColuna()
 
         Try
             dtgPesquisa.DataSource = ConsultaTabela("SELECT c.CodComposto, c.CodItemDerivado, d.NomItem AS Derivado, c.CodItem, i.NomItem AS Item, c.QtdPreparo, i.DesMedida " &
                 "FROM ItemComposto c INNER JOIN Item d ON d.CodItem = c.CodItemDerivado INNER JOIN Item i ON i.CodItem = c.CodItem " &
                 "WHERE c.CodItem = @CodItem ORDER BY d.NomItem", New SqlParameter("@CodItem", Codigo))
+            CriarColuna()
             dtgPesquisa.Columns("QtdPreparo").Visible = False
             dtgPesquisa.Columns("DesMedida").Visible = False
         Catch ex As Exception

@@ -92,10 +92,10 @@ Public Class frmItem
             ' Columns are cleared before they are recreated, so filtering again does not add a
             ' second Status or Estoque column.
             dtgPesquisa.Columns.Clear()
-            Call CriarColuna()
             dtgPesquisa.DataSource = ConsultaTabela("SELECT CodItem, NomItem, ValItem, DesMedida, CodBarras, ChkEstoque, ChkItemPendente, StaItem FROM Item " &
                 "WHERE (@StaItem = 0 OR StaItem = @StaItem) AND NomItem LIKE @NomItem ORDER BY NomItem",
                 New SqlParameter("@StaItem", CInt(FilterBy)), New SqlParameter("@NomItem", "%" & Nome.Trim & "%"))
+            Call CriarColuna()
             dtgPesquisa.Columns("StaItem").Visible = False
         Catch ex As Exception
             Dim Util As New oUtil
