@@ -50,6 +50,7 @@ Partial Class Inicial
         Me.lblQtdPatio = New System.Windows.Forms.Label()
         Me.lblRotBoxDisponivel = New System.Windows.Forms.Label()
         Me.lblBoxDisponivel = New System.Windows.Forms.Label()
+        Me.pnlPatios = New System.Windows.Forms.FlowLayoutPanel()
         Me.SuspendLayout()
         '
         'MainMenu1
@@ -253,11 +254,23 @@ Partial Class Inicial
         Me.lblBoxDisponivel.Name = "lblBoxDisponivel"
         Me.lblBoxDisponivel.Text = "0"
         '
+        'pnlPatios
+        '
+        Me.pnlPatios.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pnlPatios.AutoScroll = True
+        Me.pnlPatios.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.pnlPatios.Location = New System.Drawing.Point(12, 30)
+        Me.pnlPatios.Name = "pnlPatios"
+        Me.pnlPatios.Size = New System.Drawing.Size(760, 484)
+        Me.pnlPatios.WrapContents = False
+        '
         'Inicial
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(784, 541)
+        Me.Controls.Add(Me.pnlPatios)
         Me.Controls.Add(Me.lblBoxDisponivel)
         Me.Controls.Add(Me.lblRotBoxDisponivel)
         Me.Controls.Add(Me.lblQtdPatio)
@@ -302,4 +315,5 @@ Partial Class Inicial
     Friend WithEvents lblQtdPatio As System.Windows.Forms.Label
     Friend WithEvents lblRotBoxDisponivel As System.Windows.Forms.Label
     Friend WithEvents lblBoxDisponivel As System.Windows.Forms.Label
+    Friend WithEvents pnlPatios As System.Windows.Forms.FlowLayoutPanel
 End Class

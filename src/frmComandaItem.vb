@@ -1,6 +1,8 @@
 Imports Bematech
 Imports Bematech.MiniImpressoras
 Imports Bematech.Texto
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
 
 Public Class frmComandaItem
     Public iTabPatio As Integer = 0
@@ -72,13 +74,34 @@ Public Class frmComandaItem
     End Sub
 
     Public Function CalcularTotal() As Decimal
-        CalcularTotal = 10
+        Dim Itens As Decimal = CDec(ExecutaEscalar("SELECT ISNULL(SUM(QtdItem * ValItem), 0) FROM ComandaItem WHERE CodComanda = @CodComanda", _
+                                                   New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text))))
+
+        ' A percentage applies to the items, so a fee or discount already given does not compound.
+        If chkPorcentagemD.Checked And porDesconto.Value > 0 Then
+            txtDesconto.Text = FormatNumber(((Itens / 100) * porDesconto.Value), 2)
+        End If
+        If chkPorcentagemA.Checked And porAcrescimo.Value > 0 Then
+            txtAcrescimo.Text = FormatNumber(((Itens / 100) * porAcrescimo.Value), 2)
+        End If
+
+        CalcularTotal = Itens + nullToZero(txtAcrescimo.Text) - nullToZero(txtDesconto.Text)
+        lblTotal.Text = FormatNumber(CalcularTotal, 2)
+        lblDividida.Text = FormatNumber(CalcularTotal / txtQtdCliente.Value, 2)
     End Function
 
     Private Sub TipoPagamento()
+        cboTipoPagamento.DisplayMember = "NomTipoPagamento"
+        cboTipoPagamento.ValueMember = "CodTipoPagamento"
+        cboTipoPagamento.DataSource = TiposPagamento()
+        cboTipoPagamento.SelectedIndex = -1
     End Sub
 
     Private Sub Atendentes()
+        cboAtendente.DisplayMember = "NomUsuario"
+        cboAtendente.ValueMember = "CodUsuario"
+        cboAtendente.DataSource = Usuarios()
+        cboAtendente.SelectedIndex = -1
     End Sub
 
     Private Function nullToEmpty(ByVal Valor As Object) As Object
@@ -100,9 +123,41 @@ Public Class frmComandaItem
     End Function
 
     Private Sub ConsultarComanda()
+        Dim Tabela As DataTable = ConsultaTabela( _
+            "SELECT C.*, P.NomPatio, B.NomBox FROM Comanda C LEFT JOIN Patio P ON P.CodPatio = C.CodPatio " & _
+            "LEFT JOIN Box B ON B.CodBox = C.CodBox WHERE C.CodComanda = @CodComanda", _
+            New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text)))
+        If Tabela.Rows.Count = 0 Then Exit Sub
+        Dim Linha As DataRow = Tabela.Rows(0)
+
+        lblPatio.Text = Linha("NomPatio").ToString
+        lblBox.Text = Linha("NomBox").ToString
+        lblCodPatio.Text = Linha("CodPatio").ToString
+        lblCodBox.Text = Linha("CodBox").ToString
+        txtNome.Text = Linha("NomCliente").ToString
+        txtPlaca.Text = Linha("DesPlaca").ToString
+        txtQtdCliente.Value = IIf(Linha("QtdCliente") < 1, 1, Linha("QtdCliente"))
+        txtObservacao.Text = Linha("DesObservacao").ToString
+        cboAtendente.SelectedIndex = -1
+        If Not IsDBNull(Linha("CodUsuario")) Then cboAtendente.SelectedValue = Linha("CodUsuario")
+        cboTipoPagamento.SelectedIndex = -1
+        If Not IsDBNull(Linha("CodTipoPagamento")) Then cboTipoPagamento.SelectedValue = Linha("CodTipoPagamento")
+        porDesconto.Value = Linha("PorDesconto")
+        txtDesconto.Text = IIf(Linha("ValDesconto") > 0, FormatNumber(Linha("ValDesconto"), 2), "")
+        porAcrescimo.Value = Linha("PorAcrescimo")
+        txtAcrescimo.Text = IIf(Linha("ValAcrescimo") > 0, FormatNumber(Linha("ValAcrescimo"), 2), "")
+        txtValor.Text = IIf(Linha("ValPago") > 0, FormatNumber(Linha("ValPago"), 2), "")
+        txtPermanencia.Value = IIf(Linha("QtdPermanencia") < 1, 1, Linha("QtdPermanencia"))
     End Sub
 
     Private Sub ListarItens(Optional ByVal Query As String = "")
+        ' The items that can be sold (Ativo, Padrao, Derivado), by name or bar code.
+        lstItens.DisplayMember = "NomItem"
+        lstItens.ValueMember = "CodItem"
+        lstItens.DataSource = ConsultaTabela( _
+            "SELECT CodItem, NomItem FROM Item WHERE StaItem IN (1, 3, 5) AND (NomItem LIKE @NomItem OR CodBarras = @CodBarras) ORDER BY NomItem", _
+            New SqlClient.SqlParameter("@NomItem", "%" & Query & "%"), New SqlClient.SqlParameter("@CodBarras", Query))
+        lstItens.SelectedIndex = -1
     End Sub
 
     Private Sub btnPesquisar_Click(sender As System.Object, e As System.EventArgs)
@@ -179,6 +234,15 @@ Public Class frmComandaItem
             Exit Sub
         End If
 
+        Try
+            RetornaItem(lstItens.SelectedValue, txtQtd.Value)
+        Catch ex As Exception
+            Dim oClasseUtil As New oUtil
+            oClasseUtil.GravaErro("Tela Comanda Item - btnAdicionar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
+
         ' After each add the search is cleared and the quantity goes back to 1.
         Limpar()
         Listar(lblComanda.Text)
@@ -199,19 +263,58 @@ Public Class frmComandaItem
     End Sub
 
     Private Function VerificaValor(ByVal Codigo As Integer) As Decimal
+        VerificaValor = CDec(ExecutaEscalar("SELECT ValItem FROM Item WHERE CodItem = @CodItem", New SqlClient.SqlParameter("@CodItem", Codigo)))
     End Function
 
     Public Sub Listar(ByVal CodComanda As Integer)
+        dtgPedido.DataSource = ConsultaTabela( _
+            "SELECT CI.CodComandaItem, CI.CodItem, I.NomItem, CI.QtdItem, CI.ValItem, CI.QtdItem * CI.ValItem AS ValTotal " & _
+            "FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem WHERE CI.CodComanda = @CodComanda ORDER BY CI.CodComandaItem", _
+            New SqlClient.SqlParameter("@CodComanda", CodComanda))
+        dtgPedido.Columns("CodComandaItem").Visible = False
+        dtgPedido.Columns("CodItem").Visible = False
+        dtgPedido.Columns("NomItem").HeaderText = "Item"
+        dtgPedido.Columns("NomItem").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        dtgPedido.Columns("QtdItem").HeaderText = "Qtd"
+        dtgPedido.Columns("ValItem").HeaderText = "Valor"
+        dtgPedido.Columns("ValTotal").HeaderText = "Total"
     End Sub
 
     Private Sub Excluir(ByVal Codigo As Integer)
+        Dim Tabela As DataTable = ConsultaTabela("SELECT CodItem, QtdItem FROM ComandaItem WHERE CodComandaItem = @CodComandaItem", _
+                                                 New SqlClient.SqlParameter("@CodComandaItem", Codigo))
+        If Tabela.Rows.Count = 0 Then Exit Sub
+        ExecutaComando("DELETE FROM ComandaItem WHERE CodComandaItem = @CodComandaItem", New SqlClient.SqlParameter("@CodComandaItem", Codigo))
+        ' The stock the item took goes back.
+        AlterarEstoque(Tabela.Rows(0)("CodItem"), "E", Tabela.Rows(0)("QtdItem"))
     End Sub
 
     Private Sub SalvarComanda()
+        Dim Total As Decimal = CalcularTotal()
+        ExecutaComando("UPDATE Comanda SET NomCliente = @NomCliente, DesPlaca = @DesPlaca, QtdCliente = @QtdCliente, " & _
+                       "DesObservacao = @DesObservacao, CodUsuario = @CodUsuario, CodTipoPagamento = @CodTipoPagamento, " & _
+                       "QtdPermanencia = @QtdPermanencia, ValDesconto = @ValDesconto, PorDesconto = @PorDesconto, " & _
+                       "ValAcrescimo = @ValAcrescimo, PorAcrescimo = @PorAcrescimo, ValTotal = @ValTotal, ValPago = @ValPago " & _
+                       "WHERE CodComanda = @CodComanda", _
+                       New SqlClient.SqlParameter("@NomCliente", Emptytonull(txtNome.Text.Trim)), _
+                       New SqlClient.SqlParameter("@DesPlaca", Emptytonull(txtPlaca.Text.Replace("-", "").Trim)), _
+                       New SqlClient.SqlParameter("@QtdCliente", CInt(txtQtdCliente.Value)), _
+                       New SqlClient.SqlParameter("@DesObservacao", Emptytonull(txtObservacao.Text)), _
+                       New SqlClient.SqlParameter("@CodUsuario", cboAtendente.SelectedValue), _
+                       New SqlClient.SqlParameter("@CodTipoPagamento", cboTipoPagamento.SelectedValue), _
+                       New SqlClient.SqlParameter("@QtdPermanencia", CInt(txtPermanencia.Value)), _
+                       New SqlClient.SqlParameter("@ValDesconto", nullToZero(txtDesconto.Text)), _
+                       New SqlClient.SqlParameter("@PorDesconto", porDesconto.Value), _
+                       New SqlClient.SqlParameter("@ValAcrescimo", nullToZero(txtAcrescimo.Text)), _
+                       New SqlClient.SqlParameter("@PorAcrescimo", porAcrescimo.Value), _
+                       New SqlClient.SqlParameter("@ValTotal", Total), _
+                       New SqlClient.SqlParameter("@ValPago", nullToZero(txtValor.Text)), _
+                       New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text)))
     End Sub
 
     Private Sub dtgPedido_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgPedido.CellContentDoubleClick
-
+        ' Like a double-click on the item list adds, a double-click on the order removes its line.
+        If btnRemover.Enabled Then btnRemover_Click(Nothing, Nothing)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -458,21 +561,69 @@ Public Class frmComandaItem
 
     Private Sub btnRemover_Click(sender As Object, e As EventArgs) Handles btnRemover.Click
 
+        If dtgPedido.CurrentRow Is Nothing Then
+            MsgBox("Selecione um Item", MsgBoxStyle.Critical)
+            dtgPedido.Focus()
+            Exit Sub
+        End If
+
+        Try
+            Excluir(dtgPedido.CurrentRow.Cells("CodComandaItem").Value)
+            Listar(lblComanda.Text)
+            CalcularTotal()
+            If porAcrescimo.Value > 0 Then
+                porAcrescimo_Leave(Nothing, Nothing)
+            End If
+            If porDesconto.Value > 0 Then
+                porDesconto_Leave(Nothing, Nothing)
+            End If
+        Catch ex As Exception
+            Dim oClasseUtil As New oUtil
+            oClasseUtil.GravaErro("Tela Comanda Item - btnRemover Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
+    ''' <summary>Moves the item's own stock when it keeps stock (ChkEstoque); says whether it does.</summary>
     Private Function Estoque(ByVal CodItem As Integer, ByVal Acao As String, Qtd As Decimal) As Boolean
+        Estoque = CBool(ExecutaEscalar("SELECT ChkEstoque FROM Item WHERE CodItem = @CodItem", New SqlClient.SqlParameter("@CodItem", CodItem)))
+        If Estoque Then AcaoEstoque(CodItem, Acao, Qtd)
     End Function
 
-    Private Function RetornaItem(ByVal Codigo As Integer, ByVal Qtd As Decimal) As String
+    ''' <summary>Stores the item on the comanda with its value and moves its stock; returns its name.</summary>
+    Friend Function RetornaItem(ByVal Codigo As Integer, ByVal Qtd As Decimal) As String
+        Dim Item As DataRow = ConsultaTabela("SELECT NomItem, ChkItemPendente FROM Item WHERE CodItem = @CodItem", _
+                                             New SqlClient.SqlParameter("@CodItem", Codigo)).Rows(0)
+        ExecutaComando("INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) " & _
+                       "VALUES (@CodComanda, @CodItem, @QtdItem, @ValItem, @StaItemEntregue, GETDATE())", _
+                       New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text)), New SqlClient.SqlParameter("@CodItem", Codigo), _
+                       New SqlClient.SqlParameter("@QtdItem", Qtd), New SqlClient.SqlParameter("@ValItem", VerificaValor(Codigo)), _
+                       New SqlClient.SqlParameter("@StaItemEntregue", IIf(CBool(Item("ChkItemPendente")), 0, 1)))
+        AlterarEstoque(Codigo, "S", Qtd)
+        RetornaItem = Item("NomItem").ToString
     End Function
 
+    ''' <summary>A compound item moves the stock of its parts (QtdPreparo each); says whether it has parts.</summary>
     Private Function EstoqueComposto(ByVal CodItem As Integer, ByVal Acao As String, ByVal Qtd As Integer) As Boolean
+        Dim Partes As DataTable = ConsultaTabela("SELECT CodItem, QtdPreparo FROM ItemComposto WHERE CodItemDerivado = @CodItem", _
+                                                 New SqlClient.SqlParameter("@CodItem", CodItem))
+        For Each Parte As DataRow In Partes.Rows
+            Estoque(Parte("CodItem"), Acao, Parte("QtdPreparo") * Qtd)
+        Next
+        EstoqueComposto = Partes.Rows.Count > 0
     End Function
 
     Private Sub AcaoEstoque(ByVal CodigoEstoque As Integer, ByVal Acao As String, ByVal Qtd As Decimal)
+        ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (@CodItem, @QtdItem, @StaAcao, GETDATE())", _
+                       New SqlClient.SqlParameter("@CodItem", CodigoEstoque), New SqlClient.SqlParameter("@QtdItem", Qtd), _
+                       New SqlClient.SqlParameter("@StaAcao", Acao))
     End Sub
 
+    ''' <summary>Acao "S" when the item is sold, "E" when it is removed.</summary>
     Private Sub AlterarEstoque(ByVal Codigo As Integer, ByVal Acao As String, ByVal Qtd As Decimal)
+        If Not EstoqueComposto(Codigo, Acao, Qtd) Then
+            Estoque(Codigo, Acao, Qtd)
+        End If
     End Sub
 
     Private Sub btnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
@@ -750,6 +901,17 @@ Public Class frmComandaItem
 
 
         If FechaComanda = True Then
+
+            Try
+                SalvarComanda()
+                ExecutaComando("UPDATE Comanda SET StaComanda = 2, DatSaida = GETDATE() WHERE CodComanda = @CodComanda", _
+                               New SqlClient.SqlParameter("@CodComanda", ComandaVal))
+            Catch ex As Exception
+                Dim oClasseUtil As New oUtil
+                oClasseUtil.GravaErro("Tela Comanda Item - btnFecharComanda click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
 
             MsgBox("Comanda fechada com sucesso!", MsgBoxStyle.Information)
             ' This goes through the Sair handler so the main screen is refreshed before the form
