@@ -1,3 +1,5 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+
 Public Class frmAddOutros
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -5,6 +7,10 @@ Public Class frmAddOutros
     End Sub
 
     Private Sub ListarItens()
+        lstItens.DisplayMember = "NomItem"
+        lstItens.ValueMember = "CodItem"
+        lstItens.DataSource = ConsultaTabela("SELECT CodItem, NomItem FROM Item WHERE StaItem = 6 ORDER BY NomItem")
+        lstItens.SelectedIndex = -1
     End Sub
 
     Private Sub txtValor_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtValor.KeyUp
@@ -98,7 +104,9 @@ Public Class frmAddOutros
         Dim Codigo As Integer
 
         Try
-
+            ' A new "Outros" item (status 6), with no stock.
+            Codigo = ExecutaIdentidade("INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque, ChkItemPendente) VALUES (@NomItem, 6, @ValItem, 0, 0)", _
+                                       New SqlClient.SqlParameter("@NomItem", txtItem.Text.Trim), New SqlClient.SqlParameter("@ValItem", CDec(txtValor.Text)))
         Catch ex As Exception
             Dim erro As New oUtil
             erro.GravaErro("Cadastro de Add Outros - btnGravar Click", ex.Message, ex.StackTrace)
@@ -123,7 +131,7 @@ Public Class frmAddOutros
     End Sub
 
     Private Function VerificaValor(ByVal Codigo As Integer) As Decimal
-
+        VerificaValor = CDec(ExecutaEscalar("SELECT ValItem FROM Item WHERE CodItem = @CodItem", New SqlClient.SqlParameter("@CodItem", Codigo)))
     End Function
 
     Private Sub btnAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdicionar.Click
@@ -145,6 +153,12 @@ Public Class frmAddOutros
 
     Private Sub AddItem(ByVal Codigo As Integer, ByVal Qtd As Integer)
         Try
+            ExecutaComando("INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) " & _
+                           "VALUES (@CodComanda, @CodItem, @QtdItem, @ValItem, 1, GETDATE())", _
+                           New SqlClient.SqlParameter("@CodComanda", CInt(frmComandaItem.lblComanda.Text)), New SqlClient.SqlParameter("@CodItem", Codigo), _
+                           New SqlClient.SqlParameter("@QtdItem", Qtd), New SqlClient.SqlParameter("@ValItem", VerificaValor(Codigo)))
+            frmComandaItem.Listar(frmComandaItem.lblComanda.Text)
+            frmComandaItem.CalcularTotal()
 
         Catch ex As Exception
             Dim erro As New oUtil

@@ -63,6 +63,39 @@ Public Class frmBuscaCliente
         Dim sSQL As String
 
         sSQL = ""
+        sSQL = "SELECT C.CodComanda, P.NomPatio, B.NomBox, C.NomCliente, C.DesPlaca, C.DatEntrada FROM Comanda C " & _
+               "INNER JOIN Patio P ON P.CodPatio = C.CodPatio INNER JOIN Box B ON B.CodBox = C.CodBox WHERE C.StaComanda = 1 AND "
+        If optPlaca.Checked Then
+            sSQL &= "REPLACE(C.DesPlaca, '-', '') LIKE @Busca"
+        ElseIf optPessoas.Checked Then
+            sSQL &= "C.NomCliente LIKE @Busca"
+        Else
+            sSQL &= "EXISTS (SELECT 1 FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem WHERE CI.CodComanda = C.CodComanda AND I.NomItem LIKE @Busca)"
+        End If
+        sSQL &= " ORDER BY C.CodComanda"
+
+        Try
+            Dim Busca As String = IIf(optPlaca.Checked, txtPlaca.Text.Replace("-", "").Trim, txtNome.Text.Trim)
+            Dim Tabela As DataTable = Global.Manager.ClassSqlDB.ClassSqlDB.ConsultaTabela(sSQL, New SqlClient.SqlParameter("@Busca", "%" & Busca & "%"))
+
+            ' The open comandas found: comanda, patio, box, client, plate, entry.
+            ListViewResult.Items.Clear()
+            ListViewResult.Columns.Clear()
+            ListViewResult.View = View.Details
+            For Each Coluna As String In New String() {"Comanda", "Patio", "Box", "Cliente", "Placa", "Entrada"}
+                ListViewResult.Columns.Add(Coluna, 70)
+            Next
+            For Each Linha As DataRow In Tabela.Rows
+                With ListViewResult.Items.Add(Linha("CodComanda").ToString, 0)
+                    .SubItems.AddRange(New String() {Linha("NomPatio").ToString, Linha("NomBox").ToString, Linha("NomCliente").ToString, _
+                                                     Linha("DesPlaca").ToString, Linha("DatEntrada").ToString})
+                End With
+            Next
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Busca Cliente - btnBusca Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub frmBuscaCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -297,7 +297,7 @@ Public Class frmComandaItem
                        "ValAcrescimo = @ValAcrescimo, PorAcrescimo = @PorAcrescimo, ValTotal = @ValTotal, ValPago = @ValPago " & _
                        "WHERE CodComanda = @CodComanda", _
                        New SqlClient.SqlParameter("@NomCliente", Emptytonull(txtNome.Text.Trim)), _
-                       New SqlClient.SqlParameter("@DesPlaca", Emptytonull(txtPlaca.Text.Replace("-", "").Trim)), _
+                       New SqlClient.SqlParameter("@DesPlaca", Emptytonull(IIf(txtPlaca.Text.Trim = "-", "", txtPlaca.Text.Trim))), _
                        New SqlClient.SqlParameter("@QtdCliente", CInt(txtQtdCliente.Value)), _
                        New SqlClient.SqlParameter("@DesObservacao", Emptytonull(txtObservacao.Text)), _
                        New SqlClient.SqlParameter("@CodUsuario", cboAtendente.SelectedValue), _
@@ -635,6 +635,7 @@ Public Class frmComandaItem
         End If
 
         ' Nothing is sent to the printer unless the status check passes.
+        ConfiguraImpressora()
         If ChecaImpressora() = False Then
             Exit Sub
         End If
@@ -733,11 +734,35 @@ Public Class frmComandaItem
 
         End If
 
+        For i As Integer = 1 To 3
+            If LerConfiguracao("txtLinhaCabecalho" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaCabecalho" & i), CType(0, TextoFormatado.TamanhoCaracter))
+        Next
+
         Imprimir("Data: " & Date.Now, CType(0, TextoFormatado.TamanhoCaracter))
         Imprimir("Comanda Nº: " & Comanda, CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Patio: " & Patio & "  Box: " & Box, CType(0, TextoFormatado.TamanhoCaracter))
+        If txtNome.Text <> "" Then Imprimir("Cliente: " & txtNome.Text, CType(0, TextoFormatado.TamanhoCaracter))
+        Dim Tempo As Decimal
+        Imprimir("Permanência: " & calculaTempo(Tempo, ExecutaEscalar("SELECT DatEntrada FROM Comanda WHERE CodComanda = @CodComanda", _
+                                                                        New SqlClient.SqlParameter("@CodComanda", CInt(Comanda)))), CType(0, TextoFormatado.TamanhoCaracter))
 
         Imprimir("----------------------------------------", CType(0, TextoFormatado.TamanhoCaracter))
+        ' One line per item: name, quantity, unit value and line total.
+        For Each Item As DataRow In ConsultaTabela("SELECT I.NomItem, CI.QtdItem, CI.ValItem FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem " & _
+                                                   "WHERE CI.CodComanda = @CodComanda ORDER BY CI.CodComandaItem", New SqlClient.SqlParameter("@CodComanda", CInt(Comanda))).Rows
+            Imprimir(CompletaEspaco(Mid(Item("NomItem").ToString, 1, 16), 16, ".") & CompletaZero(CInt(Item("QtdItem")), 1) & " x " & _
+                     FormatNumber(Item("ValItem"), 2) & " = " & FormatNumber(Item("QtdItem") * Item("ValItem"), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Next
         Imprimir("----------------------------------------", CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Desconto: R$ " & FormatNumber(nullToZero(txtDesconto.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir(lblAcrescimo.Text & ": R$ " & FormatNumber(nullToZero(txtAcrescimo.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Total: R$ " & FormatNumber(CalcularTotal(), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Valor Pago: R$ " & FormatNumber(nullToZero(txtValor.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Troco: R$ " & lblTroco.Text, CType(0, TextoFormatado.TamanhoCaracter))
+
+        For i As Integer = 1 To 3
+            If LerConfiguracao("txtLinhaRodape" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaRodape" & i), CType(0, TextoFormatado.TamanhoCaracter))
+        Next
 
 
         ' Blank lines are fed after the receipt and before the paper is cut.
@@ -767,7 +792,35 @@ Public Class frmComandaItem
     End Function
 
     Private Sub ConfiguraImpressora()
+        Try
+            miniPrinter.NomePorta = LerConfiguracao("cboPortaComunicacao")
+
+            ' The models follow the order of frmConfiguracao's cboImpressora, as its own ConfiguraImpressora maps them.
+            Select Case Array.IndexOf(New String() {"MP20 CI", "MP20 MI", "MP20 TH", "MP2000 CI", "MP2000 TH", "MP2100 TH"}, LerConfiguracao("cboImpressora"))
+                Case 0
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4200TH
+                Case 1
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4000TH
+                Case 2
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2500TH
+                Case 3
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100TH
+                Case 4
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100THNFCe
+                Case 5
+                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.EPSON
+            End Select
+        Catch ex As Exception
+            Dim oClasseUtil As New oUtil
+            oClasseUtil.GravaErro("Tela Comanda Item - ConfiguraImpressora() ", ex.Message, ex.StackTrace)
+            MessageBox.Show(ex.Message, "Impressão", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
+
+    ''' <summary>A setting saved by frmConfiguracao (Chave = its control's name), "" when none.</summary>
+    Private Function LerConfiguracao(ByVal Chave As String) As String
+        LerConfiguracao = ExecutaEscalar("SELECT Valor FROM Configuracao WHERE Chave = @Chave", New SqlClient.SqlParameter("@Chave", Chave)) & ""
+    End Function
 
     Private Function ChecaImpressora() As Boolean
 
