@@ -34,7 +34,7 @@ Namespace Bematech.Utilitarios.ExportaExcel
                     Dim valores As New List(Of Object)
                     For Each coluna In colunas
                         Dim celula As DataGridViewCell = linha.Cells(coluna.Index)
-                        valores.Add(If(celula.FormattedValue Is Nothing OrElse TypeOf celula.Value Is String, celula.FormattedValue, celula.Value))
+                        valores.Add(If(celula.Value Is Nothing OrElse IsDBNull(celula.Value) OrElse TypeOf celula.Value Is String, celula.FormattedValue, celula.Value))
                     Next
                     EscreveLinha(xml, valores)
                 Next
