@@ -1,3 +1,4 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmBaixaMovimento
 
     Private Sub frmBaixaMovimento_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -45,6 +46,13 @@ Public Class frmBaixaMovimento
             ' Limpa Combo Antes
             Me.cboMovimento.Items.Clear()
 
+            ' Index 0 holds no session; the closed sessions follow as "Data / Codigo / Qtd Carros"
+            Me.cboMovimento.Items.Add("Selecione um movimento")
+            For Each Linha As DataRow In Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos(2).Rows
+                Me.cboMovimento.Items.Add(Format(Linha("DatFechamento"), "dd/MM/yyyy") & " / " & Linha("CodMovimento") & " / " & Linha("QtdCarros"))
+            Next
+            Me.cboMovimento.SelectedIndex = 0
+
         Catch ex As Exception
         End Try
 
@@ -66,6 +74,9 @@ Public Class frmBaixaMovimento
         Try
             ' Confirmação
             If MsgBox("Deseja realmente efetuar esta baixa? esta ação nao terá volta", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                ExecutaComando("UPDATE Movimento SET StaMovimento = 3, DatBaixa = GETDATE() WHERE CodMovimento = @CodMovimento", _
+                               New SqlClient.SqlParameter("@CodMovimento", CInt(Split(CStr(Me.cboMovimento.SelectedItem), " / ")(1))))
+                MsgBox("Baixa efetuada com sucesso!", MsgBoxStyle.Information)
             End If
             Call AtualizaCombos()
 

@@ -1,4 +1,8 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Bematech.MiniImpressoras
+Imports Bematech.Texto
 Public Class frmFecharCaixa
+    Public miniPrinter As New ImpressoraNaoFiscal
 
 #Region "Eventos"
     'Volta o nome da tela ativa ao fechar
@@ -85,25 +89,40 @@ Public Class frmFecharCaixa
     End Sub
 
     Private Sub VerificaCanceladas()
-
+        lblQtdCanceladas.Text = ExecutaEscalar("SELECT COUNT(*) FROM Comanda WHERE CodMovimento = @CodMovimento AND StaComanda = 3", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
     End Sub
 
     Private Sub ListarItens()
 
         dtgItens.Columns.Clear()
-
+        dtgItens.DataSource = ConsultaTabela("SELECT Item.NomItem, SUM(ComandaItem.QtdItem) AS QtdItem, SUM(ComandaItem.QtdItem * ComandaItem.ValItem) AS ValTotal " & _
+            "FROM ComandaItem INNER JOIN Comanda ON Comanda.CodComanda = ComandaItem.CodComanda INNER JOIN Item ON Item.CodItem = ComandaItem.CodItem " & _
+            "WHERE Comanda.CodMovimento = @CodMovimento AND Comanda.StaComanda = 2 GROUP BY Item.NomItem ORDER BY Item.NomItem", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
     End Sub
 
     Private Sub ListarFormaPagamento()
 
         dtgFormaPagamento.Columns.Clear()
-
+        dtgFormaPagamento.DataSource = ConsultaTabela("SELECT TipoPagamento.NomTipoPagamento, COUNT(*) AS QtdComandas, SUM(Comanda.ValTotal) AS ValTotal " & _
+            "FROM Comanda INNER JOIN TipoPagamento ON TipoPagamento.CodTipoPagamento = Comanda.CodTipoPagamento " & _
+            "WHERE Comanda.CodMovimento = @CodMovimento AND Comanda.StaComanda = 2 GROUP BY TipoPagamento.NomTipoPagamento ORDER BY TipoPagamento.NomTipoPagamento", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
     End Sub
 
 
     Private Function CalculaComandasAbertas(ByVal iCodMovimento As Integer) As Integer
-
+        Return CInt(ExecutaEscalar("SELECT COUNT(*) FROM Comanda WHERE CodMovimento = @CodMovimento AND StaComanda = 1", New SqlClient.SqlParameter("@CodMovimento", iCodMovimento)))
     End Function
+
+    'Configura a impressora com a porta salva em frmConfiguracao
+    Private Sub ConfiguraImpressora()
+        miniPrinter.NomePorta = ExecutaEscalar("SELECT Valor FROM Configuracao WHERE Chave = @Chave", New SqlClient.SqlParameter("@Chave", "cboPortaComunicacao"))
+    End Sub
+
+    Private Sub Imprimir(ByVal Valor As String)
+        Dim texto As New TextoFormatado(Valor & vbCrLf, TextoFormatado.TamanhoCaracter.Normal, TextoFormatado.FormatoCaracter.Normal, TextoFormatado.TipoAlinhamento.Centro)
+        texto.TabelaCaracteres = miniPrinter.TabelaCaracteres
+        miniPrinter.Imprimir(texto)
+    End Sub
 
 #End Region
 
@@ -118,6 +137,30 @@ Public Class frmFecharCaixa
         limpar()
         Try
             VerificaMovimentoAberto()
+            Dim Codigo As Object = cboMovimentoAtual.SelectedValue
+            ' Money figures come from the closed comandas; the change is what was paid over the total.
+            Dim Tabela As DataTable = ConsultaTabela("SELECT COUNT(*) AS QtdComandas, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN 1 ELSE 0 END), 0) AS QtdCarros, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValDesconto ELSE 0 END), 0) AS ValDesconto, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValAcrescimo ELSE 0 END), 0) AS ValAcrescimo, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValTotal ELSE 0 END), 0) AS ValTotalGeral, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValPago - ValTotal ELSE 0 END), 0) AS ValTroco, " & _
+                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValPago ELSE 0 END), 0) AS ValPago " & _
+                "FROM Comanda WHERE CodMovimento = @CodMovimento", New SqlClient.SqlParameter("@CodMovimento", Codigo))
+            lblComandasAbertas.Text = CalculaComandasAbertas(Codigo)
+            lblComandasTotal.Text = Tabela.Rows(0)("QtdComandas")
+            VerificaCanceladas()
+            lblQtdDia.Text = Tabela.Rows(0)("QtdCarros")
+            lblDescontos.Text = FormatNumber(Tabela.Rows(0)("ValDesconto"), 2)
+            lblAcrescimos.Text = FormatNumber(Tabela.Rows(0)("ValAcrescimo"), 2)
+            lblTotalGeral.Text = FormatNumber(Tabela.Rows(0)("ValTotalGeral"), 2)
+            lblTroco.Text = FormatNumber(Tabela.Rows(0)("ValTroco"), 2)
+            lblValor.Text = FormatNumber(Tabela.Rows(0)("ValPago"), 2)
+            ListarItens()
+            ListarFormaPagamento()
+            Lancamentos(Codigo)
+            lblLancamentos.Text = FormatNumber(CalculaLancamentos(), 2)
+            lblTotalGeralCaixa.Text = FormatNumber(CDec(lblTotalGeral.Text) + CDec(lblLancamentos.Text), 2)
 
         Catch ex As Exception
             Dim Ocorre As New oUtil
@@ -155,13 +198,17 @@ Public Class frmFecharCaixa
     Private Sub Lancamentos(ByVal Codigo As Integer)
 
         dtgLancamentos.Columns.Clear()
-
+        dtgLancamentos.DataSource = ConsultaTabela("SELECT CodLancamento, DesLancamento, ValLancamento, DatLancamento FROM Lancamento WHERE CodMovimento = @CodMovimento ORDER BY CodLancamento", _
+                                                   New SqlClient.SqlParameter("@CodMovimento", Codigo))
     End Sub
 
 
     Public Sub Movimentos()
         'Seleciona o primeiro movimento da lista
         cboMovimentoAtual.Text = ""
+        cboMovimentoAtual.DisplayMember = "DatAbertura"
+        cboMovimentoAtual.ValueMember = "CodMovimento"
+        cboMovimentoAtual.DataSource = Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos(1)
         ' With an empty list, setting SelectedIndex to 0 would throw, so the combo is left
         ' unselected.
         If cboMovimentoAtual.Items.Count > 0 Then
@@ -185,6 +232,25 @@ Public Class frmFecharCaixa
         btnAtualizar_Click(Nothing, Nothing)
 
         If MsgBox("Deseja realmente fechar o caixa?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Try
+                ExecutaComando("UPDATE Movimento SET StaMovimento = 2, DatFechamento = GETDATE(), QtdComandas = @QtdComandas, QtdAbertas = @QtdAbertas, " & _
+                    "QtdCanceladas = @QtdCanceladas, QtdCarros = @QtdCarros, ValDesconto = @ValDesconto, ValAcrescimo = @ValAcrescimo, ValTotalGeral = @ValTotalGeral, " & _
+                    "ValTroco = @ValTroco, ValPago = @ValPago, ValLancamentos = @ValLancamentos, ValTotalCaixa = @ValTotalCaixa WHERE CodMovimento = @CodMovimento", _
+                    New SqlClient.SqlParameter("@QtdComandas", CInt(lblComandasTotal.Text)), New SqlClient.SqlParameter("@QtdAbertas", CInt(lblComandasAbertas.Text)), _
+                    New SqlClient.SqlParameter("@QtdCanceladas", CInt(lblQtdCanceladas.Text)), New SqlClient.SqlParameter("@QtdCarros", CInt(lblQtdDia.Text)), _
+                    New SqlClient.SqlParameter("@ValDesconto", CDec(lblDescontos.Text)), New SqlClient.SqlParameter("@ValAcrescimo", CDec(lblAcrescimos.Text)), _
+                    New SqlClient.SqlParameter("@ValTotalGeral", CDec(lblTotalGeral.Text)), New SqlClient.SqlParameter("@ValTroco", CDec(lblTroco.Text)), _
+                    New SqlClient.SqlParameter("@ValPago", CDec(lblValor.Text)), New SqlClient.SqlParameter("@ValLancamentos", CDec(lblLancamentos.Text)), _
+                    New SqlClient.SqlParameter("@ValTotalCaixa", CDec(lblTotalGeralCaixa.Text)), New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
+                MsgBox("Caixa fechado com sucesso!", MsgBoxStyle.Information)
+                Inicial.VerificaMovimento(True)
+                limpar()
+                Movimentos()
+            Catch ex As Exception
+                Dim Ocorre As New oUtil
+                Ocorre.GravaErro("Fechar Caixa - btnGravar click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
 
     End Sub
@@ -198,6 +264,35 @@ Public Class frmFecharCaixa
             Exit Sub
         End If
 
+        Try
+            ConfiguraImpressora()
+            Imprimir("----------------------------------------")
+            Imprimir("Fechamento de Caixa - Movimento Nº: " & cboMovimentoAtual.SelectedValue)
+            Imprimir("Abertura: " & cboMovimentoAtual.Text)
+            Imprimir("Data: " & Date.Now)
+            Imprimir("----------------------------------------")
+            For Each Linha As Label() In {({Label6, lblComandasAbertas}), ({Label2, lblQtdDia}), ({Label5, lblQtdCanceladas}), ({Label8, lblComandasTotal}), _
+                                          ({Label9, lblDescontos}), ({lblAcrescimo, lblAcrescimos}), ({Label1, lblTotalGeral}), ({Label10, lblTroco}), _
+                                          ({Label12, lblValor}), ({Label7, lblLancamentos}), ({Label14, lblTotalGeralCaixa})}
+                Imprimir(Linha(0).Text & " " & Linha(1).Text)
+            Next
+            Imprimir("----------------------------------------")
+            For Each Forma As DataGridViewRow In dtgFormaPagamento.Rows
+                Imprimir(Forma.Cells("NomTipoPagamento").Value & " (" & Forma.Cells("QtdComandas").Value & "): R$ " & FormatNumber(Forma.Cells("ValTotal").Value, 2))
+            Next
+            Imprimir("----------------------------------------" & vbCrLf & vbCrLf & vbCrLf & vbCrLf)
+        Catch ex As Exception
+            Dim Ocorre As New oUtil
+            Ocorre.GravaErro("Fechar Caixa - btnImprimir click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
+
+        ' A failure while cutting is ignored, since the report has already been printed.
+        Try
+            miniPrinter.CortarPapel(False)
+        Catch ex As Exception
+        End Try
         MsgBox("Relatorio impresso com sucesso!", MsgBoxStyle.Information)
 
 

@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmLancamento
 
     Private Sub btnGravar_Click(sender As System.Object, e As System.EventArgs) Handles btnGravar.Click
@@ -21,7 +22,22 @@ Public Class frmLancamento
             Exit Sub
         End If
 
-
+        Try
+            If lblCodigo.Text = 0 Then
+                ExecutaComando("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (@CodMovimento, @DesLancamento, @ValLancamento, GETDATE())", _
+                               New SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue), New SqlParameter("@DesLancamento", txtItem.Text.Trim), New SqlParameter("@ValLancamento", CDec(txtValor.Text)))
+            Else
+                ExecutaComando("UPDATE Lancamento SET DesLancamento = @DesLancamento, ValLancamento = @ValLancamento WHERE CodLancamento = @CodLancamento", _
+                               New SqlParameter("@DesLancamento", txtItem.Text.Trim), New SqlParameter("@ValLancamento", CDec(txtValor.Text)), New SqlParameter("@CodLancamento", CInt(lblCodigo.Text)))
+            End If
+            MsgBox("Lançamento gravado com sucesso!", MsgBoxStyle.Information)
+            Limpar()
+            Listar(cboMovimentoAtual.SelectedValue)
+        Catch ex As Exception
+            Dim Errodao As New oUtil
+            Errodao.GravaErro("Cadastro de lançamentos - btnGravar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub Limpar()
@@ -34,11 +50,18 @@ Public Class frmLancamento
 
     Private Sub Listar(ByVal Codigo As Integer)
         dtgPesquisa.Columns.Clear()
-
+        dtgPesquisa.DataSource = ConsultaTabela("SELECT CodLancamento, DesLancamento, ValLancamento FROM Lancamento WHERE CodMovimento = @CodMovimento ORDER BY CodLancamento", _
+                                                New SqlParameter("@CodMovimento", Codigo))
     End Sub
 
     Private Sub Consultar(ByVal Codigo As Integer)
-
+        Dim Tabela As DataTable = ConsultaTabela("SELECT CodLancamento, DesLancamento, ValLancamento FROM Lancamento WHERE CodLancamento = @CodLancamento", _
+                                                 New SqlParameter("@CodLancamento", Codigo))
+        If Tabela.Rows.Count > 0 Then
+            lblCodigo.Text = Tabela.Rows(0)("CodLancamento")
+            txtItem.Text = Tabela.Rows(0)("DesLancamento")
+            txtValor.Text = Format(Tabela.Rows(0)("ValLancamento"), "0.00")
+        End If
     End Sub
 
     Private Sub frmItem_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -81,6 +104,17 @@ Public Class frmLancamento
             Exit Sub
         End If
 
+        Try
+            If MsgBox("Deseja realmente excluir este Lançamento?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                ExecutaComando("DELETE FROM Lancamento WHERE CodLancamento = @CodLancamento", New SqlParameter("@CodLancamento", CInt(lblCodigo.Text)))
+                Limpar()
+                Listar(cboMovimentoAtual.SelectedValue)
+            End If
+        Catch ex As Exception
+            Dim Errodao As New oUtil
+            Errodao.GravaErro("Cadastro de lançamentos - btnExcluir Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub btnExibir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExibir.Click
@@ -89,6 +123,10 @@ Public Class frmLancamento
 
     Public Function Movimentos()
         cboMovimentoAtual.Text = ""
+        ' Only the open sessions take entries.
+        cboMovimentoAtual.DisplayMember = "DatAbertura"
+        cboMovimentoAtual.ValueMember = "CodMovimento"
+        cboMovimentoAtual.DataSource = Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos(1)
         Movimentos = cboMovimentoAtual.SelectedValue
     End Function
 
