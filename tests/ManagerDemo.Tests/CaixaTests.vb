@@ -1,0 +1,124 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>The cash: entries, the current cash, closing with its report, writing off a session.</summary>
+Public Class CaixaTests
+
+    ''' <summary>
+    ''' A day on an open session: comandas one open, one canceled, two closed (Dinheiro 40 paid 50,
+    ''' discount 5, fee 3; Cartão 20 paid 20) and an entry of 10. Returns the session's code.
+    ''' </summary>
+    Private Shared Function Dia() As Integer
+        Banco.Novo()
+        Banco.Executar("INSERT INTO Movimento (DatAbertura, StaMovimento) VALUES (GETDATE(), 1)")
+        Banco.Executar("INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES ('Dinheiro', 1), ('Cartão', 1)")
+        Banco.Executar("INSERT INTO Item (NomItem, StaItem, ValItem) VALUES ('Lavagem', 1, 20)")
+        Banco.Executar("INSERT INTO Comanda (CodMovimento, CodPatio, CodBox, NomCliente, CodTipoPagamento, DatEntrada, ValDesconto, ValAcrescimo, ValTotal, ValPago, StaComanda) VALUES " &
+                       "(1, 1, 1, 'A', NULL, GETDATE(), 0, 0, 0, 0, 1), (1, 1, 2, 'B', 1, GETDATE(), 5, 3, 40, 50, 2), " &
+                       "(1, 1, 3, 'C', 2, GETDATE(), 0, 0, 20, 20, 2), (1, 1, 4, 'D', NULL, GETDATE(), 0, 0, 20, 0, 3)")
+        Banco.Executar("INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, DatComandaItem) VALUES (2, 1, 2, 20, GETDATE()), (3, 1, 1, 20, GETDATE()), (4, 1, 1, 20, GETDATE())")
+        Banco.Executar("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (1, 'Fundo', 10, GETDATE())")
+        Return 1
+    End Function
+
+    Private Shared Sub DuploClique(ByVal tela As Form, ByVal grid As DataGridView, ByVal linha As Integer)
+        tela.GetType().GetMethod(grid.Name & "_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {grid, New DataGridViewCellEventArgs(0, linha)})
+    End Sub
+
+    <Fact>
+    Public Sub LancamentosGravadosAlteradosExcluidosESomados()
+        Tela.Executar(Sub()
+                          Limpar()
+                          Banco.Novo()
+                          Banco.Executar("INSERT INTO Movimento (DatAbertura, StaMovimento) VALUES (GETDATE(), 1)")
+                          Dim f = Telas.frmLancamento
+                          f.Show()
+                          f.btnExcluir.PerformClick()
+                          Assert.Equal("Selecione um Lançamento", UltimaMensagem())
+                          For Each v In {({"Fundo", "50,00"}), ({"Sangria", "-10,00"}), ({"Errado", "1,00"})}
+                              f.txtItem.Text = v(0) : f.txtValor.Text = v(1)
+                              f.btnGravar.PerformClick()
+                          Next
+                          Assert.Equal(3, f.dtgPesquisa.Rows.Count)
+                          DuploClique(f, f.dtgPesquisa, 0)
+                          Assert.Equal("50,00", f.txtValor.Text)
+                          f.txtValor.Text = "60,00"
+                          f.btnGravar.PerformClick()
+                          DuploClique(f, f.dtgPesquisa, 2)
+                          f.btnExcluir.PerformClick()
+                          Assert.Equal(2, f.dtgPesquisa.Rows.Count)
+                          f.Close()
+                          Assert.Equal(50D, CDec(Banco.Valor("SELECT SUM(ValLancamento) FROM Lancamento WHERE CodMovimento = 1")))
+                          Telas.frmCaixaAtual.Show()
+                          Assert.Equal("50,00", Telas.frmCaixaAtual.lblLancamentos.Text)
+                          Telas.frmCaixaAtual.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CaixaAtualConfereComAsComandas()
+        Tela.Executar(Sub()
+                          Limpar()
+                          Dia()
+                          Dim f = Telas.frmCaixaAtual
+                          f.Show()
+                          Assert.Equal({"1", "4", "1", "2", "5,00", "3,00", "60,00", "10,00", "70,00", "10,00", "70,00"},
+                                       {f.lblComandasAbertas, f.lblComandasTotal, f.lblQtdCanceladas, f.lblQtdDia, f.lblDescontos, f.lblAcrescimos,
+                                        f.lblTotalGeral, f.lblTroco, f.lblValor, f.lblLancamentos, f.lblTotalGeralCaixa}.Select(Function(l) l.Text).ToArray())
+                          Assert.Equal("Cartão 20,00 Dinheiro 40,00", String.Join(" ", f.dtgFormaPagamento.Rows.Cast(Of DataGridViewRow).Select(
+                                       Function(r) r.Cells("NomTipoPagamento").Value & " " & FormatNumber(r.Cells("ValTotal").Value, 2))))
+                          Assert.Equal(3D, CDec(f.dtgItens.Rows(0).Cells("QtdItem").Value))
+                          f.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FecharCaixaImprimeEGravaOsTotais()
+        Dim impressora = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Impressora", "COM9.txt")
+        File.Delete(impressora)
+        Tela.Executar(Sub()
+                          Limpar()
+                          Dia()
+                          Dim f = Telas.frmFecharCaixa
+                          f.Show()
+                          f.btnImprimir.PerformClick()
+                          Assert.StartsWith("Ocorreu um erro: ", UltimaMensagem())
+                          Banco.Executar("INSERT INTO Configuracao (Chave, Valor) VALUES ('cboPortaComunicacao', 'COM9')")
+                          f.btnImprimir.PerformClick()
+                          Assert.Equal("Relatorio impresso com sucesso!", UltimaMensagem())
+                          f.btnGravar.PerformClick()
+                          Assert.Equal("Caixa fechado com sucesso!", UltimaMensagem())
+                          f.Close()
+                      End Sub)
+        Dim texto = File.ReadAllText(impressora)
+        For Each linha In {"Comandas Fechadas: 2", "Valor Total R$: 60,00", "Troco no Caixa R$: 10,00", "Valor Total no Caixa R$: 70,00", "Dinheiro (1): R$ 40,00"}
+            Assert.Contains(linha, texto)
+        Next
+        Dim m = Banco.Consultar("SELECT * FROM Movimento WHERE CodMovimento = 1").Rows(0)
+        Assert.Equal("2 4 1 1 2 5,00 3,00 60,00 10,00 70,00 10,00 70,00", String.Join(" ",
+                     {"StaMovimento", "QtdComandas", "QtdAbertas", "QtdCanceladas", "QtdCarros", "ValDesconto", "ValAcrescimo", "ValTotalGeral",
+                      "ValTroco", "ValPago", "ValLancamentos", "ValTotalCaixa"}.Select(Function(c) m(c).ToString)))
+        Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM Movimento WHERE StaMovimento = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub MovimentoBaixadoSaiDaLista()
+        Tela.Executar(Sub()
+                          Limpar()
+                          Banco.Novo()
+                          Banco.Executar("INSERT INTO Movimento (DatAbertura, DatFechamento, StaMovimento, QtdCarros) VALUES (GETDATE(), GETDATE(), 2, 7), (GETDATE(), NULL, 1, 0)")
+                          Dim f = Telas.frmBaixaMovimento
+                          f.Show()
+                          Assert.Equal(2, f.cboMovimento.Items.Count)
+                          f.btnBaixar.PerformClick()
+                          Assert.Equal("Selecione um movimento para efetuar a baixa", UltimaMensagem())
+                          f.cboMovimento.SelectedIndex = 1
+                          Assert.EndsWith(" / 1 / 7", CStr(f.cboMovimento.SelectedItem))
+                          f.btnBaixar.PerformClick()
+                          Assert.Equal(1, f.cboMovimento.Items.Count)
+                          f.Close()
+                      End Sub)
+        Assert.Equal(3, CInt(Banco.Valor("SELECT StaMovimento FROM Movimento WHERE CodMovimento = 1")))
+    End Sub
+End Class
