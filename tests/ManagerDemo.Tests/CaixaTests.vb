@@ -1,26 +1,40 @@
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Reflection
+Imports Manager.Demo
 
 ''' <summary>The cash: entries, the current cash, closing with its report, writing off a session.</summary>
 Public Class CaixaTests
 
     ''' <summary>
-    ''' A day on an open session: comandas one open, one canceled, two closed (Dinheiro 40 paid 50,
-    ''' discount 5, fee 3; Cartão 20 paid 20) and an entry of 10. Returns the session's code.
+    ''' A day made through the yard and the comanda: box 1 left open, box 2 Dinheiro 2 × 20 less 5 plus 3
+    ''' paid 50, box 3 Cartão 20 paid 20, box 4 canceled (frmCancelarComanda is another issue's), an entry of 10.
     ''' </summary>
-    Private Shared Function Dia() As Integer
+    Private Shared Sub Dia()
         Banco.Novo()
-        Banco.Executar("INSERT INTO Movimento (DatAbertura, StaMovimento) VALUES (GETDATE(), 1)")
+        Banco.Executar("INSERT INTO Patio (NomPatio, StaPatio) VALUES ('Patio A', 1)")
+        For b = 1 To 4
+            Banco.Executar("INSERT INTO Box (NomBox, StaBox) VALUES (@N, 1); INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, @B, 1)",
+                           New SqlParameter("@N", "Box " & b), New SqlParameter("@B", b))
+        Next
         Banco.Executar("INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES ('Dinheiro', 1), ('Cartão', 1)")
-        Banco.Executar("INSERT INTO Item (NomItem, StaItem, ValItem) VALUES ('Lavagem', 1, 20)")
-        Banco.Executar("INSERT INTO Comanda (CodMovimento, CodPatio, CodBox, NomCliente, CodTipoPagamento, DatEntrada, ValDesconto, ValAcrescimo, ValTotal, ValPago, StaComanda) VALUES " &
-                       "(1, 1, 1, 'A', NULL, GETDATE(), 0, 0, 0, 0, 1), (1, 1, 2, 'B', 1, GETDATE(), 5, 3, 40, 50, 2), " &
-                       "(1, 1, 3, 'C', 2, GETDATE(), 0, 0, 20, 20, 2), (1, 1, 4, 'D', NULL, GETDATE(), 0, 0, 20, 0, 3)")
-        Banco.Executar("INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, DatComandaItem) VALUES (2, 1, 2, 20, GETDATE()), (3, 1, 1, 20, GETDATE()), (4, 1, 1, 20, GETDATE())")
+        Banco.Executar("INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Lavagem', 1, 20, 0)")
+        For Each c In {({1, 1, 0, 0, 0, 0}), ({2, 2, 5, 3, 1, 50}), ({3, 1, 0, 0, 2, 20}), ({4, 1, 0, 0, 0, 0})}
+            Telas.Inicial.Show()
+            Telas.Inicial.Atualizar()
+            AoAbrir(Of frmComandaItem)(Sub(f)
+                                           f.txtNome.Text = "Cliente " & c(0)
+                                           f.lstItens.SelectedValue = 1 : f.txtQtd.Value = c(1) : f.btnAdicionar.PerformClick()
+                                           If c(4) = 0 Then f.btnFechar.PerformClick() : Exit Sub
+                                           f.txtDesconto.Text = FormatNumber(c(2), 2) : f.txtAcrescimo.Text = FormatNumber(c(3), 2)
+                                           f.cboTipoPagamento.SelectedValue = c(4) : f.txtValor.Text = FormatNumber(c(5), 2)
+                                           f.btnFecharComanda.PerformClick()
+                                       End Sub)
+            CType(Telas.Inicial.Controls.Find("btnBox1_" & c(0), True)(0), Button).PerformClick()
+        Next
+        Banco.Executar("UPDATE Comanda SET StaComanda = 3 WHERE CodBox = 4")
         Banco.Executar("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (1, 'Fundo', 10, GETDATE())")
-        Return 1
-    End Function
+    End Sub
 
     Private Shared Sub DuploClique(ByVal tela As Form, ByVal grid As DataGridView, ByVal linha As Integer)
         tela.GetType().GetMethod(grid.Name & "_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {grid, New DataGridViewCellEventArgs(0, linha)})
@@ -63,10 +77,10 @@ Public Class CaixaTests
                           Dia()
                           Dim f = Telas.frmCaixaAtual
                           f.Show()
-                          Assert.Equal({"1", "4", "1", "2", "5,00", "3,00", "60,00", "10,00", "70,00", "10,00", "70,00"},
+                          Assert.Equal({"1", "4", "1", "2", "5,00", "3,00", "58,00", "12,00", "70,00", "10,00", "68,00"},
                                        {f.lblComandasAbertas, f.lblComandasTotal, f.lblQtdCanceladas, f.lblQtdDia, f.lblDescontos, f.lblAcrescimos,
                                         f.lblTotalGeral, f.lblTroco, f.lblValor, f.lblLancamentos, f.lblTotalGeralCaixa}.Select(Function(l) l.Text).ToArray())
-                          Assert.Equal("Cartão 20,00 Dinheiro 40,00", String.Join(" ", f.dtgFormaPagamento.Rows.Cast(Of DataGridViewRow).Select(
+                          Assert.Equal("Cartão 20,00 Dinheiro 38,00", String.Join(" ", f.dtgFormaPagamento.Rows.Cast(Of DataGridViewRow).Select(
                                        Function(r) r.Cells("NomTipoPagamento").Value & " " & FormatNumber(r.Cells("ValTotal").Value, 2))))
                           Assert.Equal(3D, CDec(f.dtgItens.Rows(0).Cells("QtdItem").Value))
                           f.Close()
@@ -88,15 +102,15 @@ Public Class CaixaTests
                           f.btnImprimir.PerformClick()
                           Assert.Equal("Relatorio impresso com sucesso!", UltimaMensagem())
                           f.btnGravar.PerformClick()
-                          Assert.Equal("Caixa fechado com sucesso!", UltimaMensagem())
+                          Assert.Contains("Caixa fechado com sucesso!", Mensagens)
                           f.Close()
                       End Sub)
         Dim texto = File.ReadAllText(impressora)
-        For Each linha In {"Comandas Fechadas: 2", "Valor Total R$: 60,00", "Troco no Caixa R$: 10,00", "Valor Total no Caixa R$: 70,00", "Dinheiro (1): R$ 40,00"}
+        For Each linha In {"Comandas Fechadas: 2", "Valor Total R$: 58,00", "Troco no Caixa R$: 12,00", "Valor Total no Caixa R$: 68,00", "Dinheiro (1): R$ 38,00"}
             Assert.Contains(linha, texto)
         Next
         Dim m = Banco.Consultar("SELECT * FROM Movimento WHERE CodMovimento = 1").Rows(0)
-        Assert.Equal("2 4 1 1 2 5,00 3,00 60,00 10,00 70,00 10,00 70,00", String.Join(" ",
+        Assert.Equal("2 4 1 1 2 5,00 3,00 58,00 12,00 70,00 10,00 68,00", String.Join(" ",
                      {"StaMovimento", "QtdComandas", "QtdAbertas", "QtdCanceladas", "QtdCarros", "ValDesconto", "ValAcrescimo", "ValTotalGeral",
                       "ValTroco", "ValPago", "ValLancamentos", "ValTotalCaixa"}.Select(Function(c) m(c).ToString)))
         Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM Movimento WHERE StaMovimento = 1")))
