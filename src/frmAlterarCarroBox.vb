@@ -1,3 +1,4 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmAlterarCarroBox
 
     Dim sRotBox As String
@@ -68,7 +69,21 @@ Public Class frmAlterarCarroBox
     End Sub
 
     Private Sub AtualizaCombos()
-
+        ' From: the taken boxes (their open comanda); to: the free active boxes, valued "box|patio".
+        cboPatioDe.DataSource = ConsultaTabela("SELECT C.CodComanda, P.NomPatio + ' / ' + B.NomBox AS DesLocal FROM Comanda C " &
+            "INNER JOIN Patio P ON P.CodPatio = C.CodPatio INNER JOIN Box B ON B.CodBox = C.CodBox " &
+            "WHERE C.StaComanda = 1 ORDER BY P.NomPatio, B.NomBox")
+        cboPatioDe.DisplayMember = "DesLocal"
+        cboPatioDe.ValueMember = "CodComanda"
+        cboPatioDe.SelectedIndex = -1
+        cboPatioPara.DataSource = ConsultaTabela("SELECT CAST(PB.CodBox AS VARCHAR(10)) + '|' + CAST(PB.CodPatio AS VARCHAR(10)) AS BoxPatio, " &
+            "P.NomPatio + ' / ' + B.NomBox AS DesLocal FROM PatioBox PB INNER JOIN Patio P ON P.CodPatio = PB.CodPatio " &
+            "INNER JOIN Box B ON B.CodBox = PB.CodBox WHERE PB.StaPatioBox = 1 AND P.StaPatio = 1 AND B.StaBox = 1 " &
+            "AND NOT EXISTS (SELECT 1 FROM Comanda C WHERE C.StaComanda = 1 AND C.CodPatio = PB.CodPatio AND C.CodBox = PB.CodBox) " &
+            "ORDER BY P.NomPatio, B.NomBox")
+        cboPatioPara.DisplayMember = "DesLocal"
+        cboPatioPara.ValueMember = "BoxPatio"
+        cboPatioPara.SelectedIndex = -1
     End Sub
 
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
@@ -91,7 +106,13 @@ Public Class frmAlterarCarroBox
         End If
         '****************************************************
         Try
+            Dim lista() As String = cboPatioPara.SelectedValue.ToString.Split("|"c)
+            ExecutaComando("UPDATE Comanda SET CodPatio = @CodPatio, CodBox = @CodBox WHERE CodComanda = @CodComanda",
+                New SqlClient.SqlParameter("@CodPatio", CInt(lista(1))), New SqlClient.SqlParameter("@CodBox", CInt(lista(0))),
+                New SqlClient.SqlParameter("@CodComanda", CInt(cboPatioDe.SelectedValue)))
             MsgBox("Troca efetuada com sucesso!", MsgBoxStyle.Information)
+            Inicial.Atualizar()
+            AtualizaCombos()
 
         Catch ex As Exception
             Dim oUtil As New oUtil

@@ -1,3 +1,4 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmCancelarComanda
     Dim sRotBox As String
     Dim sRotPatio As String
@@ -44,7 +45,13 @@ Public Class frmCancelarComanda
     End Sub
 
     Private Sub AtualizaCombos()
-
+        ' The open comandas, by patio and box.
+        cboPatioDe.DataSource = ConsultaTabela("SELECT C.CodComanda, P.NomPatio + ' / ' + B.NomBox AS DesLocal FROM Comanda C " &
+            "INNER JOIN Patio P ON P.CodPatio = C.CodPatio INNER JOIN Box B ON B.CodBox = C.CodBox " &
+            "WHERE C.StaComanda = 1 ORDER BY P.NomPatio, B.NomBox")
+        cboPatioDe.DisplayMember = "DesLocal"
+        cboPatioDe.ValueMember = "CodComanda"
+        cboPatioDe.SelectedIndex = -1
     End Sub
 
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
@@ -59,7 +66,25 @@ Public Class frmCancelarComanda
 
         'confirmar o cancelamento
         If MsgBox("Deseja realmente cancelar comanda? esta ação nao terá volta", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = vbYes Then
-
+            Try
+                Dim iCodComanda As Integer = CInt(cboPatioDe.SelectedValue)
+                If ExecutaComando("UPDATE Comanda SET StaComanda = 3 WHERE CodComanda = @CodComanda AND StaComanda = 1", New SqlClient.SqlParameter("@CodComanda", iCodComanda)) > 0 Then
+                    ' The stock comes back as removing the items would: items with stock, and the parts of compound items.
+                    ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) " &
+                        "SELECT CI.CodItem, CI.QtdItem, 'E', GETDATE() FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem " &
+                        "WHERE CI.CodComanda = @CodComanda AND I.ChkEstoque = 1", New SqlClient.SqlParameter("@CodComanda", iCodComanda))
+                    ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) " &
+                        "SELECT IC.CodItem, IC.QtdPreparo * CI.QtdItem, 'E', GETDATE() FROM ComandaItem CI " &
+                        "INNER JOIN ItemComposto IC ON IC.CodItemDerivado = CI.CodItem WHERE CI.CodComanda = @CodComanda",
+                        New SqlClient.SqlParameter("@CodComanda", iCodComanda))
+                End If
+                Inicial.Atualizar()
+                AtualizaCombos()
+            Catch ex As Exception
+                Dim oUtil As New oUtil
+                oUtil.GravaErro("Cancelar Comanda - btnGravar Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
 
 

@@ -1,5 +1,6 @@
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
+Imports Manager.ClassSqlDB.ClassSqlDB
 Public Class frmDesativarBox
 
     Dim sRotBox As String
@@ -85,7 +86,22 @@ Public Class frmDesativarBox
     End Sub
 
     Private Sub AtualizaCombos()
-
+        ' Free active boxes to deactivate, inactive ones to activate; values "box|patio".
+        cboPatioDe.DataSource = ConsultaTabela("SELECT CAST(PB.CodBox AS VARCHAR(10)) + '|' + CAST(PB.CodPatio AS VARCHAR(10)) AS BoxPatio, " &
+            "P.NomPatio + ' / ' + B.NomBox AS DesLocal FROM PatioBox PB INNER JOIN Patio P ON P.CodPatio = PB.CodPatio " &
+            "INNER JOIN Box B ON B.CodBox = PB.CodBox WHERE PB.StaPatioBox = 1 AND P.StaPatio = 1 AND B.StaBox = 1 " &
+            "AND NOT EXISTS (SELECT 1 FROM Comanda C WHERE C.StaComanda = 1 AND C.CodPatio = PB.CodPatio AND C.CodBox = PB.CodBox) " &
+            "ORDER BY P.NomPatio, B.NomBox")
+        cboPatioDe.DisplayMember = "DesLocal"
+        cboPatioDe.ValueMember = "BoxPatio"
+        cboPatioDe.SelectedIndex = -1
+        cboPatioPara.DataSource = ConsultaTabela("SELECT CAST(PB.CodBox AS VARCHAR(10)) + '|' + CAST(PB.CodPatio AS VARCHAR(10)) AS BoxPatio, " &
+            "P.NomPatio + ' / ' + B.NomBox + ISNULL(' - ' + PB.DesMensagem, '') AS DesLocal FROM PatioBox PB " &
+            "INNER JOIN Patio P ON P.CodPatio = PB.CodPatio INNER JOIN Box B ON B.CodBox = PB.CodBox " &
+            "WHERE PB.StaPatioBox = 2 ORDER BY P.NomPatio, B.NomBox")
+        cboPatioPara.DisplayMember = "DesLocal"
+        cboPatioPara.ValueMember = "BoxPatio"
+        cboPatioPara.SelectedIndex = -1
     End Sub
 
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
@@ -100,8 +116,21 @@ Public Class frmDesativarBox
 
 
         If MsgBox("Deseja realmente desativar este(a) " + sRotBox + " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-
-
+            Try
+                Dim lista() As String = cboPatioDe.SelectedValue.ToString.Split("|"c)
+                ' txtMensagem is the reason kept with the inactive box.
+                ExecutaComando("UPDATE PatioBox SET StaPatioBox = 2, DesMensagem = @DesMensagem WHERE CodPatio = @CodPatio AND CodBox = @CodBox",
+                    New SqlClient.SqlParameter("@DesMensagem", If(txtMensagem.Text.Trim = "", Nothing, txtMensagem.Text.Trim)),
+                    New SqlClient.SqlParameter("@CodPatio", CInt(lista(1))), New SqlClient.SqlParameter("@CodBox", CInt(lista(0))))
+                txtMensagem.Text = ""
+                Inicial.Atualizar()
+                AtualizaCombos()
+            Catch ex As Exception
+                Dim Util As New oUtil
+                Util.GravaErro("Desativar Box - btnGravar Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
         End If
 
     End Sub
@@ -131,6 +160,8 @@ Public Class frmDesativarBox
                 ' value with no "|" fails on lista(1) and ends in the Catch below.
                 iPatio = CInt(lista(1))
                 iBox = CInt(lista(0))
+                ExecutaComando("UPDATE PatioBox SET StaPatioBox = 1, DesMensagem = NULL WHERE CodPatio = @CodPatio AND CodBox = @CodBox",
+                    New SqlClient.SqlParameter("@CodPatio", iPatio), New SqlClient.SqlParameter("@CodBox", iBox))
 
                 Inicial.Atualizar()
                 AtualizaCombos()

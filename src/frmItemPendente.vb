@@ -1,3 +1,5 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
 Public Class frmItemPendente
 
     ''' <summary>
@@ -11,7 +13,15 @@ Public Class frmItemPendente
     End Sub
 
     Private Sub Atendentes()
-
+        ' The users, with "Todos" as -1 (Load selects it).
+        Dim Tabela As DataTable = Usuarios()
+        Dim Linha As DataRow = Tabela.NewRow()
+        Linha("CodUsuario") = -1
+        Linha("NomUsuario") = "Todos"
+        Tabela.Rows.InsertAt(Linha, 0)
+        cboAtendente.DataSource = Tabela
+        cboAtendente.DisplayMember = "NomUsuario"
+        cboAtendente.ValueMember = "CodUsuario"
     End Sub
 
     Public Sub CarregaConfigInicial()
@@ -50,6 +60,15 @@ Public Class frmItemPendente
     Public Sub Movimentos()
 
         cboMovimentoAtual.Text = ""
+        ' The sessions, newest first, shown by number and opening date.
+        Dim Tabela As DataTable = Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos()
+        Tabela.Columns.Add("DesMovimento", GetType(String))
+        For Each Linha As DataRow In Tabela.Rows
+            Linha("DesMovimento") = Linha("CodMovimento").ToString & " - " & Format(Linha("DatAbertura"), "dd/MM/yyyy HH:mm")
+        Next
+        cboMovimentoAtual.DataSource = Tabela
+        cboMovimentoAtual.DisplayMember = "DesMovimento"
+        cboMovimentoAtual.ValueMember = "CodMovimento"
 
     End Sub
     
@@ -57,6 +76,20 @@ Public Class frmItemPendente
 
         Try
             dtgPesquisa.Columns.Clear()
+            ' Comanda items of pending items; cboQtd "Todos" lists every row, cboStatus index 1 is 0 (pendente), 2 is 1 (entregue).
+            dtgPesquisa.DataSource = ConsultaTabela("SELECT " & If(cboQtd.Text = "Todos", "", "TOP (@Qtd) ") &
+                "CI.CodComandaItem, CI.CodComanda, P.NomPatio, B.NomBox, I.NomItem, CI.QtdItem, U.NomUsuario, CI.DatComandaItem, CI.StaItemEntregue " &
+                "FROM ComandaItem CI INNER JOIN Comanda C ON C.CodComanda = CI.CodComanda INNER JOIN Item I ON I.CodItem = CI.CodItem " &
+                "INNER JOIN Patio P ON P.CodPatio = C.CodPatio INNER JOIN Box B ON B.CodBox = C.CodBox LEFT JOIN Usuario U ON U.CodUsuario = C.CodUsuario " &
+                "WHERE I.ChkItemPendente = 1 AND C.StaComanda <> 3 AND (@CodMovimento = 0 OR C.CodMovimento = @CodMovimento) " &
+                "AND (@CodUsuario = -1 OR C.CodUsuario = @CodUsuario) AND (@StaItemEntregue = -1 OR CI.StaItemEntregue = @StaItemEntregue) " &
+                "AND P.NomPatio LIKE @NomPatio AND B.NomBox LIKE @NomBox ORDER BY CI.CodComandaItem",
+                New SqlClient.SqlParameter("@Qtd", If(IsNumeric(cboQtd.Text), CInt(Val(cboQtd.Text)), 0)),
+                New SqlClient.SqlParameter("@CodMovimento", If(IsNumeric(cboMovimentoAtual.SelectedValue), CInt(cboMovimentoAtual.SelectedValue), 0)),
+                New SqlClient.SqlParameter("@CodUsuario", If(IsNumeric(cboAtendente.SelectedValue), CInt(cboAtendente.SelectedValue), -1)),
+                New SqlClient.SqlParameter("@StaItemEntregue", cboStatus.SelectedIndex - 1),
+                New SqlClient.SqlParameter("@NomPatio", "%" & txtLocal.Text.Trim & "%"),
+                New SqlClient.SqlParameter("@NomBox", "%" & txtBox.Text.Trim & "%"))
 
         Catch ex As Exception
             MsgBox("Atualize novamente!", MsgBoxStyle.Exclamation)
@@ -92,6 +125,15 @@ Public Class frmItemPendente
         If dtgPesquisa.Rows(dtgPesquisa.SelectedRows(0).Index).Cells("StaItemEntregue").Value.ToString = "0" Then
 
             Dim comanda As String = dtgPesquisa.Rows(dtgPesquisa.SelectedRows(0).Index).Cells("CodComandaItem").Value.ToString()
+            Try
+                ExecutaComando("UPDATE ComandaItem SET StaItemEntregue = 1 WHERE CodComandaItem = @CodComandaItem",
+                    New SqlClient.SqlParameter("@CodComandaItem", CInt(comanda)))
+            Catch ex As Exception
+                Dim oUtil As New oUtil
+                oUtil.GravaErro("Item Pendente - btnGravar Click", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
 
             Listar()
 
@@ -103,7 +145,17 @@ Public Class frmItemPendente
     End Sub
 
     Private Sub dtgPesquisa_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dtgPesquisa.CellFormatting
-
+        ' StaItemEntregue: 0 pendente, 1 entregue.
+        If dtgPesquisa.Columns(e.ColumnIndex).Name = "StaItemEntregue" AndAlso e.Value IsNot Nothing Then
+            Select Case e.Value.ToString
+                Case "0"
+                    e.Value = "Pendente"
+                    e.FormattingApplied = True
+                Case "1"
+                    e.Value = "Entregue"
+                    e.FormattingApplied = True
+            End Select
+        End If
     End Sub
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerAtualizacao.Tick
