@@ -69,13 +69,16 @@ Public Class frmCancelarComanda
             Try
                 Dim iCodComanda As Integer = CInt(cboPatioDe.SelectedValue)
                 If ExecutaComando("UPDATE Comanda SET StaComanda = 3 WHERE CodComanda = @CodComanda AND StaComanda = 1", New SqlClient.SqlParameter("@CodComanda", iCodComanda)) > 0 Then
-                    ' The stock comes back as removing the items would: items with stock, and the parts of compound items.
+                    ' The stock comes back as removing the items would: a compound item gives back its parts, another
+                    ' item its own stock (each only when it keeps stock).
                     ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) " &
                         "SELECT CI.CodItem, CI.QtdItem, 'E', GETDATE() FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem " &
-                        "WHERE CI.CodComanda = @CodComanda AND I.ChkEstoque = 1", New SqlClient.SqlParameter("@CodComanda", iCodComanda))
+                        "WHERE CI.CodComanda = @CodComanda AND I.ChkEstoque = 1 AND NOT EXISTS (SELECT 1 FROM ItemComposto IC WHERE IC.CodItemDerivado = CI.CodItem)",
+                        New SqlClient.SqlParameter("@CodComanda", iCodComanda))
                     ExecutaComando("INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) " &
                         "SELECT IC.CodItem, IC.QtdPreparo * CI.QtdItem, 'E', GETDATE() FROM ComandaItem CI " &
-                        "INNER JOIN ItemComposto IC ON IC.CodItemDerivado = CI.CodItem WHERE CI.CodComanda = @CodComanda",
+                        "INNER JOIN ItemComposto IC ON IC.CodItemDerivado = CI.CodItem INNER JOIN Item I ON I.CodItem = IC.CodItem " &
+                        "WHERE CI.CodComanda = @CodComanda AND I.ChkEstoque = 1",
                         New SqlClient.SqlParameter("@CodComanda", iCodComanda))
                 End If
                 Inicial.Atualizar()

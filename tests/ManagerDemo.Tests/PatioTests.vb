@@ -13,7 +13,7 @@ Public Class PatioTests
             "INSERT INTO Box (NomBox, StaBox) VALUES ('Box 1', 1); INSERT INTO Box (NomBox, StaBox) VALUES ('Box 2', 1);" &
             "INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 1, 1); INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 2, 1);" &
             "INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Refri', 1, 5, 1); INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Pão', 1, 1, 1);" &
-            "INSERT INTO Item (NomItem, StaItem, ValItem) VALUES ('Lanche', 5, 10); INSERT INTO Item (NomItem, StaItem, ValItem, ChkItemPendente) VALUES ('Lavagem', 1, 30, 1);" &
+            "INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Lanche', 5, 10, 1); INSERT INTO Item (NomItem, StaItem, ValItem, ChkItemPendente) VALUES ('Lavagem', 1, 30, 1);" &
             "INSERT INTO ItemComposto (CodItemDerivado, CodItem, QtdPreparo) VALUES (3, 2, 2);" &
             "INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (1, 10, 'E', GETDATE()); INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (2, 10, 'E', GETDATE());" &
             "INSERT INTO Usuario (NomUsuario, StaUsuario) VALUES ('Ana', 1); INSERT INTO Movimento (DatAbertura, StaMovimento) VALUES (GETDATE(), 1);" &
@@ -50,6 +50,7 @@ Public Class PatioTests
                           Assert.Equal(3, CInt(Banco.Valor("SELECT StaComanda FROM Comanda WHERE CodComanda = 1")))
                           Assert.Equal(10D, Estoque(1))
                           Assert.Equal(10D, Estoque(2))
+                          Assert.Equal(0D, Estoque(3)) ' a compound item gives back its parts, not itself
                       End Sub)
     End Sub
 
