@@ -92,6 +92,8 @@ Public Class frmItemPendente
                 New SqlClient.SqlParameter("@NomBox", "%" & txtBox.Text.Trim & "%"))
 
         Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Item Pendente - Listar", ex.Message, ex.StackTrace)
             MsgBox("Atualize novamente!", MsgBoxStyle.Exclamation)
 
         End Try
