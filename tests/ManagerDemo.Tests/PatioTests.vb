@@ -4,8 +4,8 @@ Imports Manager.Demo
 Public Class PatioTests
 
     ''' <summary>
-    ''' Patio 1 with Box 1 (an open comanda: Refri x2 with stock, Lanche x1 consuming 2 Pão, Lavagem
-    ''' pending) and Box 2 free; the yard's counts as the main window shows them.
+    ''' Patio 1 with Box 1 and Box 2; a comanda opened on Box 1 through the yard with Refri x2 (stock),
+    ''' Lanche x1 (compound: 2 Pão) and Lavagem x1 (pending item).
     ''' </summary>
     Private Shared Sub Patio()
         Banco.Novo()
@@ -14,18 +14,26 @@ Public Class PatioTests
             "INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 1, 1); INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 2, 1);" &
             "INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Refri', 1, 5, 1); INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Pão', 1, 1, 1);" &
             "INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque) VALUES ('Lanche', 5, 10, 1); INSERT INTO Item (NomItem, StaItem, ValItem, ChkItemPendente) VALUES ('Lavagem', 1, 30, 1);" &
-            "INSERT INTO ItemComposto (CodItemDerivado, CodItem, QtdPreparo) VALUES (3, 2, 2);" &
-            "INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (1, 10, 'E', GETDATE()); INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (2, 10, 'E', GETDATE());" &
-            "INSERT INTO Usuario (NomUsuario, StaUsuario) VALUES ('Ana', 1); INSERT INTO Movimento (DatAbertura, StaMovimento) VALUES (GETDATE(), 1);" &
-            "INSERT INTO Comanda (CodMovimento, CodPatio, CodBox, CodUsuario, DatEntrada, StaComanda) VALUES (1, 1, 1, 1, GETDATE(), 1);" &
-            "INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) VALUES (1, 1, 2, 5, 1, GETDATE());" &
-            "INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) VALUES (1, 3, 1, 10, 1, GETDATE());" &
-            "INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) VALUES (1, 4, 1, 30, 0, GETDATE());" &
-            "INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (1, 2, 'S', GETDATE()); INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (2, 2, 'S', GETDATE())")
-        Telas.Inicial.lblQtdPatio.Text = "1"
-        Telas.Inicial.lblBoxDisponivel.Text = "1"
+            "INSERT INTO ItemComposto (CodItemDerivado, CodItem, QtdPreparo) VALUES (3, 2, 2); INSERT INTO Usuario (NomUsuario, StaUsuario) VALUES ('Ana', 1);" &
+            "INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (1, 10, 'E', GETDATE()); INSERT INTO HistoricoEstoque (CodItem, QtdItem, StaAcao, DatHistorico) VALUES (2, 10, 'E', GETDATE())")
+        Telas.Inicial.Show()
         Telas.Inicial.Atualizar()
+        AoAbrir(Of frmComandaItem)(Sub(f)
+                                       f.txtNome.Text = "Joao"
+                                       For Each i In {1, 3, 4}
+                                           f.lstItens.SelectedValue = i
+                                           f.txtQtd.Value = If(i = 1, 2, 1)
+                                           f.btnAdicionar.PerformClick()
+                                       Next
+                                       f.btnFechar.PerformClick()
+                                   End Sub)
+        Box(1).PerformClick()
+        Assert.Equal(8D, Estoque(2))
     End Sub
+
+    Private Shared Function Box(ByVal CodBox As Integer) As Button
+        Return CType(Telas.Inicial.Controls.Find("btnBox1_" & CodBox, True).FirstOrDefault(), Button)
+    End Function
 
     Private Shared Function Estoque(ByVal CodItem As Integer) As Decimal
         Return Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CodItem)
@@ -48,6 +56,7 @@ Public Class PatioTests
                                                          End Sub)
                           Telas.Inicial.mnuCancelarComanda.PerformClick()
                           Assert.Equal(3, CInt(Banco.Valor("SELECT StaComanda FROM Comanda WHERE CodComanda = 1")))
+                          Assert.Equal("2", Telas.Inicial.lblBoxDisponivel.Text)
                           Assert.Equal(10D, Estoque(1))
                           Assert.Equal(10D, Estoque(2))
                           Assert.Equal(0D, Estoque(3)) ' a compound item gives back its parts, not itself
@@ -65,10 +74,11 @@ Public Class PatioTests
                                                              Escolher(f.cboPatioPara, "Patio 1 / Box 2")
                                                              f.btnGravar.PerformClick()
                                                              Assert.Equal("Troca efetuada com sucesso!", UltimaMensagem())
-                                                             Escolher(f.cboPatioPara, "Patio 1 / Box 1")
                                                          End Sub)
                           Telas.Inicial.mnuAlterarCarroBox.PerformClick()
                           Assert.Equal(2, CInt(Banco.Valor("SELECT CodBox FROM Comanda WHERE CodComanda = 1")))
+                          Assert.Contains("Livre", Box(1).Text)
+                          Assert.Contains("Joao", Box(2).Text)
                       End Sub)
     End Sub
 
@@ -82,13 +92,14 @@ Public Class PatioTests
                                                           f.txtMensagem.Text = "Em manutenção"
                                                           f.btnGravar.PerformClick()
                                                           Assert.Equal(0, f.cboPatioDe.Items.Count)
+                                                          Assert.Null(Box(2))
                                                           Assert.Equal("Em manutenção", Banco.Valor("SELECT DesMensagem FROM PatioBox WHERE StaPatioBox = 2 AND CodBox = 2"))
                                                           Escolher(f.cboPatioPara, "Patio 1 / Box 2 - Em manutenção")
                                                           f.btnAtivar.PerformClick()
                                                           Assert.Equal(0, f.cboPatioPara.Items.Count)
                                                       End Sub)
                           Telas.Inicial.mnuDesativarBox.PerformClick()
-                          Assert.Equal(1, CInt(Banco.Valor("SELECT StaPatioBox FROM PatioBox WHERE CodBox = 2")))
+                          Assert.Contains("Livre", Box(2).Text)
                       End Sub)
     End Sub
 
@@ -151,8 +162,8 @@ Public Class PatioTests
                           Assert.Equal(1, CInt(Banco.Valor("SELECT StaComanda FROM Comanda WHERE CodComanda = 1")))
                           Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM PatioBox WHERE StaPatioBox = 1 AND CodBox = 2")))
                           ' An empty yard: no client to cancel or move, no free box to deactivate.
-                          Telas.Inicial.lblQtdPatio.Text = "0"
-                          Telas.Inicial.lblBoxDisponivel.Text = "0"
+                          Banco.Novo()
+                          Telas.Inicial.Atualizar()
                           Limpar()
                           Telas.Inicial.mnuCancelarComanda.PerformClick()
                           Telas.Inicial.mnuAlterarCarroBox.PerformClick()
