@@ -1,3 +1,6 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
+
 Public Class AssociacaoMenu
 
     Private Sub AssociacaoMenu_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -22,20 +25,28 @@ Public Class AssociacaoMenu
     End Sub
 
     Private Sub CarregaMenu()
-
+        ' The items of each group of the main window's menu; the list shows their text.
+        chkMenu.Items.Clear()
+        chkMenu.DisplayMember = "Text"
+        For Each Grupo As MenuItem In Inicial.Menu.MenuItems
+            For Each Item As MenuItem In Grupo.MenuItems
+                chkMenu.Items.Add(Item)
+            Next
+        Next
     End Sub
 
     Private Sub Atendentes()
-
-
+        cboAtendente.DisplayMember = "NomUsuario"
+        cboAtendente.ValueMember = "CodUsuario"
+        cboAtendente.DataSource = Usuarios()
     End Sub
 
     Private Sub cboAtendente_Leave(sender As Object, e As System.EventArgs) Handles cboAtendente.Leave
-
+        CarregaMenusUsuario()
     End Sub
 
     Private Sub Excluir()
-
+        ExecutaComando("DELETE FROM UsuarioMenu WHERE CodUsuario = @CodUsuario", New SqlClient.SqlParameter("@CodUsuario", cboAtendente.SelectedValue))
     End Sub
 
     Private Sub btnGravar_Click(sender As System.Object, e As System.EventArgs) Handles btnGravar.Click
@@ -48,6 +59,8 @@ Public Class AssociacaoMenu
         Try
             Dim Menu As System.Windows.Forms.Menu
             For Each Menu In Me.chkMenu.CheckedItems
+                ExecutaComando("INSERT INTO UsuarioMenu (CodUsuario, NomMenu) VALUES (@CodUsuario, @NomMenu)",
+                               New SqlClient.SqlParameter("@CodUsuario", cboAtendente.SelectedValue), New SqlClient.SqlParameter("@NomMenu", Menu.Name))
             Next
             MsgBox("Usuario atualizado com sucesso!", MsgBoxStyle.Information)
         Catch ex As Exception
@@ -65,6 +78,18 @@ Public Class AssociacaoMenu
         Else
             ' Each newly chosen user starts with every option unticked.
             CheckAll(False)
+            Try
+                ' Ticks the menus saved for the chosen user (NomMenu is the menu item's Name).
+                For Each Linha As DataRow In ConsultaTabela("SELECT NomMenu FROM UsuarioMenu WHERE CodUsuario = @CodUsuario", New SqlClient.SqlParameter("@CodUsuario", cboAtendente.SelectedValue)).Rows
+                    For index As Integer = 0 To chkMenu.Items.Count - 1
+                        If CType(chkMenu.Items(index), Menu).Name = CStr(Linha("NomMenu")) Then chkMenu.SetItemChecked(index, True)
+                    Next
+                Next
+            Catch ex As Exception
+                Dim exce As New oUtil
+                exce.GravaErro("Tela Associar Menu - CarregaMenusUsuario", ex.Message, ex.StackTrace)
+                MsgBox("Ocorreu um erro: " + ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
 
     End Sub

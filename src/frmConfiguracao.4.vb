@@ -3,6 +3,8 @@ Imports Bematech
 Imports Bematech.MiniImpressoras
 Imports Bematech.Texto
 Imports Bematech.Texto.TextoFormatado
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
 
 Partial Public Class frmConfiguracao
     Inherits System.Windows.Forms.Form
@@ -73,11 +75,43 @@ Partial Public Class frmConfiguracao
 #End Region
 
     Private Sub CarregaConfigSalva()
-
+        ' The application code is the board serial that InicializaProcessador read.
+        txtCodigoAplicacao.Text = Processor
+        Dim Config As DataTable = ConsultaTabela("SELECT Chave, Valor FROM Configuracao")
+        ' Radio buttons first (optPessoas/optPlaca clear chkPlaca), then the check boxes, the radio
+        ' buttons again (chkPlaca resets rdbPlaca*), and the values last (chkReload clears txtMinuto).
+        For Each Tipo As Type In New Type() {GetType(RadioButton), GetType(CheckBox), GetType(RadioButton), GetType(NumericUpDown), GetType(ComboBox), GetType(TextBox)}
+            For Each Linha As DataRow In Config.Rows
+                Dim Valor As String = If(IsDBNull(Linha("Valor")), "", CStr(Linha("Valor")))
+                For Each Controle As Control In Me.Controls.Find(CStr(Linha("Chave")), True)
+                    If Not Tipo.IsInstanceOfType(Controle) Then Continue For
+                    If TypeOf Controle Is CheckBox Then
+                        DirectCast(Controle, CheckBox).Checked = CBool(Valor)
+                    ElseIf TypeOf Controle Is RadioButton Then
+                        DirectCast(Controle, RadioButton).Checked = CBool(Valor)
+                    ElseIf TypeOf Controle Is NumericUpDown Then
+                        DirectCast(Controle, NumericUpDown).Value = CDec(Valor)
+                    ElseIf Controle Is cboUsuario Then
+                        If Valor = "" Then cboUsuario.SelectedIndex = -1 Else cboUsuario.SelectedValue = CInt(Valor)
+                    ElseIf TypeOf Controle Is ComboBox Then
+                        Dim Combo As ComboBox = DirectCast(Controle, ComboBox)
+                        Combo.SelectedIndex = Combo.FindStringExact(Valor)
+                        If Combo.DropDownStyle <> ComboBoxStyle.DropDownList Then Combo.Text = Valor
+                    Else
+                        Controle.Text = Valor
+                    End If
+                Next
+            Next
+        Next
+        ' The alert boxes answer Click only: their group follows them here.
+        chkAlertaAVencer_CheckedChanged(Nothing, Nothing)
     End Sub
 
     Private Sub Atendentes()
-
+        cboUsuario.DisplayMember = "NomUsuario"
+        cboUsuario.ValueMember = "CodUsuario"
+        cboUsuario.DataSource = Usuarios()
+        cboUsuario.SelectedIndex = -1
     End Sub
 
 #Region "Geral"
@@ -167,8 +201,30 @@ Partial Public Class frmConfiguracao
     End Sub
 
     Private Sub Salvar()
+        SalvarControles(TabControl1)
+    End Sub
 
-        MsgBox("Configuração restaurada com sucesso", MsgBoxStyle.Information)
+    ''' <summary>Stores each setting of Pai and of the containers inside it, one row per control name.</summary>
+    Private Sub SalvarControles(ByVal Pai As Control)
+        For Each Controle As Control In Pai.Controls
+            Dim Valor As Object
+            If TypeOf Controle Is CheckBox Then
+                Valor = DirectCast(Controle, CheckBox).Checked.ToString
+            ElseIf TypeOf Controle Is RadioButton Then
+                Valor = DirectCast(Controle, RadioButton).Checked.ToString
+            ElseIf TypeOf Controle Is NumericUpDown Then
+                Valor = DirectCast(Controle, NumericUpDown).Value.ToString
+            ElseIf Controle Is cboUsuario Then
+                Valor = cboUsuario.SelectedValue
+            ElseIf TypeOf Controle Is ComboBox OrElse (TypeOf Controle Is TextBox AndAlso Controle IsNot txtCodigoAplicacao) Then
+                Valor = Controle.Text
+            Else
+                SalvarControles(Controle)
+                Continue For
+            End If
+            ExecutaComando("DELETE FROM Configuracao WHERE Chave = @Chave; INSERT INTO Configuracao (Chave, Valor) VALUES (@Chave, @Valor)",
+                           New SqlClient.SqlParameter("@Chave", Controle.Name), New SqlClient.SqlParameter("@Valor", Valor))
+        Next
     End Sub
 
 #End Region
