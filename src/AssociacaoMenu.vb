@@ -36,9 +36,15 @@ Public Class AssociacaoMenu
     End Sub
 
     Private Sub Atendentes()
-        cboAtendente.DisplayMember = "NomUsuario"
-        cboAtendente.ValueMember = "CodUsuario"
-        cboAtendente.DataSource = Usuarios()
+        Try
+            cboAtendente.DisplayMember = "NomUsuario"
+            cboAtendente.ValueMember = "CodUsuario"
+            cboAtendente.DataSource = Usuarios()
+        Catch ex As Exception
+            Dim exce As New oUtil
+            exce.GravaErro("Tela Associar Menu - Atendentes", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " + ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub cboAtendente_Leave(sender As Object, e As System.EventArgs) Handles cboAtendente.Leave
