@@ -56,7 +56,7 @@ Namespace Bematech.MiniImpressoras
             Try
                 Dim caminho As String = Arquivo()
                 Directory.CreateDirectory(Path.GetDirectoryName(caminho))
-                File.AppendAllText(caminho, Texto, System.Text.Encoding.GetEncoding(CInt(TabelaCaracteres)))
+                File.AppendAllText(caminho, Texto, New System.Text.UTF8Encoding(False))
             Catch ex As IOException
                 Throw New MiniImpressoraException(ex.Message)
             Catch ex As UnauthorizedAccessException
