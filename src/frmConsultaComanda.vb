@@ -1,3 +1,6 @@
+Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
+
 Public Class frmConsultaComanda
 
     Dim sRotBox, sRotPatio As Object
@@ -6,8 +9,8 @@ Public Class frmConsultaComanda
         '
         ' Identificar as alteracao de rotulo
         '
-        sRotBox = "Patio"
-        sRotPatio = "Box"
+        sRotBox = "Box"
+        sRotPatio = "Patio"
         '
         lblRotBox.Text = sRotBox & ":"
         lblRotPatio.Text = sRotPatio & ":"
@@ -48,7 +51,15 @@ Public Class frmConsultaComanda
         End Try
     End Sub
     Private Sub AtualizaCombos()
-
+        ' Data / Codigo Movimento / Qtd Carros of each session, newest first; "Todos" searches all.
+        Dim Lista As New ArrayList
+        Lista.Add(New oDrop.Drop("Todos", 0))
+        For Each Linha As DataRow In Movimentos().Rows
+            Lista.Add(New oDrop.Drop(Format(Linha("DatAbertura"), "dd/MM/yyyy HH:mm") & " / " & Linha("CodMovimento") & " / " & Linha("QtdCarros"), Linha("CodMovimento")))
+        Next
+        cboMovimento.DataSource = Lista
+        cboMovimento.DisplayMember = "nome"
+        cboMovimento.ValueMember = "valor"
     End Sub
 
 
@@ -60,8 +71,22 @@ Public Class frmConsultaComanda
     End Sub
 
     Public Sub btnPesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPesquisar.Click
-
-
+        Try
+            Dim CodMovimento As Integer = 0
+            If IsNumeric(cboMovimento.SelectedValue) Then CodMovimento = cboMovimento.SelectedValue
+            dtgPesquisa.DataSource = ConsultaTabela("SELECT c.CodComanda, c.CodMovimento, p.NomPatio, b.NomBox, c.NomCliente, c.DesPlaca, c.DatEntrada, c.DatSaida, " & _
+                "CASE c.StaComanda WHEN 1 THEN 'Aberta' WHEN 2 THEN 'Fechada' WHEN 3 THEN 'Cancelada' END AS Status, t.NomTipoPagamento, c.ValTotal, c.ValPago " & _
+                "FROM Comanda c LEFT JOIN Patio p ON p.CodPatio = c.CodPatio LEFT JOIN Box b ON b.CodBox = c.CodBox " & _
+                "LEFT JOIN TipoPagamento t ON t.CodTipoPagamento = c.CodTipoPagamento " & _
+                "WHERE (@CodMovimento = 0 OR c.CodMovimento = @CodMovimento) AND (@StaComanda = 0 OR c.StaComanda = @StaComanda) " & _
+                "AND ISNULL(p.NomPatio, '') LIKE '%' + @NomPatio + '%' AND ISNULL(b.NomBox, '') LIKE '%' + @NomBox + '%' ORDER BY c.CodComanda", _
+                New SqlClient.SqlParameter("@CodMovimento", CodMovimento), New SqlClient.SqlParameter("@StaComanda", CInt(cboStatus.SelectedValue)), _
+                New SqlClient.SqlParameter("@NomPatio", txtPatio.Text), New SqlClient.SqlParameter("@NomBox", txtBox.Text))
+        Catch ex As Exception
+            Dim objUtil As New oUtil
+            objUtil.GravaErro("Consulta Comanda - btnPesquisar Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub CarregaCombo()
@@ -90,8 +115,16 @@ Public Class frmConsultaComanda
     End Sub
 
     Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellContentDoubleClick
-
-
+        If e.RowIndex < 0 Then Exit Sub
+        ' Opens the comanda read-only, as the Manager Explorer does.
+        frmComandaItem.lblComanda.Text = dtgPesquisa.Rows(e.RowIndex).Cells("CodComanda").Value
+        frmComandaItem.btnFechar.Enabled = False
+        frmComandaItem.btnAdicionar.Enabled = False
+        frmComandaItem.btnRemover.Enabled = False
+        frmComandaItem.btnCalcular.Enabled = False
+        frmComandaItem.lstItens.Enabled = False
+        frmComandaItem.txtQtd.Enabled = False
+        frmComandaItem.ShowDialog()
     End Sub
 
     Private Sub btnLimpar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpar.Click
@@ -104,6 +137,14 @@ Public Class frmConsultaComanda
     End Sub
 
     Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
-
+        Try
+            Dim Arquivo As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "ConsultaComanda.xls")
+            Bematech.Utilitarios.ExportaExcel.Planilha.Exportar(dtgPesquisa, Arquivo)
+            MsgBox("Arquivo gerado em " & Arquivo, MsgBoxStyle.Information)
+        Catch ex As Exception
+            Dim objUtil As New oUtil
+            objUtil.GravaErro("Consulta Comanda - btnExcel Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 End Class

@@ -164,6 +164,27 @@ Public Class frmManagerExplorer
     End Sub
 
     Private Sub NoMovimentos()
+        ' The sessions by year and month of opening (newest first), each with its comandas: nodes
+        ' tagged "Comanda" whose text is the code, opened by the double-click.
+        Dim Node As New TreeNode
+        Node.Text = "Movimentos"
+        Node.ImageIndex = 13
+        Node.SelectedImageIndex = 13
+        TreeView.Nodes(0).Nodes.Add(Node)
+
+        Dim Comandas As DataTable = Global.Manager.ClassSqlDB.ClassSqlDB.ConsultaTabela("SELECT CodComanda, CodMovimento FROM Comanda ORDER BY CodComanda")
+        For Each Linha As DataRow In Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos().Rows
+            Dim Data As Date = Linha("DatAbertura")
+            Dim Ano As String = Data.Year.ToString
+            Dim Mes As String = RecuperaMes(Data.Month)
+            If Not Node.Nodes.ContainsKey(Ano) Then Node.Nodes.Add(Ano, Ano, 2, 1)
+            If Not Node.Nodes(Ano).Nodes.ContainsKey(Mes) Then Node.Nodes(Ano).Nodes.Add(Mes, Mes, 2, 1)
+
+            Dim NoMovimento As TreeNode = Node.Nodes(Ano).Nodes(Mes).Nodes.Add("", "Movimento " & Linha("CodMovimento") & " - " & Format(Data, "dd/MM/yyyy"), 10, 10)
+            For Each Comanda As DataRow In Comandas.Select("CodMovimento = " & CInt(Linha("CodMovimento")))
+                NoMovimento.Nodes.Add("", Comanda("CodComanda").ToString, 22, 22).Tag = "Comanda"
+            Next
+        Next
     End Sub
 
     Private Sub CarregaTreeview()

@@ -10,6 +10,15 @@ Imports Manager.ClassManagerDAO.ClassManagerDAO
 Public Class frmRelFechamento
     Public CodMovimento As Integer = 0
 
+    ' The sessions of the report: the one double-clicked (@CodMovimento), or with @CodMovimento 0
+    ' those closed (or written off) in the period dtIni-dtFim.
+    Private Const Sessoes As String = "SELECT CodMovimento FROM Movimento WHERE CodMovimento = @CodMovimento " & _
+        "OR (@CodMovimento = 0 AND StaMovimento IN (2, 3) AND DatFechamento >= @Ini AND DatFechamento < @Fim)"
+
+    Private Function Parametros(ByVal Codigo As Integer) As SqlParameter()
+        Return {New SqlParameter("@CodMovimento", Codigo), New SqlParameter("@Ini", dtIni.Value.Date), New SqlParameter("@Fim", dtFim.Value.Date.AddDays(1))}
+    End Function
+
     Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
         Me.Close()
     End Sub
@@ -33,7 +42,15 @@ Public Class frmRelFechamento
 
     Private Sub ListarFormaPagamento(Optional ByVal Codigo As Integer = 0)
         dtgFormaPagamento.Columns.Clear()
-
+        Try
+            dtgFormaPagamento.DataSource = ConsultaTabela("SELECT t.NomTipoPagamento, COUNT(*) AS QtdComandas, SUM(c.ValTotal) AS ValTotal " & _
+                "FROM Comanda c INNER JOIN TipoPagamento t ON t.CodTipoPagamento = c.CodTipoPagamento " & _
+                "WHERE c.StaComanda = 2 AND c.CodMovimento IN (" & Sessoes & ") GROUP BY t.NomTipoPagamento ORDER BY t.NomTipoPagamento", Parametros(Codigo))
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - ListarFormaPagamento", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub btnPesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPesquisar.Click
@@ -84,19 +101,49 @@ Public Class frmRelFechamento
 
     Private Sub CarregaFechamentosGrid()
         dtgFechamento.Columns.Clear()
+        Try
+            dtgFechamento.DataSource = ConsultaTabela("SELECT CodMovimento, DatAbertura, DatFechamento, QtdComandas, QtdCarros, QtdCanceladas, " & _
+                "ValDesconto, ValAcrescimo, ValTotalGeral, ValLancamentos, ValTotalCaixa FROM Movimento " & _
+                "WHERE CodMovimento IN (" & Sessoes & ") ORDER BY DatFechamento", Parametros(0))
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - CarregaFechamentosGrid", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
 
     Private Sub ComandasCanceladas()
-
+        Try
+            lblQtdCanceladas.Text = ExecutaEscalar("SELECT COUNT(*) FROM Comanda WHERE StaComanda = 3 AND CodMovimento IN (" & Sessoes & ")", Parametros(0))
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - ComandasCanceladas", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub CarregaItensGrid(Optional ByVal CodMovimento As Integer = 0)
-
+        Try
+            dtgItens.DataSource = ConsultaTabela("SELECT i.CodItem, i.NomItem, SUM(ci.QtdItem) AS QtdItem, SUM(ci.QtdItem * ci.ValItem) AS ValTotal " & _
+                "FROM ComandaItem ci INNER JOIN Comanda c ON c.CodComanda = ci.CodComanda INNER JOIN Item i ON i.CodItem = ci.CodItem " & _
+                "WHERE c.StaComanda = 2 AND c.CodMovimento IN (" & Sessoes & ") GROUP BY i.CodItem, i.NomItem ORDER BY i.NomItem", Parametros(CodMovimento))
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - CarregaItensGrid", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub CarregaLancamentosGrid(Optional ByVal CodMovimento As Integer = 0)
-
+        Try
+            dtgLancamentos.DataSource = ConsultaTabela("SELECT CodLancamento, CodMovimento, DesLancamento, ValLancamento, DatLancamento " & _
+                "FROM Lancamento WHERE CodMovimento IN (" & Sessoes & ") ORDER BY DatLancamento", Parametros(CodMovimento))
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - CarregaLancamentosGrid", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub btnAtualizaGridItens_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtualizaGridItens.Click
@@ -105,7 +152,12 @@ Public Class frmRelFechamento
     End Sub
 
     Private Sub dtgFechamento_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgFechamento.CellContentDoubleClick
-
+        If e.RowIndex < 0 Then Exit Sub
+        ' The grids beside show the double-clicked session alone.
+        CodMovimento = dtgFechamento.Rows(e.RowIndex).Cells("CodMovimento").Value
+        CarregaItensGrid(CodMovimento)
+        ListarFormaPagamento(CodMovimento)
+        CarregaLancamentosGrid(CodMovimento)
     End Sub
 
     Private Sub btnVerComanda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerComanda.Click
@@ -113,7 +165,15 @@ Public Class frmRelFechamento
     End Sub
 
     Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
-
+        Try
+            Dim Arquivo As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "RelatorioFechamento.xls")
+            Bematech.Utilitarios.ExportaExcel.Planilha.Exportar(dtgFechamento, Arquivo)
+            MsgBox("Arquivo gerado em " & Arquivo, MsgBoxStyle.Information)
+        Catch ex As Exception
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Relatorio Fechamento - btnExcel Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub btnLimpar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpar.Click
