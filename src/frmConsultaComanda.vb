@@ -138,9 +138,10 @@ Public Class frmConsultaComanda
 
     Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         Try
-            Dim Arquivo As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "ConsultaComanda.xls")
+            ' Written to the user's Documents folder, named after the screen and the time (as frmItem).
+            Dim Arquivo As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ConsultaComanda_" & Format(Now, "yyyyMMdd_HHmmss") & ".xls")
             Bematech.Utilitarios.ExportaExcel.Planilha.Exportar(dtgPesquisa, Arquivo)
-            MsgBox("Arquivo gerado em " & Arquivo, MsgBoxStyle.Information)
+            MsgBox("Planilha gravada em: " & Arquivo, MsgBoxStyle.Information)
         Catch ex As Exception
             Dim objUtil As New oUtil
             objUtil.GravaErro("Consulta Comanda - btnExcel Click", ex.Message, ex.StackTrace)
