@@ -7,26 +7,43 @@ Imports Manager.Demo
 ''' <summary>Closing report (frmRelFechamento), comanda query (frmConsultaComanda) and the explorer tree.</summary>
 Public Class RelatoriosTests
 
-    ' Sessions 1 and 2 closed on 10 and 11/03/2024, 3 closed before them, 4 open. Comandas (session,
-    ' status, total; item "Lavagem" at 10 each): 1 (1, 2, 20), 2 (1, 2, 30), 3 (1, canceled),
-    ' 4 (2, 2, 30), 5 (3, 2, 20), 6 (4, open). Entries: 10 in session 1, 5 in session 2.
+    ' Made through the main window, the comanda and closing the cash: session 1 with comandas 1 (2
+    ' Lavagem at 10, closed), 2 (3, closed), 3 (canceled) and an entry of 10; session 2 with comanda
+    ' 4 (3, closed) and an entry of 5; both closed today; session 3 open with comanda 5.
     Private Shared Sub Dados()
         Banco.Novo()
-        Banco.Executar("INSERT INTO Patio (NomPatio, StaPatio) VALUES ('Patio A', 1); INSERT INTO Box (NomBox, StaBox, ChkDefault) VALUES ('Box 1', 1, 0); " &
-                       "INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES ('Dinheiro', 1); " &
-                       "INSERT INTO Item (NomItem, StaItem, ValItem, ChkEstoque, ChkItemPendente) VALUES ('Lavagem', 1, 10, 0, 0)")
-        For Each m In {New Object() {#3/10/2024 8:00#, #3/10/2024 20:00#, 2, 2, 50D}, New Object() {#3/11/2024 8:00#, #3/11/2024 20:00#, 2, 1, 30D},
-                       New Object() {#2/1/2024 8:00#, #2/1/2024 20:00#, 3, 1, 20D}, New Object() {#3/12/2024 8:00#, Nothing, 1, 0, 0D}}
-            Banco.Executar("INSERT INTO Movimento (DatAbertura, DatFechamento, StaMovimento, QtdCarros, ValTotalGeral) VALUES (@A, @F, @S, @Q, @V)",
-                           New SqlParameter("@A", m(0)), New SqlParameter("@F", m(1)), New SqlParameter("@S", m(2)), New SqlParameter("@Q", m(3)), New SqlParameter("@V", m(4)))
-        Next
-        For Each c In {New Object() {1, 2, 20D}, New Object() {1, 2, 30D}, New Object() {1, 3, 10D}, New Object() {2, 2, 30D}, New Object() {3, 2, 20D}, New Object() {4, 1, 10D}}
-            Dim cod = Banco.Valor("INSERT INTO Comanda (CodMovimento, CodPatio, CodBox, CodTipoPagamento, DatEntrada, StaComanda, ValTotal, ValPago) " &
-                                  "VALUES (@M, 1, 1, 1, GETDATE(), @S, @V, @V); SELECT SCOPE_IDENTITY()", New SqlParameter("@M", c(0)), New SqlParameter("@S", c(1)), New SqlParameter("@V", c(2)))
-            Banco.Executar("INSERT INTO ComandaItem (CodComanda, CodItem, QtdItem, ValItem, StaItemEntregue, DatComandaItem) VALUES (@C, 1, @Q, 10, 1, GETDATE())",
-                           New SqlParameter("@C", CInt(cod)), New SqlParameter("@Q", c(2) / 10))
-        Next
+        Banco.Executar("INSERT INTO Patio (NomPatio, StaPatio) VALUES ('Patio A', 1); INSERT INTO Box (NomBox, StaBox) VALUES ('Box 1', 1), ('Box 2', 1); " &
+                       "INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 1, 1), (1, 2, 1); " &
+                       "INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES ('Dinheiro', 1); INSERT INTO Item (NomItem, StaItem, ValItem) VALUES ('Lavagem', 1, 10)")
+        Comanda(1, 2) : Comanda(2, 3) : Comanda(1, 1, False)
+        ' frmCancelarComanda (another issue) does not cancel yet.
+        Banco.Executar("UPDATE Comanda SET StaComanda = 3 WHERE CodComanda = 3")
         Banco.Executar("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (1, 'Troco', 10, GETDATE()), (2, 'Gelo', 5, GETDATE())")
+        FecharCaixa()
+        Comanda(2, 3) : FecharCaixa()
+        Comanda(1, 1, False)
+    End Sub
+
+    Private Shared Sub Comanda(ByVal CodBox As Integer, ByVal Qtd As Integer, Optional ByVal Fechar As Boolean = True)
+        Telas.Inicial.Show()
+        Telas.Inicial.Atualizar()
+        AoAbrir(Of frmComandaItem)(Sub(f)
+                                       f.txtNome.Text = "Cliente"
+                                       f.lstItens.SelectedValue = 1
+                                       f.txtQtd.Value = Qtd
+                                       f.btnAdicionar.PerformClick()
+                                       f.txtValor.Text = FormatNumber(Qtd * 10, 2)
+                                       f.cboTipoPagamento.SelectedValue = 1
+                                       If Fechar Then f.btnFecharComanda.PerformClick() Else f.btnFechar.PerformClick()
+                                   End Sub)
+        CType(Telas.Inicial.Controls.Find("btnBox1_" & CodBox, True)(0), Button).PerformClick()
+    End Sub
+
+    Private Shared Sub FecharCaixa()
+        Telas.frmFecharCaixa.Show()
+        Telas.frmFecharCaixa.btnGravar.PerformClick()
+        Assert.Contains("Caixa fechado com sucesso!", Mensagens)
+        Telas.frmFecharCaixa.Close()
     End Sub
 
     ' Clicks Exportar and returns the number of rows (headers included) of the file the message names.
@@ -52,15 +69,18 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub RelatorioFechamentoSomaOPeriodoEUmFechamentoPorDuploClique()
-        Dados()
         Tela.Executar(Sub()
                           Limpar()
+                          Dados()
                           Dim f = Telas.frmRelFechamento
                           f.Show()
-                          f.dtIni.Value = #3/10/2024#
-                          f.dtFim.Value = #3/11/2024#
+                          f.dtIni.Value = Today.AddDays(-1)
+                          f.dtFim.Value = Today.AddDays(-1)
                           f.btnPesquisar.PerformClick()
-                          ' Sessions 1 and 2 only: 3 cars, 80 collected, comanda 3 canceled, items of closed comandas only.
+                          Assert.Equal(0, f.dtgFechamento.Rows.Count)
+                          f.dtFim.Value = Today
+                          f.btnPesquisar.PerformClick()
+                          ' Sessions 1 and 2: 3 cars, 80 collected, comanda 3 canceled, items of closed comandas only.
                           Assert.Equal(2, f.dtgFechamento.Rows.Count)
                           Assert.Equal({"3", "80,00", "1", "4"}, {f.lblQtdComanda.Text, f.lblValor.Text, f.lblQtdCanceladas.Text, f.lblComandasTotal.Text})
                           Assert.Equal(8D, CDec(f.dtgItens.Rows(0).Cells("QtdItem").Value))
@@ -79,12 +99,12 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub ConsultaComandaFiltraPorMovimentoEStatusEAbreSomenteLeitura()
-        Dados()
         Tela.Executar(Sub()
                           Limpar()
+                          Dados()
                           Dim f = Telas.frmConsultaComanda
                           f.Show()
-                          Assert.Equal(5, f.cboMovimento.Items.Count)
+                          Assert.Equal(4, f.cboMovimento.Items.Count)
                           Dim Codigos = Function() String.Join(",", f.dtgPesquisa.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CodComanda").Value))
                           f.cboMovimento.SelectedValue = 1
                           f.btnPesquisar.PerformClick()
@@ -95,30 +115,30 @@ Public Class RelatoriosTests
                           f.cboMovimento.SelectedValue = 0
                           f.cboStatus.SelectedValue = 2
                           f.btnPesquisar.PerformClick()
-                          Assert.Equal("1,2,4,5", Codigos())
-                          Assert.Equal(5, LinhasExportadas(f.btnExcel))
+                          Assert.Equal("1,2,4", Codigos())
+                          Assert.Equal(4, LinhasExportadas(f.btnExcel))
                           f.txtBox.Text = "Outro"
                           f.btnPesquisar.PerformClick()
                           Assert.Equal("", Codigos())
                           f.btnLimpar.PerformClick()
                           f.btnPesquisar.PerformClick()
-                          AbreSomenteLeitura(f, "dtgPesquisa_CellContentDoubleClick", {f.dtgPesquisa, New DataGridViewCellEventArgs(0, 3)}, "5")
+                          AbreSomenteLeitura(f, "dtgPesquisa_CellContentDoubleClick", {f.dtgPesquisa, New DataGridViewCellEventArgs(0, 2)}, "4")
                           f.Close()
                       End Sub)
     End Sub
 
     <Fact>
     Public Sub ExplorerMostraOsMovimentosPorMesComSuasComandas()
-        Dados()
         Tela.Executar(Sub()
                           Limpar()
+                          Dados()
                           Dim f = Telas.frmManagerExplorer
                           f.Show()
                           Dim Movimentos = f.TreeView.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Movimentos")
-                          Dim Marco = Movimentos.Nodes("2024").Nodes("Março")
-                          Assert.Equal({"Movimento 4 - 12/03/2024", "Movimento 2 - 11/03/2024", "Movimento 1 - 10/03/2024"}, Marco.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-                          Assert.Equal("Movimento 3 - 01/02/2024", Movimentos.Nodes("2024").Nodes("Fevereiro").Nodes(0).Text)
-                          Dim Comandas = Marco.Nodes(2).Nodes
+                          Dim Mes = Movimentos.Nodes(Today.Year.ToString).Nodes(0)
+                          Assert.Equal(StrConv(MonthName(Today.Month), VbStrConv.ProperCase), Mes.Text)
+                          Assert.Equal({3, 2, 1}.Select(Function(m) "Movimento " & m & " - " & Format(Today, "dd/MM/yyyy")), Mes.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                          Dim Comandas = Mes.Nodes(2).Nodes
                           Assert.Equal({"1", "2", "3"}, Comandas.Cast(Of TreeNode).Select(Function(n) n.Text))
                           AbreSomenteLeitura(f, "TreeView_NodeMouseDoubleClick", {f.TreeView, New TreeNodeMouseClickEventArgs(Comandas(1), MouseButtons.Left, 2, 0, 0)}, "2")
                           f.Close()
