@@ -16,8 +16,11 @@ Public Class RelatoriosTests
                        "INSERT INTO PatioBox (CodPatio, CodBox, StaPatioBox) VALUES (1, 1, 1), (1, 2, 1); " &
                        "INSERT INTO TipoPagamento (NomTipoPagamento, StaTipoPagamento) VALUES ('Dinheiro', 1); INSERT INTO Item (NomItem, StaItem, ValItem) VALUES ('Lavagem', 1, 10)")
         Comanda(1, 2) : Comanda(2, 3) : Comanda(1, 1, False)
-        ' frmCancelarComanda (another issue) does not cancel yet.
-        Banco.Executar("UPDATE Comanda SET StaComanda = 3 WHERE CodComanda = 3")
+        AoAbrir(Of frmCancelarComanda)(Sub(f)
+                                           f.cboPatioDe.SelectedIndex = 0
+                                           f.btnGravar.PerformClick()
+                                       End Sub)
+        Telas.Inicial.mnuCancelarComanda.PerformClick()
         Banco.Executar("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (1, 'Troco', 10, GETDATE()), (2, 'Gelo', 5, GETDATE())")
         FecharCaixa()
         Comanda(2, 3) : FecharCaixa()
