@@ -124,13 +124,18 @@ Public Module Tela
         Next
     End Sub
 
+    ''' <summary>Whether the dialog's Load has finished and it has been shown (Mono's Form.shown_raised).</summary>
+    Private Function Mostrada(ByVal f As Form) As Boolean
+        Return CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+    End Function
+
     Private Sub AtenderDialogo(ByVal sender As Object, ByVal e As EventArgs)
         Dim passo As KeyValuePair(Of Type, Action(Of Form))
         Dim aberto As Form
         SyncLock Respostas
             If Dialogos.Count = 0 Then Exit Sub
             passo = Dialogos.Peek()
-            aberto = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) passo.Key.IsAssignableFrom(f.GetType()) AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.Visible AndAlso f.Modal AndAlso f.IsHandleCreated)
+            aberto = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) passo.Key.IsAssignableFrom(f.GetType()) AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.Visible AndAlso f.Modal AndAlso Mostrada(f))
             If aberto Is Nothing Then Exit Sub
             Dialogos.Dequeue()
         End SyncLock
