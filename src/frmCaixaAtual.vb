@@ -1,5 +1,6 @@
 Imports System.Data.OleDb
 Imports Manager.ClassSqlDB.ClassSqlDB
+Imports Manager.ClassManagerDAO.ClassManagerDAO
 Public Class frmCaixaAtual
     Private Sub frmFecharCaixa_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
@@ -66,25 +67,21 @@ Public Class frmCaixaAtual
     End Sub
 
     Private Sub VerificaCanceladas()
-        lblQtdCanceladas.Text = ExecutaEscalar("SELECT COUNT(*) FROM Comanda WHERE CodMovimento = @CodMovimento AND StaComanda = 3", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
+        lblQtdCanceladas.Text = QtdComandas(cboMovimentoAtual.SelectedValue, 3)
     End Sub
     
     Private Sub ListarItens()
         dtgItens.Columns.Clear()
-        dtgItens.DataSource = ConsultaTabela("SELECT Item.NomItem, SUM(ComandaItem.QtdItem) AS QtdItem, SUM(ComandaItem.QtdItem * ComandaItem.ValItem) AS ValTotal " & _
-            "FROM ComandaItem INNER JOIN Comanda ON Comanda.CodComanda = ComandaItem.CodComanda INNER JOIN Item ON Item.CodItem = ComandaItem.CodItem " & _
-            "WHERE Comanda.CodMovimento = @CodMovimento AND Comanda.StaComanda = 2 GROUP BY Item.NomItem ORDER BY Item.NomItem", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
+        dtgItens.DataSource = ItensVendidos(cboMovimentoAtual.SelectedValue)
     End Sub
 
     Private Sub ListarFormaPagamento()
         dtgFormaPagamento.Columns.Clear()
-        dtgFormaPagamento.DataSource = ConsultaTabela("SELECT TipoPagamento.NomTipoPagamento, COUNT(*) AS QtdComandas, SUM(Comanda.ValTotal) AS ValTotal " & _
-            "FROM Comanda INNER JOIN TipoPagamento ON TipoPagamento.CodTipoPagamento = Comanda.CodTipoPagamento " & _
-            "WHERE Comanda.CodMovimento = @CodMovimento AND Comanda.StaComanda = 2 GROUP BY TipoPagamento.NomTipoPagamento ORDER BY TipoPagamento.NomTipoPagamento", New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
+        dtgFormaPagamento.DataSource = TotaisPorPagamento(cboMovimentoAtual.SelectedValue)
     End Sub
 
     Private Function CalculaComandasAbertas(ByVal iCodMovimento As Integer) As Integer
-        Return CInt(ExecutaEscalar("SELECT COUNT(*) FROM Comanda WHERE CodMovimento = @CodMovimento AND StaComanda = 1", New SqlClient.SqlParameter("@CodMovimento", iCodMovimento)))
+        Return QtdComandas(iCodMovimento, 1)
     End Function
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
@@ -96,24 +93,16 @@ Public Class frmCaixaAtual
         Try
             VerificaMovimentoAberto()
             Dim Codigo As Object = cboMovimentoAtual.SelectedValue
-            ' Money figures come from the closed comandas; the change is what was paid over the total.
-            Dim Tabela As DataTable = ConsultaTabela("SELECT COUNT(*) AS QtdComandas, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN 1 ELSE 0 END), 0) AS QtdCarros, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValDesconto ELSE 0 END), 0) AS ValDesconto, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValAcrescimo ELSE 0 END), 0) AS ValAcrescimo, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValTotal ELSE 0 END), 0) AS ValTotalGeral, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValPago - ValTotal ELSE 0 END), 0) AS ValTroco, " & _
-                "ISNULL(SUM(CASE WHEN StaComanda = 2 THEN ValPago ELSE 0 END), 0) AS ValPago " & _
-                "FROM Comanda WHERE CodMovimento = @CodMovimento", New SqlClient.SqlParameter("@CodMovimento", Codigo))
+            Dim Resumo As DataRow = ResumoMovimento(Codigo)
             lblComandasAbertas.Text = CalculaComandasAbertas(Codigo)
-            lblComandasTotal.Text = Tabela.Rows(0)("QtdComandas")
+            lblComandasTotal.Text = Resumo("QtdComandas")
             VerificaCanceladas()
-            lblQtdDia.Text = Tabela.Rows(0)("QtdCarros")
-            lblDescontos.Text = FormatNumber(Tabela.Rows(0)("ValDesconto"), 2)
-            lblAcrescimos.Text = FormatNumber(Tabela.Rows(0)("ValAcrescimo"), 2)
-            lblTotalGeral.Text = FormatNumber(Tabela.Rows(0)("ValTotalGeral"), 2)
-            lblTroco.Text = FormatNumber(Tabela.Rows(0)("ValTroco"), 2)
-            lblValor.Text = FormatNumber(Tabela.Rows(0)("ValPago"), 2)
+            lblQtdDia.Text = Resumo("QtdCarros")
+            lblDescontos.Text = FormatNumber(Resumo("ValDesconto"), 2)
+            lblAcrescimos.Text = FormatNumber(Resumo("ValAcrescimo"), 2)
+            lblTotalGeral.Text = FormatNumber(Resumo("ValTotalGeral"), 2)
+            lblTroco.Text = FormatNumber(Resumo("ValTroco"), 2)
+            lblValor.Text = FormatNumber(Resumo("ValPago"), 2)
             ListarItens()
             ListarFormaPagamento()
             Lancamentos(Codigo)
@@ -148,8 +137,7 @@ Public Class frmCaixaAtual
 
     Private Sub Lancamentos(ByVal Codigo As Integer)
         dtgLancamentos.Columns.Clear()
-        dtgLancamentos.DataSource = ConsultaTabela("SELECT CodLancamento, DesLancamento, ValLancamento, DatLancamento FROM Lancamento WHERE CodMovimento = @CodMovimento ORDER BY CodLancamento", _
-                                                   New SqlClient.SqlParameter("@CodMovimento", Codigo))
+        dtgLancamentos.DataSource = LancamentosMovimento(Codigo)
     End Sub
 
     Public Sub Movimentos()
