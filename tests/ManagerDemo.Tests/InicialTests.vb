@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Manager.Demo
 
 ''' <summary>The program's start and its main window's menu.</summary>
@@ -15,7 +16,12 @@ Public Class InicialTests
     Public Sub CadaItemDoMenuAbreSuaTela()
         Tela.Executar(Sub()
                           Limpar()
-                          Telas.Inicial.Show()
+                          ' The program's own start: My.Application makes Inicial its main form.
+                          Dim programa As New Global.Manager.Demo.My.MyApplication
+                          programa.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(programa, Nothing)
+                          Dim principal = CType(programa.GetType().GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(programa), Form)
+                          Assert.Same(Telas.Inicial, principal)
+                          principal.Show()
                           Assert.Equal("Tela inicial Sistema", Telas.Inicial.lblTelaAtiva.Text)
                           For Each item In ItensDoMenu()
                               Dim aberta As String = Nothing
