@@ -1,6 +1,6 @@
 ' Stands in for SQL Server for the Manager program: runs the statements of a session against SQLite
-' (one file per database in the data folder), keeps the logins in master's file and answers with
-' result sets, row counts and SQL Server's errors.
+' (one file per database in the data folder) and answers with result sets, row counts and SQL Server's
+' errors.
 Namespace SqlServerStandIn
 
     Public Class SqlError
@@ -23,9 +23,6 @@ Namespace SqlServerStandIn
             _settings = settings
             _master = New SqliteConnection("Data Source=" & DbPath("master") & ";Mode=ReadWriteCreate;Pooling=False")
             _master.Open()
-            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_logins (name TEXT PRIMARY KEY COLLATE NOCASE, password_hash TEXT, default_db TEXT)")
-            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_users (db TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, login TEXT COLLATE NOCASE, PRIMARY KEY (db, name))")
-            Exec(_master, "CREATE TABLE IF NOT EXISTS standin_role_members (db TEXT COLLATE NOCASE, role TEXT COLLATE NOCASE, member TEXT COLLATE NOCASE, PRIMARY KEY (db, role, member))")
         End Sub
 
         Private Shared Function Exec(con As SqliteConnection, sql As String, ParamArray values As Object()) As Integer
@@ -35,16 +32,6 @@ Namespace SqlServerStandIn
                     cmd.Parameters.AddWithValue("$" & (i + 1), If(values(i), DBNull.Value))
                 Next
                 Return cmd.ExecuteNonQuery()
-            End Using
-        End Function
-
-        Private Shared Function Scalar(con As SqliteConnection, sql As String, ParamArray values As Object()) As Object
-            Using cmd = con.CreateCommand()
-                cmd.CommandText = sql
-                For i = 0 To values.Length - 1
-                    cmd.Parameters.AddWithValue("$" & (i + 1), If(values(i), DBNull.Value))
-                Next
-                Return cmd.ExecuteScalar()
             End Using
         End Function
 
@@ -63,28 +50,8 @@ Namespace SqlServerStandIn
             Return DatabaseNames().FirstOrDefault(Function(n) n.Equals(name.Trim(), StringComparison.OrdinalIgnoreCase))
         End Function
 
-        Public Function DatabaseId(name As String) As Object
-            Dim i = DatabaseNames().FindIndex(Function(n) n.Equals(name, StringComparison.OrdinalIgnoreCase))
-            Return If(i < 0, Nothing, CObj(CLng(If(i = 0, 1, i + 4))))
-        End Function
-
-        Private Shared Function Hash(password As String) As String
-            Return Convert.ToHexString(Security.Cryptography.SHA256.HashData(Encoding.UTF8.GetBytes(password)))
-        End Function
-
-        Public Function CheckLogin(user As String, password As String, ByRef defaultDb As String) As Boolean
-            SyncLock Gate
-                If user.Equals("sa", StringComparison.OrdinalIgnoreCase) Then Return password = _settings.SaPassword
-                Using cmd = _master.CreateCommand()
-                    cmd.CommandText = "SELECT password_hash, default_db FROM standin_logins WHERE name = $1"
-                    cmd.Parameters.AddWithValue("$1", user)
-                    Using r = cmd.ExecuteReader()
-                        If Not r.Read() Then Return False
-                        If Not r.IsDBNull(1) Then defaultDb = r.GetString(1)
-                        Return r.GetString(0) = Hash(password)
-                    End Using
-                End Using
-            End SyncLock
+        Public Function CheckLogin(user As String, password As String) As Boolean
+            Return user.Equals("sa", StringComparison.OrdinalIgnoreCase) AndAlso password = _settings.SaPassword
         End Function
 
         Public Sub CloseSession(s As Session)
@@ -93,13 +60,6 @@ Namespace SqlServerStandIn
                 If s.Connection IsNot Nothing Then s.Connection.Dispose() : s.Connection = Nothing
             End SyncLock
         End Sub
-
-        Public Shared Function Literal(v As Object) As String
-            If Functions.IsNull(v) Then Return "NULL"
-            If TypeOf v Is String Then Return "N'" & CStr(v).Replace("'", "''") & "'"
-            If TypeOf v Is DateTime Then Return "'" & Functions.Iso(CDate(v)) & "'"
-            Return Convert.ToString(v, Inv)
-        End Function
 
         ' ---------- batches ----------
 
@@ -210,42 +170,13 @@ Namespace SqlServerStandIn
             End Using
         End Function
 
-        ''' <summary>Temp tables in the session's connection that answer sys.databases, sys.server_principals, sys.objects and the like.</summary>
+        ''' <summary>A temp table in the session's connection that answers sys.databases.</summary>
         Private Sub FillSys(s As Session, con As SqliteConnection)
-            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_databases (name TEXT COLLATE NOCASE, database_id INTEGER, state INTEGER, state_desc TEXT)")
-            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_logins (name TEXT COLLATE NOCASE, principal_id INTEGER, type TEXT, type_desc TEXT, default_database_name TEXT, loginname TEXT COLLATE NOCASE)")
-            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_users (name TEXT COLLATE NOCASE, principal_id INTEGER, type TEXT, type_desc TEXT)")
-            Exec(con, "CREATE TEMP VIEW IF NOT EXISTS sys_objects AS SELECT name, name AS object_id, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' WHEN 'index' THEN 'IX' ELSE 'TR' END AS type, CASE type WHEN 'table' THEN 'USER_TABLE' WHEN 'view' THEN 'VIEW' ELSE upper(type) END AS type_desc, 'U' AS xtype FROM main.sqlite_master WHERE name NOT LIKE 'sqlite_%'")
-            Exec(con, "CREATE TEMP VIEW IF NOT EXISTS sys_itables AS SELECT DB_NAME() AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite_%'")
+            Exec(con, "CREATE TEMP TABLE IF NOT EXISTS sys_databases (name TEXT COLLATE NOCASE)")
             Exec(con, "DELETE FROM temp.sys_databases")
             For Each n In DatabaseNames()
-                Exec(con, "INSERT INTO temp.sys_databases VALUES ($1, $2, 0, 'ONLINE')", n, DatabaseId(n))
+                Exec(con, "INSERT INTO temp.sys_databases VALUES ($1)", n)
             Next
-            Exec(con, "DELETE FROM temp.sys_logins")
-            Exec(con, "INSERT INTO temp.sys_logins VALUES ('sa', 1, 'S', 'SQL_LOGIN', 'master', 'sa')")
-            Using cmd = _master.CreateCommand()
-                cmd.CommandText = "SELECT name, default_db FROM standin_logins ORDER BY rowid"
-                Using r = cmd.ExecuteReader()
-                    Dim id = 256
-                    While r.Read()
-                        Exec(con, "INSERT INTO temp.sys_logins VALUES ($1, $2, 'S', 'SQL_LOGIN', $3, $1)", r.GetString(0), id, If(r.IsDBNull(1), "master", r.GetString(1)))
-                        id += 1
-                    End While
-                End Using
-            End Using
-            Exec(con, "DELETE FROM temp.sys_users")
-            Exec(con, "INSERT INTO temp.sys_users VALUES ('dbo', 1, 'S', 'SQL_USER')")
-            Using cmd = _master.CreateCommand()
-                cmd.CommandText = "SELECT name FROM standin_users WHERE db = $1 ORDER BY rowid"
-                cmd.Parameters.AddWithValue("$1", s.Database)
-                Using r = cmd.ExecuteReader()
-                    Dim id = 5
-                    While r.Read()
-                        Exec(con, "INSERT INTO temp.sys_users VALUES ($1, $2, 'S', 'SQL_USER')", r.GetString(0), id)
-                        id += 1
-                    End While
-                End Using
-            End Using
         End Sub
 
         ' ---------- one statement ----------
@@ -253,14 +184,6 @@ Namespace SqlServerStandIn
         Private Shared Function NameAt(t As List(Of Tok), i As Integer) As String
             If i >= t.Count Then Throw New SqlError(102, "Incorrect syntax near the end of the statement.")
             Return t(i).Value
-        End Function
-
-        ''' <summary>The value after "KEY =" in a WITH list (CREATE LOGIN ... WITH PASSWORD = '...').</summary>
-        Private Shared Function OptionValue(t As List(Of Tok), key As String) As String
-            For i = 0 To t.Count - 3
-                If t(i).U = key AndAlso t(i + 1).U = "=" Then Return t(i + 2).Value
-            Next
-            Return Nothing
         End Function
 
         Private Shared Function ValidName(name As String) As String
@@ -275,14 +198,6 @@ Namespace SqlServerStandIn
             Dim u1 = If(t.Count > 1, t(1).U, "")
             Dim quiet = Sub() w.Done(doneToken, 1, 0, 0)
             Select Case True
-                Case u0 = "USE"
-                    Dim name = FindDatabase(NameAt(t, 1))
-                    If name Is Nothing Then Throw New SqlError(911, "Database '" & NameAt(t, 1) & "' does not exist. Make sure that the name is entered correctly.")
-                    Dim old = s.Database
-                    s.Database = name
-                    w.EnvChange(1, name, old)
-                    w.ErrorToken(5701, 2, 0, "Changed database context to '" & name & "'.", True)
-                    quiet()
                 Case u0 = "CREATE" AndAlso u1 = "DATABASE"
                     Dim name = ValidName(NameAt(t, 2))
                     If FindDatabase(name) IsNot Nothing Then Throw New SqlError(1801, "Database '" & name & "' already exists. Choose a different database name.")
@@ -292,126 +207,25 @@ Namespace SqlServerStandIn
                     End Using
                     quiet()
                 Case u0 = "DROP" AndAlso u1 = "DATABASE"
-                    Dim i = 2
-                    If t.Count > 4 AndAlso t(2).U = "IF" AndAlso t(3).U = "EXISTS" Then i = 4
-                    Dim ifExists = i = 4
-                    While i < t.Count
-                        If t(i).U = "," Then i += 1 : Continue While
-                        Dim name = FindDatabase(t(i).Value)
-                        If name Is Nothing Then
-                            If ifExists Then i += 1 : Continue While
-                            Throw New SqlError(3701, "Cannot drop the database '" & t(i).Value & "', because it does not exist or you do not have permission.")
+                    Dim name = FindDatabase(NameAt(t, 2))
+                    If name Is Nothing Then
+                        Throw New SqlError(3701, "Cannot drop the database '" & NameAt(t, 2) & "', because it does not exist or you do not have permission.")
+                    End If
+                    If name = "master" Then Throw New SqlError(3708, "Cannot drop the database 'master' because it is a system database.")
+                    If s.Database.Equals(name, StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(3702, "Cannot drop database """ & name & """ because it is currently in use.")
+                    For Each other In _sessions
+                        If other.Connection IsNot Nothing AndAlso other.ConnectionDatabase.Equals(name, StringComparison.OrdinalIgnoreCase) Then
+                            other.Connection.Dispose() : other.Connection = Nothing
                         End If
-                        If name = "master" Then Throw New SqlError(3708, "Cannot drop the database 'master' because it is a system database.")
-                        If s.Database.Equals(name, StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(3702, "Cannot drop database """ & name & """ because it is currently in use.")
-                        For Each other In _sessions
-                            If other.Connection IsNot Nothing AndAlso other.ConnectionDatabase.Equals(name, StringComparison.OrdinalIgnoreCase) Then
-                                other.Connection.Dispose() : other.Connection = Nothing
-                            End If
-                        Next
-                        SqliteConnection.ClearAllPools()
-                        For Each f In {DbPath(name), DbPath(name) & "-journal", DbPath(name) & "-wal", DbPath(name) & "-shm"}
-                            If IO.File.Exists(f) Then IO.File.Delete(f)
-                        Next
-                        Exec(_master, "DELETE FROM standin_users WHERE db = $1", name)
-                        Exec(_master, "DELETE FROM standin_role_members WHERE db = $1", name)
-                        i += 1
-                    End While
+                    Next
+                    SqliteConnection.ClearAllPools()
+                    For Each f In {DbPath(name), DbPath(name) & "-journal", DbPath(name) & "-wal", DbPath(name) & "-shm"}
+                        If IO.File.Exists(f) Then IO.File.Delete(f)
+                    Next
                     quiet()
-                Case u0 = "ALTER" AndAlso u1 = "DATABASE"
-                    If FindDatabase(NameAt(t, 2)) Is Nothing Then Throw New SqlError(5011, "User does not have permission to alter database '" & NameAt(t, 2) & "', the database does not exist, or the database is not in a state that allows access checks.")
-                    quiet()
-                Case (u0 = "CREATE" OrElse u0 = "ALTER") AndAlso u1 = "LOGIN"
-                    Dim name = NameAt(t, 2)
-                    Dim pwd = OptionValue(t, "PASSWORD")
-                    Dim defDb = OptionValue(t, "DEFAULT_DATABASE")
-                    Dim exists = Scalar(_master, "SELECT COUNT(*) FROM standin_logins WHERE name = $1", name)
-                    If u0 = "CREATE" Then
-                        If CLng(exists) > 0 OrElse name.Equals("sa", StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(15025, "The server principal '" & name & "' already exists.")
-                        If pwd Is Nothing Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
-                        Exec(_master, "INSERT INTO standin_logins (name, password_hash, default_db) VALUES ($1, $2, $3)", name, Hash(pwd), defDb)
-                    Else
-                        If CLng(exists) = 0 Then Throw New SqlError(15151, "Cannot alter the login '" & name & "', because it does not exist or you do not have permission.")
-                        If pwd IsNot Nothing Then Exec(_master, "UPDATE standin_logins SET password_hash = $2 WHERE name = $1", name, Hash(pwd))
-                        If defDb IsNot Nothing Then Exec(_master, "UPDATE standin_logins SET default_db = $2 WHERE name = $1", name, defDb)
-                    End If
-                    quiet()
-                Case u0 = "DROP" AndAlso u1 = "LOGIN"
-                    If Exec(_master, "DELETE FROM standin_logins WHERE name = $1", NameAt(t, 2)) = 0 Then Throw New SqlError(15151, "Cannot drop the login '" & NameAt(t, 2) & "', because it does not exist or you do not have permission.")
-                    quiet()
-                Case u0 = "CREATE" AndAlso u1 = "USER"
-                    Dim name = NameAt(t, 2)
-                    Dim login = name
-                    Dim li = t.FindIndex(Function(x) x.U = "LOGIN")
-                    If li > 0 AndAlso li + 1 < t.Count Then login = t(li + 1).Value
-                    If CLng(Scalar(_master, "SELECT COUNT(*) FROM standin_users WHERE db = $1 AND name = $2", s.Database, name)) > 0 Then Throw New SqlError(15023, "User, group, or role '" & name & "' already exists in the current database.")
-                    If Not login.Equals("sa", StringComparison.OrdinalIgnoreCase) AndAlso CLng(Scalar(_master, "SELECT COUNT(*) FROM standin_logins WHERE name = $1", login)) = 0 Then
-                        Throw New SqlError(15007, "'" & login & "' is not a valid login or you do not have permission.")
-                    End If
-                    Exec(_master, "INSERT INTO standin_users (db, name, login) VALUES ($1, $2, $3)", s.Database, name, login)
-                    quiet()
-                Case u0 = "DROP" AndAlso u1 = "USER"
-                    If Exec(_master, "DELETE FROM standin_users WHERE db = $1 AND name = $2", s.Database, NameAt(t, 2)) = 0 Then Throw New SqlError(15151, "Cannot drop the user '" & NameAt(t, 2) & "', because it does not exist or you do not have permission.")
-                    quiet()
-                Case u0 = "ALTER" AndAlso (u1 = "ROLE" OrElse u1 = "SERVER")
-                    Dim ri = If(u1 = "SERVER", 3, 2)
-                    Dim mi = t.FindIndex(Function(x) x.U = "MEMBER")
-                    If mi < 0 OrElse mi + 1 >= t.Count Then Throw New SqlError(102, "Incorrect syntax near '" & NameAt(t, ri) & "'.")
-                    AddRoleMember(If(u1 = "SERVER", "", s.Database), NameAt(t, ri), t(mi + 1).Value, t(mi - 1).U = "DROP")
-                    quiet()
-                Case u0 = "EXEC" OrElse u0 = "EXECUTE"
-                    ExecProcedure(s, t, w, doneToken)
-                Case u0 = "SET" AndAlso u1 <> "" AndAlso t(1).Kind <> "V"c, u0 = "GRANT", u0 = "DENY", u0 = "REVOKE"
-                    quiet()
-                Case u0 = "ALTER" AndAlso u1 = "TABLE" AndAlso t.Any(Function(x) x.U = "CONSTRAINT")
-                    quiet() ' constraints added after the table (foreign keys, defaults, checks) are not kept
-                Case u0 = "PRINT"
-                    w.ErrorToken(0, 1, 0, String.Join("", t.Skip(1).Where(Function(x) x.Kind = "S"c).Select(Function(x) x.Value)), True)
-                    quiet()
-                Case u0 = "DECLARE" OrElse u0 = "SET" OrElse u0 = "WHILE" OrElse ((u0 = "CREATE" OrElse u0 = "ALTER") AndAlso (u1 = "PROCEDURE" OrElse u1 = "PROC" OrElse u1 = "FUNCTION" OrElse u1 = "TRIGGER"))
-                    Throw New SqlError(50000, "The SQL Server stand-in does not support " & u0 & " " & u1 & ".")
                 Case Else
                     ExecSqlite(s, t, ctx, values, w, doneToken)
             End Select
-        End Sub
-
-        Private Sub AddRoleMember(db As String, role As String, member As String, drop As Boolean)
-            If drop Then
-                Exec(_master, "DELETE FROM standin_role_members WHERE db = $1 AND role = $2 AND member = $3", db, role, member)
-            Else
-                Exec(_master, "INSERT OR IGNORE INTO standin_role_members (db, role, member) VALUES ($1, $2, $3)", db, role, member)
-            End If
-        End Sub
-
-        ''' <summary>EXEC of the system procedures the setup of logins and users uses.</summary>
-        Private Sub ExecProcedure(s As Session, t As List(Of Tok), w As TokenWriter, doneToken As Integer)
-            Dim name = NameAt(t, 1)
-            Dim k = 2
-            While k + 1 < t.Count AndAlso t(k).U = "."
-                name = t(k + 1).Value : k += 2
-            End While
-            Dim args = Tsql.SplitArgs(t.Skip(k).ToList()).Select(Function(a) If(a.Count >= 3 AndAlso a(1).U = "=", a(a.Count - 1).Value, If(a.Count > 0, a(a.Count - 1).Value, ""))).ToList()
-            Dim arg = Function(i As Integer) If(i < args.Count, args(i), Nothing)
-            Select Case name.ToLowerInvariant()
-                Case "sp_addrolemember" : AddRoleMember(s.Database, arg(0), arg(1), False)
-                Case "sp_droprolemember" : AddRoleMember(s.Database, arg(0), arg(1), True)
-                Case "sp_addsrvrolemember" : AddRoleMember("", arg(1), arg(0), False)
-                Case "sp_dropsrvrolemember" : AddRoleMember("", arg(1), arg(0), True)
-                Case "sp_addlogin"
-                    Dim toks = Tsql.Tokenize("CREATE LOGIN x WITH PASSWORD = 'x'")
-                    toks(2) = New Tok("Q"c, "", arg(0), True) : toks(6) = New Tok("S"c, "", If(arg(1), ""), True)
-                    If arg(2) IsNot Nothing Then toks.AddRange({New Tok("P"c, ",", ",", False), New Tok("W"c, "DEFAULT_DATABASE", "DEFAULT_DATABASE", True), New Tok("P"c, "=", "=", True), New Tok("Q"c, "", arg(2), True)})
-                    ExecSimple(s, toks, New Tsql.Context(), New Dictionary(Of String, Object), w, doneToken)
-                    Return
-                Case "sp_droplogin" : Exec(_master, "DELETE FROM standin_logins WHERE name = $1", arg(0))
-                Case "sp_grantdbaccess", "sp_adduser"
-                    Exec(_master, "INSERT OR IGNORE INTO standin_users (db, name, login) VALUES ($1, $2, $3)", s.Database, If(arg(1), arg(0)), arg(0))
-                Case "sp_defaultdb" : Exec(_master, "UPDATE standin_logins SET default_db = $2 WHERE name = $1", arg(0), arg(1))
-                Case "sp_password" : Exec(_master, "UPDATE standin_logins SET password_hash = $2 WHERE name = $1", arg(2), Hash(If(arg(1), "")))
-                Case Else
-                    Throw New SqlError(2812, "Could not find stored procedure '" & name & "'.")
-            End Select
-            w.Done(doneToken, 1, &HE0, 0)
         End Sub
 
         ' ---------- statements run by SQLite ----------

@@ -214,11 +214,6 @@ Namespace SqlServerStandIn
             con.CreateFunction("CEILING", Function(v As Object) If(IsNull(v), Nothing, CObj(Math.Ceiling(Convert.ToDouble(v, Inv)))))
             con.CreateFunction("NEWID", Function() Guid.NewGuid().ToString().ToUpperInvariant())
             con.CreateFunction("__OBJNAME", Function(v As Object) If(IsNull(v), Nothing, CObj(Str(v).Split("."c).Last().Trim("["c, "]"c, """"c))))
-            con.CreateFunction("DB_ID", Function(v As Object) engine.DatabaseId(If(IsNull(v), session.Database, Str(v))))
-            con.CreateFunction("DB_NAME", Function() session.Database)
-            con.CreateFunction("SUSER_SNAME", Function() session.Login)
-            con.CreateFunction("SUSER_NAME", Function() session.Login)
-            con.CreateFunction("USER_NAME", Function() "dbo")
         End Sub
 
     End Module

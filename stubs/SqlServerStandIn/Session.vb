@@ -6,7 +6,6 @@ Namespace SqlServerStandIn
         Private ReadOnly _engine As Engine
         Private ReadOnly _client As TcpClient
         Private ReadOnly _tds As TdsStream
-        Public Login As String = ""
         Public LoginDatabase As String = "master"
         Public Database As String = "master"
         Public Connection As SqliteConnection
@@ -140,14 +139,13 @@ Namespace SqlServerStandIn
             Dim password = Encoding.Unicode.GetString(pwdBytes)
             Dim db = field(68)
             Dim w As New TokenWriter()
-            Dim defaultDb As String = Nothing
-            If Not _engine.CheckLogin(user, password, defaultDb) Then
+            If Not _engine.CheckLogin(user, password) Then
                 w.ErrorToken(18456, 1, 14, "Login failed for user '" & user & "'.")
                 w.Done(&HFD, 2, 0, 0)
                 _tds.WriteMessage(4, w.Buf.ToArray())
                 Return False
             End If
-            If db = "" Then db = If(defaultDb, "master")
+            If db = "" Then db = "master"
             Dim realName = _engine.FindDatabase(db)
             If realName Is Nothing Then
                 w.ErrorToken(4060, 1, 11, "Cannot open database """ & db & """ requested by the login. The login failed.")
@@ -156,7 +154,6 @@ Namespace SqlServerStandIn
                 _tds.WriteMessage(4, w.Buf.ToArray())
                 Return False
             End If
-            Login = user
             LoginDatabase = realName
             Database = realName
             If packetSize >= 512 AndAlso packetSize <= 32767 Then _tds.PacketSize = packetSize
@@ -198,9 +195,7 @@ Namespace SqlServerStandIn
                 Next
                 _engine.RunBatch(Me, stmt, named, w, True)
             Else
-                ' a stored procedure called by name: run it as EXEC with its values
-                Dim text = "EXEC " & procName & " " & String.Join(", ", pars.Select(Function(p) If(p.Name <> "", p.Name & " = ", "") & Engine.Literal(p.Value)))
-                _engine.RunBatch(Me, text, Nothing, w, True)
+                Throw New SqlError(2812, "Could not find stored procedure '" & procName & "'.")
             End If
             w.ReturnStatus(0)
             w.Done(&HFE, 0, 0, 0)
