@@ -76,10 +76,7 @@ Namespace SqlServerStandIn
                     Next
                 End If
                 Dim before = w.Buf.Length
-                For Each part In Tsql.SplitGo(text)
-                    Dim stmts = Tsql.Parse(Tsql.Tokenize(part))
-                    If Not ExecList(s, stmts, ctx, values, w, inProc) Then Exit For
-                Next
+                ExecList(s, Tsql.Parse(Tsql.Tokenize(text)), ctx, values, w, inProc)
                 If w.Buf.Length = before AndAlso Not inProc Then w.Done(&HFD, 0, 0, 0)
             End SyncLock
         End Sub
@@ -89,13 +86,10 @@ Namespace SqlServerStandIn
             For Each st In stmts
                 Try
                     Select Case st.Kind
-                        Case "block"
-                            If Not ExecList(s, st.Body, ctx, values, w, inProc) Then Return False
                         Case "if"
                             Dim cond = Tsql.Translate(st.Cond, ctx)
                             Dim res = QueryValue(s, "SELECT CASE WHEN " & cond & " THEN 1 ELSE 0 END", ctx, values)
-                            Dim branch = If(Convert.ToInt64(res) = 1, st.Body, st.ElseBody)
-                            If Not ExecList(s, branch, ctx, values, w, inProc) Then Return False
+                            If Convert.ToInt64(res) = 1 AndAlso Not ExecList(s, st.Body, ctx, values, w, inProc) Then Return False
                         Case Else
                             If st.Toks.Count > 0 Then ExecSimple(s, st.Toks, ctx, values, w, doneToken)
                     End Select
@@ -144,7 +138,7 @@ Namespace SqlServerStandIn
             If name Is Nothing Then Throw New SqlError(911, "Database '" & s.Database & "' does not exist. Make sure that the name is entered correctly.")
             Dim con As New SqliteConnection("Data Source=" & DbPath(name) & ";Mode=ReadWrite;Pooling=False;Foreign Keys=True")
             con.Open()
-            Functions.Register(con, Me, s)
+            Functions.Register(con)
             s.Connection = con
             s.ConnectionDatabase = s.Database
             Return con
@@ -234,9 +228,9 @@ Namespace SqlServerStandIn
             Dim sql = Tsql.Translate(t, ctx)
             Dim curCmd = 0
             Select Case t(0).U
-                Case "SELECT", "WITH" : curCmd = &HC1
+                Case "SELECT" : curCmd = &HC1
                 Case "INSERT" : curCmd = &HC3
-                Case "DELETE", "TRUNCATE" : curCmd = &HC4
+                Case "DELETE" : curCmd = &HC4
                 Case "UPDATE" : curCmd = &HC5
             End Select
             Using cmd = Command(s, sql, ctx, values)

@@ -1,4 +1,4 @@
-' Stands in for SQL Server for the Manager program: reads T-SQL (tokens, statements, IF/BEGIN..END)
+' Stands in for SQL Server for the Manager program: reads T-SQL (tokens, statements, IF)
 ' and translates what SQLite lacks into SQLite's SQL.
 Namespace SqlServerStandIn
 
@@ -21,28 +21,13 @@ Namespace SqlServerStandIn
     End Class
 
     Public Class Stmt
-        Public Kind As String ' sql, if, block
+        Public Kind As String ' sql, if
         Public Toks As New List(Of Tok)
         Public Cond As New List(Of Tok)
         Public Body As New List(Of Stmt)
-        Public ElseBody As New List(Of Stmt)
     End Class
 
     Public Module Tsql
-
-        Public Function SplitGo(text As String) As List(Of String)
-            Dim parts As New List(Of String)
-            Dim sb As New StringBuilder()
-            For Each line In text.Replace(vbCrLf, vbLf).Split(ChrW(10))
-                If line.Trim().Equals("GO", StringComparison.OrdinalIgnoreCase) Then
-                    parts.Add(sb.ToString()) : sb.Clear()
-                Else
-                    sb.Append(line).Append(ChrW(10))
-                End If
-            Next
-            parts.Add(sb.ToString())
-            Return parts
-        End Function
 
         Public Function Tokenize(sql As String) As List(Of Tok)
             Dim r As New List(Of Tok)
@@ -135,18 +120,17 @@ Namespace SqlServerStandIn
 
         ' ---------- statements ----------
 
-        Private ReadOnly StartWords As New HashSet(Of String)({"SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "DROP", "ALTER", "USE", "EXEC", "EXECUTE", "SET", "IF", "DECLARE", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "TRUNCATE", "RETURN", "GRANT", "DENY", "REVOKE", "WHILE"})
+        Private ReadOnly StartWords As New HashSet(Of String)({"SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "DROP", "IF"})
 
         Public Function Parse(toks As List(Of Tok)) As List(Of Stmt)
             Dim i = 0
-            Return ParseList(toks, i, False)
+            Return ParseList(toks, i)
         End Function
 
-        Private Function ParseList(toks As List(Of Tok), ByRef i As Integer, inBlock As Boolean) As List(Of Stmt)
+        Private Function ParseList(toks As List(Of Tok), ByRef i As Integer) As List(Of Stmt)
             Dim r As New List(Of Stmt)
             While i < toks.Count
                 If toks(i).U = ";" Then i += 1 : Continue While
-                If inBlock AndAlso toks(i).U = "END" Then Return r
                 r.Add(ParseOne(toks, i))
             End While
             Return r
@@ -155,7 +139,6 @@ Namespace SqlServerStandIn
         Private Function ParseOne(toks As List(Of Tok), ByRef i As Integer) As Stmt
             Dim st As New Stmt()
             Dim u = toks(i).U
-            Dim nextU = If(i + 1 < toks.Count, toks(i + 1).U, "")
             If u = "IF" Then
                 st.Kind = "if"
                 i += 1
@@ -168,22 +151,10 @@ Namespace SqlServerStandIn
                     st.Cond.Add(t) : i += 1
                 End While
                 If i < toks.Count Then st.Body.Add(ParseOne(toks, i))
-                While i < toks.Count AndAlso toks(i).U = ";" : i += 1 : End While
-                If i < toks.Count AndAlso toks(i).U = "ELSE" Then
-                    i += 1
-                    If i < toks.Count Then st.ElseBody.Add(ParseOne(toks, i))
-                End If
-                Return st
-            End If
-            If u = "BEGIN" AndAlso nextU <> "TRAN" AndAlso nextU <> "TRANSACTION" Then
-                st.Kind = "block"
-                i += 1
-                st.Body = ParseList(toks, i, True)
-                If i < toks.Count Then i += 1 ' END
                 Return st
             End If
             st.Kind = "sql"
-            Dim d = 0, caseDepth = 0
+            Dim d = 0
             Dim first = u
             Dim sawValuesOrSelect = False
             While i < toks.Count
@@ -191,13 +162,10 @@ Namespace SqlServerStandIn
                 Dim tu = t.U
                 If st.Toks.Count > 0 AndAlso d = 0 Then
                     If tu = ";" Then Exit While
-                    If caseDepth = 0 AndAlso (tu = "END" OrElse tu = "ELSE") Then Exit While
                     If StartWords.Contains(tu) AndAlso IsNewStatement(tu, first, st.Toks, sawValuesOrSelect) Then Exit While
                 End If
                 If tu = "(" Then d += 1
                 If tu = ")" Then d -= 1
-                If tu = "CASE" Then caseDepth += 1
-                If tu = "END" AndAlso caseDepth > 0 Then caseDepth -= 1
                 If d = 0 AndAlso (tu = "VALUES" OrElse tu = "SELECT") AndAlso st.Toks.Count > 0 Then sawValuesOrSelect = True
                 st.Toks.Add(t) : i += 1
             End While
@@ -206,19 +174,10 @@ Namespace SqlServerStandIn
 
         Private Function IsNewStatement(word As String, first As String, sofar As List(Of Tok), sawValuesOrSelect As Boolean) As Boolean
             Dim prev = sofar(sofar.Count - 1).U
-            If prev = "ON" OrElse prev = "FOR" OrElse prev = "AFTER" OrElse prev = "OF" OrElse prev = "," OrElse prev = "(" Then Return False
-            If prev = "TABLE" OrElse prev = "VIEW" OrElse prev = "INDEX" OrElse prev = "DATABASE" OrElse prev = "EXISTS" Then Return False
-            If first = "GRANT" OrElse first = "DENY" OrElse first = "REVOKE" Then Return False
+            If prev = "," OrElse prev = "(" Then Return False
             Select Case word
-                Case "SET"
-                    If first = "UPDATE" OrElse first = "ALTER" Then Return False
                 Case "SELECT"
-                    If prev = "UNION" OrElse prev = "ALL" OrElse prev = "EXCEPT" OrElse prev = "INTERSECT" OrElse prev = "AS" Then Return False
                     If first = "INSERT" AndAlso Not sawValuesOrSelect Then Return False
-                    If first = "CREATE" OrElse first = "ALTER" Then Return sawValuesOrSelect
-                Case "DROP", "ALTER", "EXEC", "EXECUTE"
-                    If first = "ALTER" AndAlso word = "DROP" Then Return False
-                    If first = "INSERT" AndAlso (word = "EXEC" OrElse word = "EXECUTE") AndAlso Not sawValuesOrSelect Then Return False
             End Select
             Return True
         End Function
@@ -231,14 +190,7 @@ Namespace SqlServerStandIn
         End Class
 
         Private ReadOnly SysNames As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
-            {"databases", "sys_databases"}, {"sysdatabases", "sys_databases"},
-            {"server_principals", "sys_logins"}, {"sql_logins", "sys_logins"}, {"syslogins", "sys_logins"},
-            {"database_principals", "sys_users"}, {"sysusers", "sys_users"},
-            {"objects", "sys_objects"}, {"tables", "sys_objects"}, {"sysobjects", "sys_objects"}}
-
-        Private ReadOnly TableHints As New HashSet(Of String)({"NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READPAST", "READUNCOMMITTED", "TABLOCK", "TABLOCKX", "PAGLOCK", "XLOCK", "NOWAIT", "SERIALIZABLE", "REPEATABLEREAD", "READCOMMITTED", "PAD_INDEX", "STATISTICS_NORECOMPUTE", "IGNORE_DUP_KEY", "ALLOW_ROW_LOCKS", "ALLOW_PAGE_LOCKS", "FILLFACTOR", "SORT_IN_TEMPDB", "DROP_EXISTING", "ONLINE", "DATA_COMPRESSION", "OPTIMIZE_FOR_SEQUENTIAL_KEY"})
-
-        Private ReadOnly TextFunctions As New HashSet(Of String)({"LTRIM", "RTRIM", "TRIM", "UPPER", "LOWER", "SUBSTRING", "REPLACE", "__LEFT", "__RIGHT", "CONCAT", "REPLICATE", "SPACE", "STR", "DB_NAME", "SUSER_SNAME", "NEWID"})
+            {"databases", "sys_databases"}}
 
         Private Function W(text As String, Optional space As Boolean = True) As Tok
             Return New Tok("W"c, text, text, space)
@@ -282,155 +234,29 @@ Namespace SqlServerStandIn
             Dim t = Names(toks, ctx)
             Dim u0 = If(t.Count > 0, t(0).U, "")
             Dim u1 = If(t.Count > 1, t(1).U, "")
-            If u0 = "INSERT" AndAlso u1 <> "INTO" Then t.Insert(1, W("INTO"))
-            If u0 = "DELETE" AndAlso u1 <> "FROM" Then t.Insert(1, W("FROM"))
-            If u0 = "TRUNCATE" AndAlso u1 = "TABLE" Then t(0) = W("DELETE", False) : t(1) = W("FROM")
-            If (u0 = "BEGIN" OrElse u0 = "COMMIT" OrElse u0 = "ROLLBACK") Then Return u0
             If u0 = "CREATE" AndAlso u1 = "TABLE" Then t = CreateTable(t)
-            If u0 = "UPDATE" Then t = UpdateFrom(t)
-            If u0 = "DELETE" Then t = DeleteFrom(t)
             Return Join(Rewrite(t, ctx))
         End Function
 
-        ''' <summary>Drops dbo. and database prefixes, maps sys views onto the stand-in's temp tables.</summary>
+        ''' <summary>Maps sys.databases onto the stand-in's temp table.</summary>
         Private Function Names(toks As List(Of Tok), ctx As Context) As List(Of Tok)
             Dim r As New List(Of Tok)
             Dim i = 0
             While i < toks.Count
                 Dim t = toks(i)
-                ' db.dbo.x, db..x, dbo.x, sys.x, INFORMATION_SCHEMA.x
-                If t.IsName() AndAlso i + 1 < toks.Count AndAlso toks(i + 1).U = "." Then
-                    Dim j = i
-                    Dim parts As New List(Of Tok)
-                    parts.Add(toks(j))
-                    While j + 1 < toks.Count AndAlso toks(j + 1).U = "."
-                        If j + 2 < toks.Count AndAlso toks(j + 2).U = "." Then
-                            j += 1 ' db..x
-                        ElseIf j + 2 < toks.Count AndAlso toks(j + 2).IsName() Then
-                            parts.Add(toks(j + 2)) : j += 2
-                        Else
-                            Exit While
-                        End If
-                    End While
-                    If parts.Count >= 2 Then
-                        Dim schema = parts(parts.Count - 2).Value.ToLowerInvariant()
-                        Dim last = parts(parts.Count - 1)
-                        If schema = "dbo" OrElse schema = "sys" OrElse schema = "information_schema" OrElse parts.Count >= 3 OrElse (j > i + 2) Then
-                            If SysNames.ContainsKey(last.Value) AndAlso (schema = "sys" OrElse last.Value.StartsWith("sys", StringComparison.OrdinalIgnoreCase)) Then
-                                ctx.UsesSys = True
-                                r.Add(New Tok("W"c, "temp." & SysNames(last.Value), SysNames(last.Value), t.Space))
-                            ElseIf schema = "information_schema" Then
-                                ctx.UsesSys = True
-                                r.Add(New Tok("W"c, "temp.sys_itables", "sys_itables", t.Space))
-                            Else
-                                r.Add(New Tok(last.Kind, last.Text, last.Value, t.Space))
-                            End If
-                            i = j + 1
-                            Continue While
-                        End If
-                    End If
-                End If
-                If t.Kind = "W"c AndAlso (t.U = "SYSDATABASES" OrElse t.U = "SYSLOGINS" OrElse t.U = "SYSOBJECTS") Then
+                If t.U = "SYS" AndAlso i + 2 < toks.Count AndAlso toks(i + 1).U = "." AndAlso SysNames.ContainsKey(toks(i + 2).Value) Then
                     ctx.UsesSys = True
-                    r.Add(New Tok("W"c, "temp." & SysNames(t.Value), SysNames(t.Value), t.Space))
-                    i += 1 : Continue While
+                    r.Add(New Tok("W"c, "temp." & SysNames(toks(i + 2).Value), SysNames(toks(i + 2).Value), t.Space))
+                    i += 3 : Continue While
                 End If
                 r.Add(t) : i += 1
             End While
             Return r
         End Function
 
-        Private Function IndexAtDepth0(t As List(Of Tok), word As String, start As Integer) As Integer
-            Dim d = 0
-            For i = start To t.Count - 1
-                If t(i).U = "(" Then d += 1
-                If t(i).U = ")" Then d -= 1
-                If d = 0 AndAlso t(i).U = word Then Return i
-            Next
-            Return -1
-        End Function
-
-        Private ReadOnly JoinWords As New HashSet(Of String)({"INNER", "LEFT", "RIGHT", "FULL", "CROSS", "JOIN", "WHERE", "OUTER", ",", "ON", "SET"})
-
-        ''' <summary>UPDATE a SET ... FROM t a JOIN u ON c WHERE w becomes UPDATE t AS a SET ... FROM u WHERE c AND w.</summary>
-        Private Function UpdateFrom(t As List(Of Tok)) As List(Of Tok)
-            Dim setIdx = IndexAtDepth0(t, "SET", 1)
-            Dim f = If(setIdx < 0, -1, IndexAtDepth0(t, "FROM", setIdx))
-            If f < 0 OrElse f + 1 >= t.Count Then Return t
-            Dim target = t(1).Value
-            Dim table = t(f + 1)
-            Dim k = f + 2
-            Dim aliasTok As Tok = Nothing
-            If k < t.Count AndAlso t(k).U = "AS" Then k += 1
-            If k < t.Count AndAlso t(k).IsName() AndAlso Not JoinWords.Contains(t(k).U) Then aliasTok = t(k) : k += 1
-            Dim aliasName = If(aliasTok Is Nothing, table.Value, aliasTok.Value)
-            If Not (target.Equals(aliasName, StringComparison.OrdinalIgnoreCase) OrElse target.Equals(table.Value, StringComparison.OrdinalIgnoreCase)) Then Return t
-            Dim r As New List(Of Tok) From {t(0), table}
-            If aliasTok IsNot Nothing Then r.Add(W("AS")) : r.Add(aliasTok)
-            ' SET list without alias qualifiers on the assigned columns
-            Dim i = setIdx
-            While i < f
-                If (t(i - 1).U = "SET" OrElse t(i - 1).U = ",") AndAlso i + 3 < f AndAlso t(i).IsName() AndAlso t(i + 1).U = "." AndAlso t(i + 3).U = "=" Then
-                    r.Add(New Tok(t(i + 2).Kind, t(i + 2).Text, t(i + 2).Value, True)) : i += 3 : Continue While
-                End If
-                r.Add(t(i)) : i += 1
-            End While
-            Dim rest = t.Skip(k).ToList()
-            Dim wIdx = IndexAtDepth0(rest, "WHERE", 0)
-            Dim where As List(Of Tok) = If(wIdx < 0, New List(Of Tok), rest.Skip(wIdx + 1).ToList())
-            Dim joins = If(wIdx < 0, rest, rest.Take(wIdx).ToList())
-            Dim conds As New List(Of List(Of Tok))
-            If joins.Count > 0 AndAlso joins(0).U = "," Then
-                joins.RemoveAt(0)
-            ElseIf joins.Count > 0 Then
-                While joins.Count > 0 AndAlso joins(0).U <> "JOIN" : joins.RemoveAt(0) : End While
-                If joins.Count > 0 Then joins.RemoveAt(0)
-                Dim onIdx = IndexAtDepth0(joins, "ON", 0)
-                If onIdx > 0 Then
-                    Dim e = onIdx + 1, d = 0
-                    While e < joins.Count
-                        If joins(e).U = "(" Then d += 1
-                        If joins(e).U = ")" Then d -= 1
-                        If d = 0 AndAlso JoinWords.Contains(joins(e).U) AndAlso joins(e).U <> "," AndAlso joins(e).U <> "ON" Then Exit While
-                        e += 1
-                    End While
-                    conds.Add(joins.GetRange(onIdx + 1, e - onIdx - 1))
-                    joins.RemoveRange(onIdx, e - onIdx)
-                End If
-            End If
-            If where.Count > 0 Then conds.Add(where)
-            If joins.Count > 0 Then r.Add(W("FROM")) : r.AddRange(joins)
-            If conds.Count > 0 Then
-                r.Add(W("WHERE"))
-                For ci = 0 To conds.Count - 1
-                    If ci > 0 Then r.Add(W("AND"))
-                    r.Add(P("(", True)) : r.AddRange(conds(ci)) : r.Add(P(")"))
-                Next
-            End If
-            Return r
-        End Function
-
-        ''' <summary>DELETE a FROM t a JOIN ... WHERE w becomes DELETE FROM t WHERE rowid IN (SELECT a.rowid FROM t a JOIN ... WHERE w).</summary>
-        Private Function DeleteFrom(t As List(Of Tok)) As List(Of Tok)
-            Dim first = If(t.Count > 1 AndAlso t(1).U = "FROM", 2, 1)
-            Dim f = IndexAtDepth0(t, "FROM", first + 1)
-            If f < 0 OrElse f + 1 >= t.Count Then Return t
-            Dim target = t(first).Value
-            Dim table = t(f + 1)
-            Dim k = f + 2
-            If k < t.Count AndAlso t(k).U = "AS" Then k += 1
-            Dim aliasName = If(k < t.Count AndAlso t(k).IsName() AndAlso Not JoinWords.Contains(t(k).U), t(k).Value, table.Value)
-            Dim tableName = table.Value
-            If Not target.Equals(aliasName, StringComparison.OrdinalIgnoreCase) AndAlso Not target.Equals(tableName, StringComparison.OrdinalIgnoreCase) Then Return t
-            Dim r = Seq(t(0), "FROM", table, "WHERE", "rowid", "IN", P("(", True), "SELECT", New Tok("Q"c, """" & aliasName.Replace("""", """""") & """", aliasName, True), P("."), New Tok("W"c, "rowid", "rowid", False))
-            r.AddRange(t.Skip(f))
-            r.Add(P(")"))
-            Return r
-        End Function
-
         Private Function IsCharType(type As String) As Boolean
             type = type.ToUpperInvariant()
-            Return type.Contains("CHAR") OrElse type.Contains("TEXT") OrElse type = "SYSNAME" OrElse type = "XML" OrElse type = "UNIQUEIDENTIFIER"
+            Return type.Contains("CHAR") OrElse type.Contains("TEXT")
         End Function
 
         ''' <summary>IDENTITY(1,1) becomes INTEGER PRIMARY KEY AUTOINCREMENT; text columns compare without case.</summary>
@@ -454,25 +280,8 @@ Namespace SqlServerStandIn
             Next
             Dim final As New List(Of List(Of Tok))
             For Each d In outDefs
-                Dim u0 = d(0).U
-                Dim isConstraint = u0 = "CONSTRAINT" OrElse u0 = "PRIMARY" OrElse u0 = "UNIQUE" OrElse u0 = "FOREIGN" OrElse u0 = "CHECK"
-                Dim nd As New List(Of Tok)
-                Dim k = 0
-                While k < d.Count
-                    Dim x = d(k)
-                    If x.U = "CLUSTERED" OrElse x.U = "NONCLUSTERED" Then k += 1 : Continue While
-                    If x.U = "WITH" AndAlso k + 1 < d.Count AndAlso d(k + 1).U = "(" Then k = Match(d, k + 1) + 1 : Continue While
-                    If x.U = "ON" AndAlso k + 1 < d.Count AndAlso d(k + 1).Value.ToUpperInvariant() = "PRIMARY" Then k += 2 : Continue While
-                    If x.U = "COLLATE" AndAlso k + 1 < d.Count Then nd.Add(x) : nd.Add(W("NOCASE")) : k += 2 : Continue While
-                    If x.U = "(" AndAlso k + 2 < d.Count AndAlso d(k + 1).U = "MAX" Then k += 3 : Continue While
-                    nd.Add(x) : k += 1
-                End While
-                If isConstraint AndAlso identityCol IsNot Nothing AndAlso nd.Any(Function(x) x.U = "PRIMARY") Then
-                    Dim cols = nd.Where(Function(x) x.IsName() AndAlso x.U <> "CONSTRAINT" AndAlso x.U <> "PRIMARY" AndAlso x.U <> "KEY" AndAlso x.U <> "ASC" AndAlso x.U <> "DESC").Skip(If(u0 = "CONSTRAINT", 1, 0)).ToList()
-                    If cols.Count = 1 AndAlso cols(0).Value.Equals(identityCol, StringComparison.OrdinalIgnoreCase) Then Continue For
-                End If
-                If Not isConstraint AndAlso nd.Count >= 2 AndAlso nd(1).Kind = "Q"c Then nd(1) = W(nd(1).Value)
-                If Not isConstraint AndAlso nd.Count >= 2 AndAlso IsCharType(nd(1).Value) AndAlso Not nd.Any(Function(x) x.U = "COLLATE") Then
+                Dim nd As New List(Of Tok)(d)
+                If nd.Count >= 2 AndAlso IsCharType(nd(1).Value) Then
                     nd.Add(W("COLLATE")) : nd.Add(W("NOCASE"))
                 End If
                 final.Add(nd)
@@ -483,11 +292,10 @@ Namespace SqlServerStandIn
                 r.AddRange(final(di))
             Next
             r.Add(P(")"))
-            ' table options after the definitions (ON [PRIMARY], TEXTIMAGE_ON [PRIMARY]) are dropped
             Return r
         End Function
 
-        ''' <summary>Rewrites functions, TOP, table hints and string + at one level, recursing into parentheses.</summary>
+        ''' <summary>Rewrites functions, TOP and string + at one level, recursing into parentheses.</summary>
         Private Function Rewrite(toks As List(Of Tok), ctx As Context) As List(Of Tok)
             Dim r As New List(Of Tok)
             Dim limit As List(Of Tok) = Nothing
@@ -509,14 +317,9 @@ Namespace SqlServerStandIn
                 If u = "(" Then
                     Dim close = Match(toks, i)
                     Dim inner = toks.GetRange(i + 1, close - i - 1)
-                    Dim prevU = If(r.Count > 0, r(r.Count - 1).U, "")
-                    If prevU = "WITH" AndAlso inner.Count > 0 AndAlso TableHints.Contains(inner(0).U) Then
-                        r.RemoveAt(r.Count - 1)
-                    Else
-                        r.Add(t)
-                        r.AddRange(Rewrite(inner, ctx))
-                        r.Add(toks(close))
-                    End If
+                    r.Add(t)
+                    r.AddRange(Rewrite(inner, ctx))
+                    r.Add(toks(close))
                     i = close + 1
                     Continue While
                 End If
@@ -530,16 +333,8 @@ Namespace SqlServerStandIn
                         limit = New List(Of Tok) From {toks(i)}
                         i += 1
                     End If
-                    If i < toks.Count AndAlso toks(i).U = "PERCENT" Then i += 1
-                    If i + 1 < toks.Count AndAlso toks(i).U = "WITH" AndAlso toks(i + 1).U = "TIES" Then i += 2
                     Continue While
                 End If
-                If u = "CLUSTERED" OrElse u = "NONCLUSTERED" Then i += 1 : Continue While
-                If u = "ON" AndAlso i + 1 < toks.Count AndAlso toks(i + 1).Value.ToUpperInvariant() = "PRIMARY" AndAlso toks(i + 1).Kind = "Q"c Then i += 2 : Continue While
-                If t.Kind = "V"c AndAlso (t.Value = "@@identity") Then r.Add(W("last_insert_rowid()", t.Space)) : i += 1 : Continue While
-                If t.Kind = "V"c AndAlso (t.Value = "@@rowcount") Then r.Add(W("changes()", t.Space)) : i += 1 : Continue While
-                If t.Kind = "V"c AndAlso (t.Value = "@@version") Then r.Add(New Tok("S"c, "'Microsoft SQL Server (SQLite stand-in)'", "", t.Space)) : i += 1 : Continue While
-                If u = "CURRENT_TIMESTAMP" Then r.Add(W("GETDATE()", t.Space)) : i += 1 : Continue While
                 r.Add(t) : i += 1
             End While
             If limit IsNot Nothing Then
@@ -578,36 +373,7 @@ Namespace SqlServerStandIn
             Dim call1 = Function(name As String, a As List(Of Tok)) Seq(New Tok("W"c, name, name, fn.Space), P("("), a, P(")"))
             Select Case u
                 Case "ISNULL" : Return call1("IFNULL", ArgList(args, ctx))
-                Case "LEFT", "RIGHT" : Return call1("__" & u, ArgList(args, ctx))
                 Case "SCOPE_IDENTITY" : Return Seq(New Tok("W"c, "last_insert_rowid()", "", fn.Space))
-                Case "COUNT_BIG" : Return call1("COUNT", ArgList(args, ctx))
-                Case "GETUTCDATE" : Return call1("GETUTCDATE", New List(Of Tok))
-                Case "DATEADD", "DATEDIFF", "DATEPART", "DATENAME"
-                    If args.Count > 0 AndAlso args(0).Count = 1 Then
-                        Dim part = args(0)(0).Value
-                        Dim rest = ArgList(args.Skip(1).ToList(), ctx)
-                        Return call1(u, Seq(New Tok("S"c, "'" & part & "'", part, False), P(","), rest))
-                    End If
-                Case "CONVERT", "TRY_CONVERT"
-                    If args.Count >= 2 Then
-                        Dim type = Join(args(0)).Replace("""", "")
-                        Return call1("__CONVERT", Seq(New Tok("S"c, "'" & type & "'", type, False), P(","), ArgList(args.Skip(1).ToList(), ctx)))
-                    End If
-                Case "CAST", "TRY_CAST"
-                    Dim asIdx = -1, d = 0
-                    For k = 0 To inner.Count - 1
-                        If inner(k).U = "(" Then d += 1
-                        If inner(k).U = ")" Then d -= 1
-                        If d = 0 AndAlso inner(k).U = "AS" Then asIdx = k
-                    Next
-                    If asIdx > 0 Then
-                        Dim type = Join(inner.Skip(asIdx + 1)).Replace("""", "")
-                        Return call1("__CONVERT", Seq(New Tok("S"c, "'" & type & "'", type, False), P(","), Rewrite(inner.Take(asIdx).ToList(), ctx)))
-                    End If
-                Case "OBJECT_ID"
-                    If args.Count >= 1 Then
-                        Return Seq(New Tok("P"c, "(", "(", fn.Space), "SELECT name FROM sqlite_master WHERE type IN ('table','view','index','trigger') AND name = __OBJNAME(", Rewrite(args(0), ctx), P(")"), "COLLATE NOCASE", P(")"))
-                    End If
             End Select
             Return Nothing
         End Function
@@ -656,8 +422,6 @@ Namespace SqlServerStandIn
             Dim t = toks(s)
             If t.Kind = "S"c Then Return True
             If t.Kind = "V"c Then Return ctx.ParamKinds.ContainsKey(t.Value) AndAlso ctx.ParamKinds(t.Value) = "string"
-            If t.Kind = "W"c AndAlso TextFunctions.Contains(t.U) Then Return True
-            If t.Kind = "W"c AndAlso t.U = "__CONVERT" AndAlso s + 2 < toks.Count Then Return IsCharType(toks(s + 2).Value)
             Return False
         End Function
 
