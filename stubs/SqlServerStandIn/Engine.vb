@@ -298,18 +298,10 @@ Namespace SqlServerStandIn
             Dim c As New ColumnInfo With {.Name = name, .Kind = "auto"}
             Dim d = If(decl, "").ToUpperInvariant()
             If d = "INTEGER" OrElse d = "REAL" OrElse d = "TEXT" OrElse d = "BLOB" OrElse d = "" Then Return c
-            If d.Contains("BIGINT") Then
-                c.Kind = "bigint"
-            ElseIf d.Contains("SMALLINT") Then
-                c.Kind = "smallint"
-            ElseIf d.Contains("TINYINT") Then
-                c.Kind = "tinyint"
-            ElseIf d.Contains("BIT") Then
+            If d.Contains("BIT") Then
                 c.Kind = "bit"
             ElseIf d.Contains("INT") Then
                 c.Kind = "int"
-            ElseIf d.Contains("MONEY") Then
-                c.Kind = "money"
             ElseIf d.Contains("DEC") OrElse d.Contains("NUMERIC") Then
                 c.Kind = "decimal" : c.Precision = 18 : c.Scale = 0
                 If d.Contains("(") Then
@@ -317,14 +309,10 @@ Namespace SqlServerStandIn
                     Integer.TryParse(a(0).Trim(), c.Precision)
                     If a.Length > 1 Then Integer.TryParse(a(1).Trim(), c.Scale)
                 End If
-            ElseIf d.Contains("FLOAT") OrElse d.Contains("DOUBLE") OrElse d.Contains("REAL") Then
-                c.Kind = "float"
             ElseIf d.Contains("DATE") OrElse d.Contains("TIME") Then
                 c.Kind = "datetime"
-            ElseIf d.Contains("CHAR") OrElse d.Contains("TEXT") OrElse d.Contains("CLOB") OrElse d.Contains("XML") OrElse d.Contains("UNIQUEIDENTIFIER") OrElse d.Contains("SYSNAME") Then
+            ElseIf d.Contains("CHAR") OrElse d.Contains("TEXT") Then
                 c.Kind = "nvarchar"
-            ElseIf d.Contains("BINARY") OrElse d.Contains("IMAGE") OrElse d.Contains("BLOB") Then
-                c.Kind = "varbinary"
             End If
             Return c
         End Function
@@ -344,8 +332,6 @@ Namespace SqlServerStandIn
                     c.Scale = vals.Select(Function(v) Math.Min(10, BitConverter.GetBytes(Decimal.GetBits(Convert.ToDecimal(v, Inv))(3))(2))).Max()
                 ElseIf vals.All(Function(v) TypeOf v Is String AndAlso IsoDate.IsMatch(CStr(v))) Then
                     c.Kind = "datetime"
-                ElseIf vals.All(Function(v) TypeOf v Is Byte()) Then
-                    c.Kind = "varbinary"
                 Else
                     c.Kind = "nvarchar"
                 End If
@@ -360,25 +346,20 @@ Namespace SqlServerStandIn
             If Functions.IsNull(v) Then Return DBNull.Value
             Try
                 Select Case c.Kind
-                    Case "int", "bigint", "smallint", "tinyint"
+                    Case "int", "bigint"
                         If TypeOf v Is String Then Return CLng(Math.Truncate(Double.Parse(CStr(v), Inv)))
                         Return Convert.ToInt64(If(TypeOf v Is Double, Math.Truncate(CDbl(v)), v), Inv)
                     Case "bit"
                         If TypeOf v Is String Then Return CStr(v) = "1" OrElse CStr(v).Equals("true", StringComparison.OrdinalIgnoreCase)
                         Return Convert.ToDouble(v, Inv) <> 0
-                    Case "float"
-                        Return Convert.ToDouble(v, Inv)
-                    Case "decimal", "money"
+                    Case "decimal"
                         If TypeOf v Is String Then Return Decimal.Parse(CStr(v), NumberStyles.Float, Inv)
                         Return Convert.ToDecimal(v, Inv)
                     Case "datetime"
                         Dim d = Functions.ToDate(v)
                         Return If(d Is Nothing, CObj(DBNull.Value), CObj(d.Value))
-                    Case "varbinary"
-                        Return If(TypeOf v Is Byte(), v, Encoding.UTF8.GetBytes(Convert.ToString(v, Inv)))
                     Case Else
                         If TypeOf v Is Double Then Return CDbl(v).ToString("0.############", Inv)
-                        If TypeOf v Is Byte() Then Return Encoding.UTF8.GetString(CType(v, Byte()))
                         Return Convert.ToString(v, Inv)
                 End Select
             Catch ex As FormatException

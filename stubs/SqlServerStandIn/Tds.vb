@@ -4,7 +4,7 @@ Namespace SqlServerStandIn
     ''' <summary>A column of a result set as sent in COLMETADATA.</summary>
     Public Class ColumnInfo
         Public Name As String
-        Public Kind As String ' int, bigint, smallint, tinyint, bit, float, decimal, money, datetime, nvarchar, varbinary
+        Public Kind As String ' int, bigint, bit, decimal, datetime, nvarchar
         Public Precision As Integer = 38
         Public Scale As Integer = 0
         Public IsMax As Boolean
@@ -156,14 +156,9 @@ Namespace SqlServerStandIn
                 Select Case c.Kind
                     Case "int" : B(&H26) : B(4)
                     Case "bigint" : B(&H26) : B(8)
-                    Case "smallint" : B(&H26) : B(2)
-                    Case "tinyint" : B(&H26) : B(1)
                     Case "bit" : B(&H68) : B(1)
-                    Case "float" : B(&H6D) : B(8)
-                    Case "money" : B(&H6E) : B(8)
                     Case "decimal" : B(&H6A) : B(17) : B(c.Precision) : B(c.Scale)
                     Case "datetime" : B(&H6F) : B(8)
-                    Case "varbinary" : B(&HA5) : U16(&HFFFF)
                     Case Else
                         B(&HE7) : U16(If(c.IsMax, &HFFFF, 8000)) : Bytes(Collation)
                 End Select
@@ -178,23 +173,15 @@ Namespace SqlServerStandIn
                 Dim isNull = v Is Nothing OrElse TypeOf v Is DBNull
                 Dim c = cols(i)
                 Select Case c.Kind
-                    Case "int", "bigint", "smallint", "tinyint"
+                    Case "int", "bigint"
                         If isNull Then B(0) : Continue For
                         Dim l = Convert.ToInt64(v)
                         Select Case c.Kind
                             Case "int" : B(4) : I32(CInt(l))
                             Case "bigint" : B(8) : I64(l)
-                            Case "smallint" : B(2) : U16(CInt(l))
-                            Case Else : B(1) : B(CInt(l))
                         End Select
                     Case "bit"
                         If isNull Then B(0) Else B(1) : B(If(CBool(v), 1, 0))
-                    Case "float"
-                        If isNull Then B(0) Else B(8) : Bytes(BitConverter.GetBytes(CDbl(v)))
-                    Case "money"
-                        If isNull Then B(0) : Continue For
-                        Dim m = CLng(Math.Round(CDec(v) * 10000D))
-                        B(8) : I32(CInt(m >> 32)) : I32(CInt(m And &HFFFFFFFFL))
                     Case "decimal"
                         If isNull Then B(0) : Continue For
                         Dim d = Math.Round(CDec(v), Math.Min(c.Scale, 28), MidpointRounding.AwayFromZero)
@@ -210,12 +197,6 @@ Namespace SqlServerStandIn
                         Dim ticks = CLng(Math.Round(dt.TimeOfDay.TotalMilliseconds * 0.3))
                         If ticks > 25919999 Then ticks = 25919999
                         B(8) : I32(days) : I32(CInt(ticks))
-                    Case "varbinary"
-                        If isNull Then I64(-1) : Continue For
-                        Dim bytesV = CType(v, Byte())
-                        I64(bytesV.Length)
-                        If bytesV.Length > 0 Then I32(bytesV.Length) : Bytes(bytesV)
-                        I32(0)
                     Case Else
                         If c.IsMax Then
                             If isNull Then I64(-1) : Continue For
@@ -281,54 +262,21 @@ Namespace SqlServerStandIn
             Dim t = B()
             kind = "number"
             Select Case t
-                Case &H26, &H68, &H6D, &H6E, &H6F, &H24, &H7A, &H3A, &H3C, &H3D, &H3E, &H38, &H34, &H30, &H32, &H3B, &H7F
-                    Dim maxLen As Integer
-                    Dim fixedLen = 0
-                    Select Case t
-                        Case &H30 : fixedLen = 1 : t = &H26 ' INT1
-                        Case &H34 : fixedLen = 2 : t = &H26 ' INT2
-                        Case &H38 : fixedLen = 4 : t = &H26 ' INT4
-                        Case &H7F : fixedLen = 8 : t = &H26 ' INT8
-                        Case &H32 : fixedLen = 1 : t = &H68 ' BIT
-                        Case &H3B : fixedLen = 4 : t = &H6D ' REAL
-                        Case &H3E : fixedLen = 8 : t = &H6D ' FLOAT
-                        Case &H3C : fixedLen = 8 : t = &H6E ' MONEY
-                        Case &H7A : fixedLen = 4 : t = &H6E ' SMALLMONEY
-                        Case &H3D : fixedLen = 8 : t = &H6F ' DATETIME
-                        Case &H3A : fixedLen = 4 : t = &H6F ' SMALLDATETIME
-                    End Select
-                    If fixedLen = 0 Then maxLen = B()
-                    Dim len = If(fixedLen > 0, fixedLen, B())
+                Case &H26, &H68, &H6F ' int, bit, datetime
+                    Dim maxLen = B()
+                    Dim len = B()
                     If len = 0 Then Return DBNull.Value
                     Select Case t
                         Case &H26
-                            Select Case len
-                                Case 1 : Return CLng(B())
-                                Case 2 : Pos += 2 : Return CLng(BitConverter.ToInt16(Data, Pos - 2))
-                                Case 4 : Return CLng(I32())
-                                Case Else : Return I64()
-                            End Select
+                            If len = 4 Then Return CLng(I32())
+                            Return I64()
                         Case &H68 : Return CLng(If(B() <> 0, 1, 0))
-                        Case &H6D
-                            If len = 4 Then Pos += 4 : Return CDbl(BitConverter.ToSingle(Data, Pos - 4))
-                            Pos += 8 : Return BitConverter.ToDouble(Data, Pos - 8)
-                        Case &H6E
-                            If len = 4 Then Return CDec(I32()) / 10000D
-                            Dim hi = CLng(I32()) : Dim lo = CLng(U32())
-                            Return CDec((hi << 32) Or lo) / 10000D
-                        Case &H6F
+                        Case Else
                             kind = "date"
-                            If len = 4 Then
-                                Dim d = U16() : Dim m = U16()
-                                Return New DateTime(1900, 1, 1).AddDays(d).AddMinutes(m)
-                            End If
                             Dim days = I32() : Dim ticks = U32()
                             Return New DateTime(1900, 1, 1).AddDays(days).AddMilliseconds(Math.Round(ticks / 0.3))
-                        Case Else ' uniqueidentifier
-                            kind = "string"
-                            Return New Guid(Take(16)).ToString().ToUpperInvariant()
                     End Select
-                Case &H6A, &H6C, &H37, &H3F ' decimal / numeric
+                Case &H6A, &H6C ' decimal / numeric
                     B() : B() : Dim scale = B()
                     Dim len = B()
                     If len = 0 Then Return DBNull.Value
@@ -337,27 +285,9 @@ Namespace SqlServerStandIn
                     Dim big As New Numerics.BigInteger(mant.Concat({CByte(0)}).ToArray())
                     Dim d = CDec(big) / CDec(Numerics.BigInteger.Pow(10, scale))
                     Return If(sign = 0, -d, d)
-                Case &H28 ' date
-                    kind = "date"
-                    Dim len = B()
-                    If len = 0 Then Return DBNull.Value
-                    Return New DateTime(1, 1, 1).AddDays(ReadInt(3))
-                Case &H29, &H2A, &H2B ' time, datetime2, datetimeoffset
-                    kind = "date"
-                    Dim scale = B()
-                    Dim len = B()
-                    If len = 0 Then Return DBNull.Value
-                    Dim tlen = If(scale <= 2, 3, If(scale <= 4, 4, 5))
-                    Dim units = ReadInt(tlen)
-                    Dim time = TimeSpan.FromTicks(CLng(units * Math.Pow(10, 7 - scale)))
-                    If t = &H29 Then Return New DateTime(1900, 1, 1).Add(time)
-                    Dim dt = New DateTime(1, 1, 1).AddDays(ReadInt(3)).Add(time)
-                    If t = &H2B Then dt = dt.AddMinutes(BitConverter.ToInt16(Take(2), 0))
-                    Return dt
-                Case &HE7, &HA7, &HAF, &HEF, &HA5, &HAD ' nvarchar, varchar, char, nchar, varbinary, binary
+                Case &HE7 ' nvarchar
                     Dim maxLen = U16()
-                    Dim isBin = (t = &HA5 OrElse t = &HAD)
-                    If Not isBin Then Take(5)
+                    Take(5)
                     Dim raw As Byte()
                     If maxLen = &HFFFF Then
                         raw = Plp()
@@ -365,34 +295,12 @@ Namespace SqlServerStandIn
                         Dim len = U16()
                         raw = If(len = &HFFFF, Nothing, Take(len))
                     End If
-                    If raw Is Nothing Then
-                        kind = If(isBin, "binary", "string")
-                        Return DBNull.Value
-                    End If
-                    If isBin Then kind = "binary" : Return raw
                     kind = "string"
-                    Return If(t = &HE7 OrElse t = &HEF, Encoding.Unicode.GetString(raw), Encoding.Latin1.GetString(raw))
-                Case &H63, &H23, &H22 ' ntext, text, image
-                    U32()
-                    If t <> &H22 Then Take(5)
-                    Dim len = I32()
-                    If len = -1 Then kind = "string" : Return DBNull.Value
-                    Dim raw = Take(len)
-                    If t = &H22 Then kind = "binary" : Return raw
-                    kind = "string"
-                    Return If(t = &H63, Encoding.Unicode.GetString(raw), Encoding.Latin1.GetString(raw))
+                    If raw Is Nothing Then Return DBNull.Value
+                    Return Encoding.Unicode.GetString(raw)
                 Case Else
                     Throw New NotSupportedException("parameter type 0x" & t.ToString("X2"))
             End Select
-        End Function
-
-        Private Function ReadInt(n As Integer) As Long
-            Dim v As Long = 0
-            For i = 0 To n - 1
-                v = v Or (CLng(Data(Pos + i)) << (8 * i))
-            Next
-            Pos += n
-            Return v
         End Function
     End Class
 
