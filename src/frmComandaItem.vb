@@ -278,6 +278,7 @@ Public Class frmComandaItem
         dtgPedido.Columns("QtdItem").HeaderText = "Qtd"
         dtgPedido.Columns("ValItem").HeaderText = "Valor"
         dtgPedido.Columns("ValTotal").HeaderText = "Total"
+        dtgPedido.Columns("ValTotal").DefaultCellStyle.Format = "N2"
     End Sub
 
     Private Sub Excluir(ByVal Codigo As Integer)
