@@ -76,7 +76,6 @@ Public Class frmBaixaMovimento
             If MsgBox("Deseja realmente efetuar esta baixa? esta ação nao terá volta", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 ExecutaComando("UPDATE Movimento SET StaMovimento = 3, DatBaixa = GETDATE() WHERE CodMovimento = @CodMovimento", _
                                New SqlClient.SqlParameter("@CodMovimento", CInt(Split(CStr(Me.cboMovimento.SelectedItem), " / ")(1))))
-                MsgBox("Baixa efetuada com sucesso!", MsgBoxStyle.Information)
             End If
             Call AtualizaCombos()
 

@@ -230,7 +230,6 @@ Public Class frmFecharCaixa
                     New SqlClient.SqlParameter("@ValTotalGeral", CDec(lblTotalGeral.Text)), New SqlClient.SqlParameter("@ValTroco", CDec(lblTroco.Text)), _
                     New SqlClient.SqlParameter("@ValPago", CDec(lblValor.Text)), New SqlClient.SqlParameter("@ValLancamentos", CDec(lblLancamentos.Text)), _
                     New SqlClient.SqlParameter("@ValTotalCaixa", CDec(lblTotalGeralCaixa.Text)), New SqlClient.SqlParameter("@CodMovimento", cboMovimentoAtual.SelectedValue))
-                MsgBox("Caixa fechado com sucesso!", MsgBoxStyle.Information)
                 Inicial.VerificaMovimento(True)
                 limpar()
                 Movimentos()

@@ -211,18 +211,16 @@ Public Class frmItem
             Exit Sub
         End If
 
-        If MsgBox("Deseja realmente desativar o item " & txtItem.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Try
-                Call VerificaEstoque(CInt(lblCodigo.Text))
-                ExecutaComando("UPDATE Item SET StaItem = 2 WHERE CodItem = @CodItem", New SqlParameter("@CodItem", CInt(lblCodigo.Text)))
-                Call Limpar()
-                Call Listar(cboFiltro.SelectedValue, txtFiltroDescricao.Text)
-            Catch ex As Exception
-                Dim Util As New oUtil
-                Util.GravaErro("Cadastro de Item - btnExcluir Click", ex.Message, ex.StackTrace)
-                MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
-            End Try
-        End If
+        Try
+            Call VerificaEstoque(CInt(lblCodigo.Text))
+            ExecutaComando("DELETE FROM Item WHERE CodItem = @CodItem", New SqlParameter("@CodItem", CInt(lblCodigo.Text)))
+            Call Limpar()
+            Call Listar(cboFiltro.SelectedValue, txtFiltroDescricao.Text)
+        Catch ex As Exception
+            Dim Util As New oUtil
+            Util.GravaErro("Cadastro de Item - btnExcluir Click", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub btnExibir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExibir.Click

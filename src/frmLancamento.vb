@@ -30,7 +30,6 @@ Public Class frmLancamento
                 ExecutaComando("UPDATE Lancamento SET DesLancamento = @DesLancamento, ValLancamento = @ValLancamento WHERE CodLancamento = @CodLancamento", _
                                New SqlParameter("@DesLancamento", txtItem.Text.Trim), New SqlParameter("@ValLancamento", CDec(txtValor.Text)), New SqlParameter("@CodLancamento", CInt(lblCodigo.Text)))
             End If
-            MsgBox("Lançamento gravado com sucesso!", MsgBoxStyle.Information)
             Limpar()
             Listar(cboMovimentoAtual.SelectedValue)
         Catch ex As Exception

@@ -102,7 +102,6 @@ Public Class CaixaTests
                           f.btnImprimir.PerformClick()
                           Assert.Equal("Relatorio impresso com sucesso!", UltimaMensagem())
                           f.btnGravar.PerformClick()
-                          Assert.Contains("Caixa fechado com sucesso!", Mensagens)
                           f.Close()
                       End Sub)
         Dim texto = File.ReadAllText(impressora)

@@ -28,7 +28,7 @@ Public Class EstoqueTests
     End Function
 
     <Fact>
-    Public Sub ItemGravadoAlteradoFiltradoEDesativado()
+    Public Sub ItemGravadoAlteradoFiltradoEExcluido()
         Banco.Novo()
         Tela.Executar(Sub()
                           Limpar()
@@ -62,12 +62,12 @@ Public Class EstoqueTests
                           Assert.Equal({"Lavagem"}, Coluna(f.dtgPesquisa, "NomItem"))
                           f.cboFiltro.SelectedValue = 0 : f.txtFiltroDescricao.Text = "erv" : f.btnFiltrar.PerformClick()
                           Assert.Equal({"Cerveja"}, Coluna(f.dtgPesquisa, "NomItem"))
-                          ' Deactivated: the item's stock rows go with it.
+                          ' Deleted: the item's stock rows go with it.
                           Evento(f, "dtgPesquisa_CellContentDoubleClick", f.dtgPesquisa, New DataGridViewCellEventArgs(0, 0))
                           f.btnExcluir.PerformClick()
-                          Assert.Equal(2, CInt(Banco.Valor("SELECT StaItem FROM Item WHERE CodItem = @C", New SqlParameter("@C", cod))))
+                          Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM Item WHERE CodItem = @C", New SqlParameter("@C", cod))))
                           Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM HistoricoEstoque")))
-                          Assert.Equal({"Inativo"}, Coluna(f.dtgPesquisa, "Status"))
+                          Assert.Empty(Coluna(f.dtgPesquisa, "NomItem"))
                           f.Close()
                       End Sub)
     End Sub

@@ -45,7 +45,6 @@ Public Class RelatoriosTests
     Private Shared Sub FecharCaixa()
         Telas.frmFecharCaixa.Show()
         Telas.frmFecharCaixa.btnGravar.PerformClick()
-        Assert.Contains("Caixa fechado com sucesso!", Mensagens)
         Telas.frmFecharCaixa.Close()
     End Sub
 
