@@ -148,6 +148,9 @@ Public Class frmComandaItem
         txtAcrescimo.Text = IIf(Linha("ValAcrescimo") > 0, FormatNumber(Linha("ValAcrescimo"), 2), "")
         txtValor.Text = IIf(Linha("ValPago") > 0, FormatNumber(Linha("ValPago"), 2), "")
         txtPermanencia.Value = IIf(Linha("QtdPermanencia") < 1, 1, Linha("QtdPermanencia"))
+        ' A typed amount saved without a percentage comes back as a typed amount.
+        chkPorcentagemD.Checked = Linha("PorDesconto") > 0 OrElse Linha("ValDesconto") = 0
+        chkPorcentagemA.Checked = Linha("PorAcrescimo") > 0 OrElse Linha("ValAcrescimo") = 0
     End Sub
 
     Private Sub ListarItens(Optional ByVal Query As String = "")
@@ -505,6 +508,7 @@ Public Class frmComandaItem
         Else
             txtDesconto.Enabled = True
             porDesconto.Enabled = False
+            porDesconto.Value = 0
         End If
     End Sub
 
@@ -514,7 +518,7 @@ Public Class frmComandaItem
             Dim Valor As Decimal = 0
             Valor = CalcularTotal()
 
-            ' The percentage is applied to the current total. A total of 10 with 15% gives 1,50.
+            ' The percentage is applied to the items (CalcularTotal sets it). Items of 10 with 15% give 1,50.
             txtDesconto.Text = FormatNumber(((Valor / 100) * porDesconto.Value), 2)
             ' This reuses the discount box's validation and change refresh without the box having
             ' focus.
@@ -530,7 +534,7 @@ Public Class frmComandaItem
             Dim Valor As Decimal = 0
             Valor = CalcularTotal()
 
-            ' Same rule as the discount. A total of 10 with 10% gives a service fee of 1,00.
+            ' Same rule as the discount. Items of 10 with 10% give a service fee of 1,00.
             txtAcrescimo.Text = FormatNumber(((Valor / 100) * porAcrescimo.Value), 2)
             txtAcrescimo_Leave(Nothing, Nothing)
 
@@ -548,6 +552,7 @@ Public Class frmComandaItem
         Else
             txtAcrescimo.Enabled = True
             porAcrescimo.Enabled = False
+            porAcrescimo.Value = 0
         End If
 
     End Sub
@@ -759,6 +764,7 @@ Public Class frmComandaItem
         Imprimir(lblAcrescimo.Text & ": R$ " & FormatNumber(nullToZero(txtAcrescimo.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
         Imprimir("Total: R$ " & FormatNumber(CalcularTotal(), 2), CType(0, TextoFormatado.TamanhoCaracter))
         Imprimir("Valor Pago: R$ " & FormatNumber(nullToZero(txtValor.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        txtValor_Leave(Nothing, Nothing) ' the change of the total just printed
         Imprimir("Troco: R$ " & lblTroco.Text, CType(0, TextoFormatado.TamanhoCaracter))
 
         For i As Integer = 1 To 3

@@ -87,6 +87,11 @@ Public Class ComandaTests
                                           f.dtgPedido.CurrentCell = f.dtgPedido.Rows(0).Cells("NomItem")
                                           f.btnRemover.PerformClick()
                                           Assert.Equal("30,00", f.lblTotal.Text)
+                                          ' A typed discount after the percentage stays as typed when an item is added.
+                                          f.chkPorcentagemD.Checked = False
+                                          f.txtDesconto.Text = "1,00"
+                                          Adicionar(f, 4, 1)
+                                          Assert.Equal("52,00", f.lblTotal.Text)
                                       End Sub)
                           Dim h = Banco.Consultar("SELECT CodItem, StaAcao, QtdItem FROM HistoricoEstoque ORDER BY CodHistorico").Rows.Cast(Of DataRow)
                           ' Refri out and back, the compound Lanche takes 2 Pao, Lavagem keeps no stock.
