@@ -77,11 +77,12 @@ Public Class frmComandaItem
         Dim Itens As Decimal = CDec(ExecutaEscalar("SELECT ISNULL(SUM(QtdItem * ValItem), 0) FROM ComandaItem WHERE CodComanda = @CodComanda", _
                                                    New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text))))
 
-        ' A percentage applies to the items, so a fee or discount already given does not compound.
-        If chkPorcentagemD.Checked And porDesconto.Value > 0 Then
+        ' In percentage mode the amount is the percentage of the items (a percentage of 0 gives no
+        ' amount), so a fee or discount already given does not compound.
+        If chkPorcentagemD.Checked Then
             txtDesconto.Text = FormatNumber(((Itens / 100) * porDesconto.Value), 2)
         End If
-        If chkPorcentagemA.Checked And porAcrescimo.Value > 0 Then
+        If chkPorcentagemA.Checked Then
             txtAcrescimo.Text = FormatNumber(((Itens / 100) * porAcrescimo.Value), 2)
         End If
 

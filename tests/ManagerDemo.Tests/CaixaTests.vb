@@ -26,6 +26,7 @@ Public Class CaixaTests
                                            f.txtNome.Text = "Cliente " & c(0)
                                            f.lstItens.SelectedValue = 1 : f.txtQtd.Value = c(1) : f.btnAdicionar.PerformClick()
                                            If c(4) = 0 Then f.btnFechar.PerformClick() : Exit Sub
+                                           f.chkPorcentagemD.Checked = False : f.chkPorcentagemA.Checked = False
                                            f.txtDesconto.Text = FormatNumber(c(2), 2) : f.txtAcrescimo.Text = FormatNumber(c(3), 2)
                                            f.cboTipoPagamento.SelectedValue = c(4) : f.txtValor.Text = FormatNumber(c(5), 2)
                                            f.btnFecharComanda.PerformClick()

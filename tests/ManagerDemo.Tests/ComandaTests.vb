@@ -87,6 +87,10 @@ Public Class ComandaTests
                                           f.dtgPedido.CurrentCell = f.dtgPedido.Rows(0).Cells("NomItem")
                                           f.btnRemover.PerformClick()
                                           Assert.Equal("30,00", f.lblTotal.Text)
+                                          ' A percentage set back to 0 leaves no discount.
+                                          f.porDesconto.Value = 0
+                                          f.btnCalcular.PerformClick()
+                                          Assert.Equal("33,00", f.lblTotal.Text)
                                           ' A typed discount after the percentage stays as typed when an item is added.
                                           f.chkPorcentagemD.Checked = False
                                           f.txtDesconto.Text = "1,00"
