@@ -1,15 +1,8 @@
 Imports System.IO
-Imports System.Reflection
 Imports Manager.Demo
 
 ''' <summary>The registries: patios, boxes, patio x box, payment types.</summary>
 Public Class CadastrosTests
-
-    ''' <summary>Double-click on a row of the screen's grid dtgPesquisa, as the user does.</summary>
-    Private Shared Sub DuploClique(ByVal tela As Form, ByVal linha As Integer)
-        Dim grade = tela.Controls.Find("dtgPesquisa", True)(0)
-        tela.GetType().GetMethod("dtgPesquisa_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {grade, New DataGridViewCellEventArgs(0, linha)})
-    End Sub
 
     <Fact>
     Public Sub PatioGravaListaCarregaAlteraEExclui()
@@ -26,7 +19,7 @@ Public Class CadastrosTests
                           f.btnGravar.PerformClick()
                           Assert.Equal(1, f.dtgPesquisa.Rows.Count)
                           Assert.Equal("Ativo", f.dtgPesquisa.Rows(0).Cells("Status").FormattedValue)
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal("Patio A", f.txtPatio.Text)
                           f.txtPatio.Text = "Patio B"
                           f.cboStatus.SelectedValue = 2
@@ -36,7 +29,7 @@ Public Class CadastrosTests
                           Assert.Equal(1, r.Count)
                           Assert.Equal("Patio B", r(0)("NomPatio"))
                           Assert.Equal(2, CInt(r(0)("StaPatio")))
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal(2, CInt(f.cboStatus.SelectedValue))
                           f.btnExcluir.PerformClick()
                           Assert.Equal(0, f.dtgPesquisa.Rows.Count)
@@ -66,7 +59,7 @@ Public Class CadastrosTests
                           Assert.Equal(1, f.dtgPesquisa.Rows.Count)
                           Assert.Equal("Ativo", f.dtgPesquisa.Rows(0).Cells("Status").FormattedValue)
                           Assert.True(f.chkDefault.Checked)
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal("Box 1", f.txtBox.Text)
                           Assert.Equal("Diaria", f.cboItem.Text)
                           Assert.False(f.chkDefault.Checked)
@@ -81,7 +74,7 @@ Public Class CadastrosTests
                           Assert.Equal(2, CInt(r(0)("StaBox")))
                           Assert.Equal(1, CInt(r(0)("CodItem")))
                           Assert.True(CBool(r(0)("ChkDefault")))
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal(2, CInt(f.cboStatus.SelectedValue))
                           f.btnExcluir.PerformClick()
                           Assert.Equal(0, f.dtgPesquisa.Rows.Count)
@@ -114,7 +107,7 @@ Public Class CadastrosTests
                           f.cboBox.SelectedValue = 1
                           f.btnGravar.PerformClick()
                           Assert.Equal(2, f.dtgPesquisa.Rows.Count)
-                          DuploClique(f, 1)
+                          DuploClique(f, f.dtgPesquisa, 1)
                           Assert.Equal("Box 2", f.cboBox.Text)
                           Assert.False(f.cboBox.Enabled)
                           f.btnExcluir.PerformClick()
@@ -140,7 +133,7 @@ Public Class CadastrosTests
                           f.txtTipoPagamento.Text = "Dinheiro"
                           f.btnGravar.PerformClick()
                           Assert.Equal("Ativo", f.dtgPesquisa.Rows(0).Cells("Status").FormattedValue)
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal("Dinheiro", f.txtTipoPagamento.Text)
                           f.txtTipoPagamento.Text = "Cartão"
                           f.cboStatus.SelectedValue = 2
@@ -150,7 +143,7 @@ Public Class CadastrosTests
                           Assert.Equal(1, r.Count)
                           Assert.Equal("Cartão", r(0)("NomTipoPagamento"))
                           Assert.Equal(2, CInt(r(0)("StaTipoPagamento")))
-                          DuploClique(f, 0)
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal(2, CInt(f.cboStatus.SelectedValue))
                           f.btnExcluir.PerformClick()
                           Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM TipoPagamento")))

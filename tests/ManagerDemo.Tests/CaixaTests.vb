@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Reflection
 Imports Manager.Demo
 
 ''' <summary>The cash: entries, the current cash, closing with its report, writing off a session.</summary>
@@ -35,10 +34,6 @@ Public Class CaixaTests
         Next
         Banco.Executar("UPDATE Comanda SET StaComanda = 3 WHERE CodBox = 4")
         Banco.Executar("INSERT INTO Lancamento (CodMovimento, DesLancamento, ValLancamento, DatLancamento) VALUES (1, 'Fundo', 10, GETDATE())")
-    End Sub
-
-    Private Shared Sub DuploClique(ByVal tela As Form, ByVal grid As DataGridView, ByVal linha As Integer)
-        tela.GetType().GetMethod(grid.Name & "_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {grid, New DataGridViewCellEventArgs(0, linha)})
     End Sub
 
     <Fact>

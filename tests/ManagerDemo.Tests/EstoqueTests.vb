@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Reflection
 Imports Manager.Demo
 
 ''' <summary>Items and stock: frmItem, frmEstoque, frmEstoqueComposto, frmConsultaEstoque.</summary>
@@ -18,10 +17,6 @@ Public Class EstoqueTests
     Private Shared Function Estoque(ByVal CodItem As Integer) As Decimal
         Return Global.Manager.ClassManagerDAO.ClassManagerDAO.ObterEstoque(CodItem)
     End Function
-
-    Private Shared Sub Evento(ByVal Tela As Form, ByVal Nome As String, ByVal ParamArray Args() As Object)
-        Tela.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Tela, Args)
-    End Sub
 
     Private Shared Function Coluna(ByVal Grade As DataGridView, ByVal Nome As String) As List(Of String)
         Return Grade.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Nome).FormattedValue)).ToList()
@@ -51,7 +46,7 @@ Public Class EstoqueTests
                           Assert.Equal({"Ativo", "Padrao"}, Coluna(f.dtgPesquisa, "Status"))
                           Assert.Equal({"3,00", ""}, Coluna(f.dtgPesquisa, "Estoque"))
                           ' Loaded by double-click, changed and saved again.
-                          Evento(f, "dtgPesquisa_CellContentDoubleClick", f.dtgPesquisa, New DataGridViewCellEventArgs(0, 0))
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal("Cerveja", f.txtItem.Text)
                           Assert.Equal("7,50", f.txtValor.Text)
                           Assert.True(f.ChkEstoque.Checked)
@@ -63,7 +58,7 @@ Public Class EstoqueTests
                           f.cboFiltro.SelectedValue = 0 : f.txtFiltroDescricao.Text = "erv" : f.btnFiltrar.PerformClick()
                           Assert.Equal({"Cerveja"}, Coluna(f.dtgPesquisa, "NomItem"))
                           ' Deleted: the item's stock rows go with it.
-                          Evento(f, "dtgPesquisa_CellContentDoubleClick", f.dtgPesquisa, New DataGridViewCellEventArgs(0, 0))
+                          DuploClique(f, f.dtgPesquisa, 0)
                           f.btnExcluir.PerformClick()
                           Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM Item WHERE CodItem = @C", New SqlParameter("@C", cod))))
                           Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM HistoricoEstoque")))

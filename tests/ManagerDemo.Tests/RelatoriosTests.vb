@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Reflection
 Imports System.Xml.Linq
 Imports Manager.Demo
 
@@ -64,7 +63,7 @@ Public Class RelatoriosTests
                                        Assert.False(f.btnFechar.Enabled Or f.btnAdicionar.Enabled Or f.lstItens.Enabled)
                                        aberta = f.lblComanda.Text
                                    End Sub)
-        Tela.GetType().GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Tela, Args)
+        Evento(Tela, Handler, Args)
         Assert.Equal(CodComanda, aberta)
         Telas.frmComandaItem = Nothing
     End Sub
@@ -91,7 +90,7 @@ Public Class RelatoriosTests
                           Assert.Equal(3, LinhasExportadas(f.btnExcel))
 
                           Dim i = f.dtgFechamento.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("CodMovimento").Value = 2).Index
-                          f.GetType().GetMethod("dtgFechamento_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dtgFechamento, New DataGridViewCellEventArgs(0, i)})
+                          DuploClique(f, f.dtgFechamento, i)
                           Assert.Equal(3D, CDec(f.dtgItens.Rows(0).Cells("QtdItem").Value))
                           Assert.Equal(30D, CDec(f.dtgFormaPagamento.Rows(0).Cells("ValTotal").Value))
                           Assert.Equal(1, f.dtgLancamentos.Rows.Count)

@@ -99,6 +99,16 @@ Public Module Tela
         End SyncLock
     End Sub
 
+    ''' <summary>Runs a screen's private event handler, as its control would.</summary>
+    Public Sub Evento(ByVal Tela As Form, ByVal Nome As String, ByVal ParamArray Args() As Object)
+        Tela.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Tela, Args)
+    End Sub
+
+    ''' <summary>A double-click on a row of a screen's grid, through its CellContentDoubleClick handler.</summary>
+    Public Sub DuploClique(ByVal Tela As Form, ByVal Grade As DataGridView, ByVal Linha As Integer)
+        Evento(Tela, Grade.Name & "_CellContentDoubleClick", Grade, New DataGridViewCellEventArgs(0, Linha))
+    End Sub
+
     ''' <summary>The last MsgBox text shown, or "".</summary>
     Public Function UltimaMensagem() As String
         SyncLock Respostas
