@@ -317,7 +317,7 @@ Public Class frmComandaItem
                        New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text)))
     End Sub
 
-    Private Sub dtgPedido_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgPedido.CellContentDoubleClick
+    Private Sub dtgPedido_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgPedido.CellDoubleClick
         ' Like a double-click on the item list adds, a double-click on the order removes its line.
         If btnRemover.Enabled Then btnRemover_Click(Nothing, Nothing)
     End Sub

@@ -129,7 +129,7 @@ Public Class frmLancamento
         Movimentos = cboMovimentoAtual.SelectedValue
     End Function
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellContentDoubleClick
+    Private Sub dtgPesquisa_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             If e.RowIndex > -1 Then
                 ' A header double-click gives row index -1 and is ignored.

@@ -65,6 +65,7 @@ Partial Class frmPatioBox
         Me.dtgPesquisa.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.dtgPesquisa.RowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.dtgPesquisa.RowTemplate.Height = 30
         Me.dtgPesquisa.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dtgPesquisa.ShowEditingIcon = False
         Me.dtgPesquisa.Size = New System.Drawing.Size(331, 168)

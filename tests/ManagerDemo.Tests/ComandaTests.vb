@@ -84,8 +84,9 @@ Public Class ComandaTests
                                           f.btnCalcular.PerformClick()
                                           Assert.Equal("39,00", f.lblTotal.Text)
                                           ' Removing the 10,00 of Refri: 30 less 10% plus 3.
+                                          ' A double-click on the order removes its line, as Remover does.
                                           f.dtgPedido.CurrentCell = f.dtgPedido.Rows(0).Cells("NomItem")
-                                          f.btnRemover.PerformClick()
+                                          DuploClique(f, f.dtgPedido, 0)
                                           Assert.Equal("30,00", f.lblTotal.Text)
                                           ' A percentage set back to 0 leaves no discount.
                                           f.porDesconto.Value = 0

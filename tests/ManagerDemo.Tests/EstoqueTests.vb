@@ -138,7 +138,7 @@ Public Class EstoqueTests
                           f.cboComposto.SelectedValue = suco : f.txtValor.Text = "1,00"
                           f.btnGravar.PerformClick()
                           Assert.Equal("Este item já faz parte deste derivado!", UltimaMensagem())
-                          Evento(f, "dtgPesquisa_CellDoubleClick", f.dtgPesquisa, New DataGridViewCellEventArgs(0, 0))
+                          DuploClique(f, f.dtgPesquisa, 0)
                           Assert.Equal("0,50", f.txtValor.Text)
                           f.btnExcluir.PerformClick()
                           Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM ItemComposto")))

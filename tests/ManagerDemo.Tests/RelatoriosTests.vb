@@ -56,14 +56,14 @@ Public Class RelatoriosTests
         Return Linhas
     End Function
 
-    ' Opens a comanda by the double-click handler, checking it comes up read-only.
-    Private Shared Sub AbreSomenteLeitura(ByVal Tela As Form, ByVal Handler As String, ByVal Args As Object(), ByVal CodComanda As String)
+    ' Opens a comanda by a double-click, checking it comes up read-only.
+    Private Shared Sub AbreSomenteLeitura(ByVal DuploClique As Action, ByVal CodComanda As String)
         Dim aberta As String = Nothing
         AoAbrir(Of frmComandaItem)(Sub(f)
                                        Assert.False(f.btnFechar.Enabled Or f.btnAdicionar.Enabled Or f.lstItens.Enabled)
                                        aberta = f.lblComanda.Text
                                    End Sub)
-        Evento(Tela, Handler, Args)
+        DuploClique()
         Assert.Equal(CodComanda, aberta)
         Telas.frmComandaItem = Nothing
     End Sub
@@ -123,7 +123,7 @@ Public Class RelatoriosTests
                           Assert.Equal("", Codigos())
                           f.btnLimpar.PerformClick()
                           f.btnPesquisar.PerformClick()
-                          AbreSomenteLeitura(f, "dtgPesquisa_CellContentDoubleClick", {f.dtgPesquisa, New DataGridViewCellEventArgs(0, 2)}, "4")
+                          AbreSomenteLeitura(Sub() Tela.DuploClique(f, f.dtgPesquisa, 2), "4")
                           f.Close()
                       End Sub)
     End Sub
@@ -141,7 +141,7 @@ Public Class RelatoriosTests
                           Assert.Equal({3, 2, 1}.Select(Function(m) "Movimento " & m & " - " & Format(Today, "dd/MM/yyyy")), Mes.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
                           Dim Comandas = Mes.Nodes(2).Nodes
                           Assert.Equal({"1", "2", "3"}, Comandas.Cast(Of TreeNode).Select(Function(n) n.Text))
-                          AbreSomenteLeitura(f, "TreeView_NodeMouseDoubleClick", {f.TreeView, New TreeNodeMouseClickEventArgs(Comandas(1), MouseButtons.Left, 2, 0, 0)}, "2")
+                          AbreSomenteLeitura(Sub() Evento(f, "TreeView_NodeMouseDoubleClick", f.TreeView, New TreeNodeMouseClickEventArgs(Comandas(1), MouseButtons.Left, 2, 0, 0)), "2")
                           f.Close()
                       End Sub)
     End Sub

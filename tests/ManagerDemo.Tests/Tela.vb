@@ -104,9 +104,9 @@ Public Module Tela
         Tela.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Tela, Args)
     End Sub
 
-    ''' <summary>A double-click on a row of a screen's grid, through its CellContentDoubleClick handler.</summary>
+    ''' <summary>A double-click on a row of a grid, raised as Mono's grid raises it: its CellDoubleClick event.</summary>
     Public Sub DuploClique(ByVal Tela As Form, ByVal Grade As DataGridView, ByVal Linha As Integer)
-        Evento(Tela, Grade.Name & "_CellContentDoubleClick", Grade, New DataGridViewCellEventArgs(0, Linha))
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grade, {New DataGridViewCellEventArgs(0, Linha)})
     End Sub
 
     ''' <summary>The last MsgBox text shown, or "".</summary>
