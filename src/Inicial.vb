@@ -117,14 +117,17 @@ Public Class Inicial
 
     Private Sub mnuPatio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPatio.Click
         frmPatio.ShowDialog()
+        Atualizar()
     End Sub
 
     Private Sub mnuBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBox.Click
         frmBox.ShowDialog()
+        Atualizar()
     End Sub
 
     Private Sub mnuPatioBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPatioBox.Click
         frmPatioBox.ShowDialog()
+        Atualizar()
     End Sub
 
     Private Sub mnuTipoPagamento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTipoPagamento.Click

@@ -89,6 +89,7 @@ Public Class frmComandaItem
         CalcularTotal = Itens + nullToZero(txtAcrescimo.Text) - nullToZero(txtDesconto.Text)
         lblTotal.Text = FormatNumber(CalcularTotal, 2)
         lblDividida.Text = FormatNumber(CalcularTotal / txtQtdCliente.Value, 2)
+        If txtValor.Text <> "" Then lblTroco.Text = FormatNumber((CDbl(txtValor.Text) - CalcularTotal), 2)
     End Function
 
     Private Sub TipoPagamento()

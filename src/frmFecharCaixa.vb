@@ -259,8 +259,8 @@ Public Class frmFecharCaixa
             Imprimir("Data: " & Date.Now)
             Imprimir("----------------------------------------")
             For Each Linha As Label() In {({Label6, lblComandasAbertas}), ({Label2, lblQtdDia}), ({Label5, lblQtdCanceladas}), ({Label8, lblComandasTotal}), _
-                                          ({Label9, lblDescontos}), ({lblAcrescimo, lblAcrescimos}), ({Label1, lblTotalGeral}), ({Label10, lblTroco}), _
-                                          ({Label12, lblValor}), ({Label7, lblLancamentos}), ({Label14, lblTotalGeralCaixa})}
+                                          ({Label9, lblDescontos}), ({lblAcrescimo, lblAcrescimos}), ({Label1, lblValor}), ({Label10, lblTroco}), _
+                                          ({Label12, lblTotalGeral}), ({Label7, lblLancamentos}), ({Label14, lblTotalGeralCaixa})}
                 Imprimir(Linha(0).Text & " " & Linha(1).Text)
             Next
             Imprimir("----------------------------------------")

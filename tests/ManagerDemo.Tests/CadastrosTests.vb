@@ -90,32 +90,38 @@ Public Class CadastrosTests
         Banco.Executar("INSERT INTO Box (NomBox, StaBox) VALUES ('Box 1', 1), ('Box 2', 1)")
         Tela.Executar(Sub()
                           Limpar()
-                          Dim f = Telas.frmPatioBox
-                          f.Show()
-                          f.btnGravar.PerformClick()
-                          Assert.Equal("Selecione o Patio e o Box", UltimaMensagem())
-                          f.btnExcluir.PerformClick()
-                          Assert.Equal("Selecione um registro", UltimaMensagem())
-                          f.cboPatio.SelectedValue = 1
-                          f.cboBox.SelectedValue = 2
-                          f.btnGravar.PerformClick()
-                          Assert.Equal(1, f.dtgPesquisa.Rows.Count)
-                          ' The same pair is stored once.
-                          f.btnGravar.PerformClick()
-                          Assert.Equal("Este Box já está associado a este Patio", UltimaMensagem())
-                          Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM PatioBox WHERE CodPatio = 1 AND CodBox = 2 AND StaPatioBox = 1")))
-                          f.cboBox.SelectedValue = 1
-                          f.btnGravar.PerformClick()
-                          Assert.Equal(2, f.dtgPesquisa.Rows.Count)
-                          DuploClique(f, f.dtgPesquisa, 1)
-                          Assert.Equal("Box 2", f.cboBox.Text)
-                          Assert.False(f.cboBox.Enabled)
-                          f.btnExcluir.PerformClick()
-                          Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM PatioBox")))
-                          Assert.Equal(1, CInt(Banco.Valor("SELECT CodBox FROM PatioBox")))
-                          f.btnExibir.PerformClick()
-                          Assert.True(f.cboBox.Enabled)
-                          f.Close()
+                          Telas.Inicial.Show()
+                          Telas.Inicial.Atualizar()
+                          Assert.Equal("0", Telas.Inicial.lblBoxDisponivel.Text)
+                          AoAbrir(Of frmPatioBox)(Sub(f)
+                                                      f.btnGravar.PerformClick()
+                                                      Assert.Equal("Selecione o Patio e o Box", UltimaMensagem())
+                                                      f.btnExcluir.PerformClick()
+                                                      Assert.Equal("Selecione um registro", UltimaMensagem())
+                                                      f.cboPatio.SelectedValue = 1
+                                                      f.cboBox.SelectedValue = 2
+                                                      f.btnGravar.PerformClick()
+                                                      Assert.Equal(1, f.dtgPesquisa.Rows.Count)
+                                                      ' The same pair is stored once.
+                                                      f.btnGravar.PerformClick()
+                                                      Assert.Equal("Este Box já está associado a este Patio", UltimaMensagem())
+                                                      Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM PatioBox WHERE CodPatio = 1 AND CodBox = 2 AND StaPatioBox = 1")))
+                                                      f.cboBox.SelectedValue = 1
+                                                      f.btnGravar.PerformClick()
+                                                      Assert.Equal(2, f.dtgPesquisa.Rows.Count)
+                                                      DuploClique(f, f.dtgPesquisa, 1)
+                                                      Assert.Equal("Box 2", f.cboBox.Text)
+                                                      Assert.False(f.cboBox.Enabled)
+                                                      f.btnExcluir.PerformClick()
+                                                      Assert.Equal(1, CInt(Banco.Valor("SELECT COUNT(*) FROM PatioBox")))
+                                                      Assert.Equal(1, CInt(Banco.Valor("SELECT CodBox FROM PatioBox")))
+                                                      f.btnExibir.PerformClick()
+                                                      Assert.True(f.cboBox.Enabled)
+                                                  End Sub)
+                          Telas.Inicial.mnuPatioBox.PerformClick()
+                          ' The yard shows the pair left once the screen closes.
+                          Assert.Equal("1", Telas.Inicial.lblBoxDisponivel.Text)
+                          Assert.Single(Telas.Inicial.Controls.Find("btnBox1_1", True))
                       End Sub)
     End Sub
 

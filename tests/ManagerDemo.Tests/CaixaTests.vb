@@ -101,7 +101,7 @@ Public Class CaixaTests
                           f.Close()
                       End Sub)
         Dim texto = File.ReadAllText(impressora)
-        For Each linha In {"Comandas Fechadas: 2", "Valor Total R$: 58,00", "Troco no Caixa R$: 12,00", "Valor Total no Caixa R$: 68,00", "Dinheiro (1): R$ 38,00"}
+        For Each linha In {"Comandas Fechadas: 2", "Valor Total R$: 70,00", "Valor Arrecadado Total R$: 58,00", "Troco no Caixa R$: 12,00", "Valor Total no Caixa R$: 68,00", "Dinheiro (1): R$ 38,00"}
             Assert.Contains(linha, texto)
         Next
         Dim m = Banco.Consultar("SELECT * FROM Movimento WHERE CodMovimento = 1").Rows(0)

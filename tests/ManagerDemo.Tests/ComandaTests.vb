@@ -94,9 +94,13 @@ Public Class ComandaTests
                                           Assert.Equal("33,00", f.lblTotal.Text)
                                           ' A typed discount after the percentage stays as typed when an item is added.
                                           f.chkPorcentagemD.Checked = False
+                                          f.txtValor.Text = "60,00"
                                           f.txtDesconto.Text = "1,00"
+                                          ' The change follows the new total when the discount is left and when an item is added.
+                                          Evento(f, "txtDesconto_Leave", f.txtDesconto, EventArgs.Empty)
+                                          Assert.Equal({"32,00", "28,00"}, {f.lblTotal.Text, f.lblTroco.Text})
                                           Adicionar(f, 4, 1)
-                                          Assert.Equal("52,00", f.lblTotal.Text)
+                                          Assert.Equal({"52,00", "8,00"}, {f.lblTotal.Text, f.lblTroco.Text})
                                       End Sub)
                           Dim h = Banco.Consultar("SELECT CodItem, StaAcao, QtdItem FROM HistoricoEstoque ORDER BY CodHistorico").Rows.Cast(Of DataRow)
                           ' Refri out and back, the compound Lanche takes 2 Pao, Lavagem keeps no stock.
