@@ -804,21 +804,8 @@ Public Class frmComandaItem
         Try
             miniPrinter.NomePorta = LerConfiguracao("cboPortaComunicacao")
 
-            ' The models follow the order of frmConfiguracao's cboImpressora, as its own ConfiguraImpressora maps them.
-            Select Case Array.IndexOf(New String() {"MP20 CI", "MP20 MI", "MP20 TH", "MP2000 CI", "MP2000 TH", "MP2100 TH"}, LerConfiguracao("cboImpressora"))
-                Case 0
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4200TH
-                Case 1
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4000TH
-                Case 2
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2500TH
-                Case 3
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100TH
-                Case 4
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100THNFCe
-                Case 5
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.EPSON
-            End Select
+            ' The saved model's place in frmConfiguracao's cboImpressora list picks it.
+            frmConfiguracao.DefineModelo(miniPrinter, Array.IndexOf(New String() {"MP20 CI", "MP20 MI", "MP20 TH", "MP2000 CI", "MP2000 TH", "MP2100 TH"}, LerConfiguracao("cboImpressora")))
         Catch ex As Exception
             Dim oClasseUtil As New oUtil
             oClasseUtil.GravaErro("Tela Comanda Item - ConfiguraImpressora() ", ex.Message, ex.StackTrace)

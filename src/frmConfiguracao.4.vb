@@ -344,27 +344,32 @@ Partial Public Class frmConfiguracao
         Try
             miniPrinter.NomePorta = CStr(cboPortaComunicacao.SelectedItem)
 
-            ' The case numbers follow the order of the items in cboImpressora, so the list and
-            ' this mapping must change together. An index outside 0 to 5 leaves Modelo as it was.
-            Select Case CInt(cboImpressora.SelectedIndex)
-                Case 0
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4200TH
-                Case 1
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4000TH
-                Case 2
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2500TH
-                Case 3
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100TH
-                Case 4
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100THNFCe
-                Case 5
-                    miniPrinter.Modelo = ModeloImpressoraNaoFiscal.EPSON
-            End Select
+            DefineModelo(miniPrinter, CInt(cboImpressora.SelectedIndex))
         Catch ex As Exception
             Dim metodos As New oUtil
             Call metodos.GravaErro("Tela Inicial - ConfiguraImpressora() ", ex.Message, ex.StackTrace)
             MessageBox.Show(ex.Message, "Impressão", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+    End Sub
+
+    ''' <summary>Sets the printer's model from the index of its item in cboImpressora (frmComandaItem's receipt too).</summary>
+    Friend Shared Sub DefineModelo(ByVal miniPrinter As Bematech.MiniImpressoras.ImpressoraNaoFiscal, ByVal Indice As Integer)
+        ' The case numbers follow the order of the items in cboImpressora, so the list and
+        ' this mapping must change together. An index outside 0 to 5 leaves Modelo as it was.
+        Select Case Indice
+            Case 0
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4200TH
+            Case 1
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP4000TH
+            Case 2
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2500TH
+            Case 3
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100TH
+            Case 4
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.MP2100THNFCe
+            Case 5
+                miniPrinter.Modelo = ModeloImpressoraNaoFiscal.EPSON
+        End Select
     End Sub
 
     Private Function ChecaImpressora() As Boolean
