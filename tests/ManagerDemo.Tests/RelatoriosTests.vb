@@ -57,13 +57,13 @@ Public Class RelatoriosTests
     End Function
 
     ' Opens a comanda by a double-click, checking it comes up read-only.
-    Private Shared Sub AbreSomenteLeitura(ByVal DuploClique As Action, ByVal CodComanda As String)
+    Private Shared Sub AbreSomenteLeitura(ByVal Abrir As Action, ByVal CodComanda As String)
         Dim aberta As String = Nothing
         AoAbrir(Of frmComandaItem)(Sub(f)
                                        Assert.False(f.btnFechar.Enabled Or f.btnAdicionar.Enabled Or f.lstItens.Enabled)
                                        aberta = f.lblComanda.Text
                                    End Sub)
-        DuploClique()
+        Abrir()
         Assert.Equal(CodComanda, aberta)
         Telas.frmComandaItem = Nothing
     End Sub
@@ -123,7 +123,7 @@ Public Class RelatoriosTests
                           Assert.Equal("", Codigos())
                           f.btnLimpar.PerformClick()
                           f.btnPesquisar.PerformClick()
-                          AbreSomenteLeitura(Sub() Tela.DuploClique(f, f.dtgPesquisa, 2), "4")
+                          AbreSomenteLeitura(Sub() DuploClique(f, f.dtgPesquisa, 2), "4")
                           f.Close()
                       End Sub)
     End Sub
