@@ -6,7 +6,7 @@ Public Class frmEstoque
         If lblCodHistorico.Text = "0" Or lblCodHistorico.Text = "" Then
             MsgBox("Selecione um produto", MsgBoxStyle.Critical)
             cboItens.Focus()
-        ElseIf CDbl(txtValor.Text) <= 0 Then
+        ElseIf txtValor.Text = "" OrElse CDbl(txtValor.Text) <= 0 Then
             MsgBox("Selecione uma quantidade", MsgBoxStyle.Critical)
             txtValor.Focus()
         Else

@@ -98,6 +98,10 @@ Public Class EstoqueTests
                           Assert.Equal("Selecione um produto", UltimaMensagem())
                           f.cboItens.SelectedValue = cod
                           Evento(f, "cboItens_Leave", f.cboItens, EventArgs.Empty)
+                          f.txtValor.Text = ""
+                          f.btnGravar.PerformClick()
+                          Assert.Equal("Selecione uma quantidade", UltimaMensagem())
+                          Assert.Equal(0, CInt(Banco.Valor("SELECT COUNT(*) FROM HistoricoEstoque")))
                           f.txtValor.Text = "2,50"
                           f.btnGravar.PerformClick()
                           Assert.Equal(2.5D, Estoque(cod))
