@@ -300,9 +300,9 @@ Public Class ConfiguraBD
             'Deu erro na conexao, verifica usuario, senha
 
             MsgBox("Dados informados estao incorretos!", MsgBoxStyle.Critical)
-            gpSistema.Enabled = False
-            gpAtual.Enabled = True
-            cboServidor.Focus()
+            btnSalvarSair2.Enabled = False
+            gpEdit.Enabled = True
+            txtServidor2.Focus()
         End Try
     End Sub
 

@@ -162,8 +162,8 @@ Public Class ConfiguraBDTests
         Tela.Executar(Sub()
                           Limpar()
                           Banco.Novo()
-                          Dim frm As New ConfiguraBD
-                          frm.Show()
+                          ' A failed test on this tab leaves the first tab's earlier successful test as it was.
+                          Dim frm = Testar(Conexao().Password)
                           frm.TabControl1.SelectedIndex = 1
                           frm.txtServidor2.Text = Conexao().DataSource
                           frm.txtUsuario2.Text = "sa"
@@ -172,6 +172,7 @@ Public Class ConfiguraBDTests
                           frm.btnTestar.PerformClick()
                           Assert.Equal("Dados informados estao incorretos!", UltimaMensagem())
                           Assert.False(frm.btnSalvarSair2.Enabled)
+                          Assert.True(frm.gpSistema.Enabled)
 
                           frm.txtBD2.Text = "Manager"
                           frm.btnTestar.PerformClick()
