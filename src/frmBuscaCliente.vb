@@ -86,10 +86,9 @@ Public Class frmBuscaCliente
                 ListViewResult.Columns.Add(Coluna, 70)
             Next
             For Each Linha As DataRow In Tabela.Rows
-                With ListViewResult.Items.Add(Linha("CodComanda").ToString, 0)
-                    .SubItems.AddRange(New String() {Linha("NomPatio").ToString, Linha("NomBox").ToString, Linha("NomCliente").ToString, _
-                                                     Linha("DesPlaca").ToString, Linha("DatEntrada").ToString})
-                End With
+                ' Whole before it is added, as a list sorted by a column sorts each item as it comes in.
+                ListViewResult.Items.Add(New ListViewItem(New String() {Linha("CodComanda").ToString, Linha("NomPatio").ToString, Linha("NomBox").ToString, _
+                                                                        Linha("NomCliente").ToString, Linha("DesPlaca").ToString, Linha("DatEntrada").ToString}, 0))
             Next
         Catch ex As Exception
             Dim oUtil As New oUtil
@@ -124,7 +123,26 @@ Public Class frmBuscaCliente
                 ListViewResult.Sorting = SortOrder.Ascending
             End If
         End If
+        ListViewResult.ListViewItemSorter = New OrdenaColuna(ColunaSelecionada, ListViewResult.Sorting)
         ListViewResult.Sort()
 
     End Sub
+
+    ''' <summary>Orders the results by the text of one column, in the given order.</summary>
+    Private Class OrdenaColuna
+        Implements IComparer
+
+        Private ReadOnly Coluna As Integer
+        Private ReadOnly Ordem As SortOrder
+
+        Public Sub New(ByVal Coluna As Integer, ByVal Ordem As SortOrder)
+            Me.Coluna = Coluna
+            Me.Ordem = Ordem
+        End Sub
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Dim Resultado As Integer = String.Compare(CType(x, ListViewItem).SubItems(Coluna).Text, CType(y, ListViewItem).SubItems(Coluna).Text)
+            Return If(Ordem = SortOrder.Descending, -Resultado, Resultado)
+        End Function
+    End Class
 End Class

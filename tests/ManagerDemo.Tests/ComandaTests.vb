@@ -190,6 +190,12 @@ Public Class ComandaTests
                           b.txtNome.Text = "ped"
                           b.btnBusca.PerformClick()
                           Assert.Equal("Box 2", b.ListViewResult.Items.Cast(Of ListViewItem).Single().SubItems(2).Text)
+                          ' A click on the Cliente header sorts the results by that column.
+                          Banco.Executar("INSERT INTO Comanda (CodMovimento, CodPatio, CodBox, NomCliente, DesPlaca, DatEntrada, StaComanda) VALUES (1, 1, 1, 'Abel', 'XYZ-9876', GETDATE(), 1)")
+                          b.txtNome.Text = "e"
+                          b.btnBusca.PerformClick()
+                          GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b.ListViewResult, {New ColumnClickEventArgs(3)})
+                          Assert.Equal({"Abel", "Pedro"}, b.ListViewResult.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text).ToArray())
                           b.Close()
                       End Sub)
     End Sub
