@@ -64,8 +64,8 @@ Public Class frmBaixaMovimento
 
     Private Sub btnBaixar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBaixar.Click
 
-        ' Index 0 is rejected as well as -1 (no selection), so the first entry in the list can
-        ' never be closed out.
+        ' Index 0 is the "Selecione um movimento" line, so it is rejected as well as -1 (no
+        ' selection); the first session is at index 1.
         If Me.cboMovimento.SelectedIndex <= 0 Then
             MsgBox("Selecione um movimento para efetuar a baixa", MsgBoxStyle.Critical)
             Exit Sub

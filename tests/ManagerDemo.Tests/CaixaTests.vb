@@ -124,6 +124,11 @@ Public Class CaixaTests
                           Assert.Equal("Selecione um movimento para efetuar a baixa", UltimaMensagem())
                           f.cboMovimento.SelectedIndex = 1
                           Assert.EndsWith(" / 1 / 7", CStr(f.cboMovimento.SelectedItem))
+                          ' Answered No, the session is not written off.
+                          Responder(MsgBoxResult.No)
+                          f.btnBaixar.PerformClick()
+                          Assert.Equal(2, CInt(Banco.Valor("SELECT StaMovimento FROM Movimento WHERE CodMovimento = 1")))
+                          f.cboMovimento.SelectedIndex = 1
                           f.btnBaixar.PerformClick()
                           Assert.Equal(1, f.cboMovimento.Items.Count)
                           f.Close()
