@@ -63,9 +63,9 @@ Partial Public Class frmConfiguracao
         searcher = New ManagementObjectSearcher(query)
         Application.DoEvents()
         ' When the query returns several boards, the last serial read wins. When it returns none,
-        ' Processor stays an empty string.
+        ' or a board without a serial, Processor stays an empty string.
         For Each mo In searcher.Get
-            processador = mo("SerialNumber").ToString
+            processador = Convert.ToString(mo("SerialNumber"))
         Next
         Application.DoEvents()
         Processor = processador
