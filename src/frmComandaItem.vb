@@ -887,7 +887,8 @@ Public Class frmComandaItem
             Dim oClasseUtil As New oUtil
             oClasseUtil.GravaErro("Tela Inicial - Imprimir() ", ex.Message, ex.StackTrace)
             MessageBox.Show(ex.Message, "Impressão", MessageBoxButtons.OK, MessageBoxIcon.Error)
-
+            ' Passed up, so btnImprimir stops the receipt: no further lines, no cut, no success.
+            Throw
         End Try
 
     End Sub
