@@ -201,7 +201,9 @@ Public Class frmLancamento
         Try
             Listar(cboMovimentoAtual.SelectedValue)
         Catch ex As Exception
-
+            Dim Errodao As New oUtil
+            Errodao.GravaErro("Cadastro de lançamentos - cboMovimentoAtual SelectedIndexChanged", ex.Message, ex.StackTrace)
+            MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
