@@ -54,6 +54,8 @@ Public Class frmBaixaMovimento
             Me.cboMovimento.SelectedIndex = 0
 
         Catch ex As Exception
+            ' Passed up to the caller's handler, which logs and shows it.
+            Throw
         End Try
 
     End Sub
