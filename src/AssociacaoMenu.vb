@@ -9,10 +9,8 @@ Public Class AssociacaoMenu
     End Sub
 
     Private Sub AssociacaoMenu_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        Dim KeyID As Int16 = CShort(e.KeyCode)
-        ' Key code 27 is Escape; the form sees it even when a child control has focus because
-        ' KeyPreview is True.
-        If KeyID = 27 Then
+        ' The form sees Escape even when a child control has focus because KeyPreview is True.
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -66,8 +66,7 @@ Public Class frmAddOutros
 
     Private Sub frmAddOutros_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Escape closes the form whichever control has the focus.
-        Dim KeyCode As Int16 = e.KeyCode
-        Select Case KeyCode
+        Select Case e.KeyCode
             Case Keys.Escape
                 Close()
                 Exit Sub

@@ -31,10 +31,9 @@ Public Class frmAlterarCarroBox
     End Sub
 
     Private Sub frmAlterarCarroBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyAscii As Short = CShort(e.KeyCode)
         ' Escape reaches this handler even while a combo has focus because KeyPreview is True on
         ' the form.
-        If KeyAscii = Keys.Escape Then Me.Close()
+        If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 
     Private Sub frmAlterarCarroBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

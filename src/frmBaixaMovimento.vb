@@ -9,7 +9,7 @@ Public Class frmBaixaMovimento
     Private Sub frmBaixaMovimento_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Escape reaches this handler even while the combo has focus, because the designer sets
         ' KeyPreview on the form.
-        Select Case CShort(e.KeyCode)
+        Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()
             Case Else

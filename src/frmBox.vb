@@ -113,8 +113,7 @@ Public Class frmBox
     Private Sub frmBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' This fires before the focused control sees the key only because KeyPreview is True on
         ' the form.
-        Dim KeyAscii As Short = CShort(e.KeyCode)
-        Select Case KeyAscii
+        Select Case e.KeyCode
             Case System.Windows.Forms.Keys.Escape
                 Me.Close()
         End Select

@@ -8,9 +8,7 @@ Public Class frmCaixaAtual
 
     Private Sub frmFecharCaixa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview on the form lets Escape close it whichever control has focus.
-        Dim tKey As Int16 = e.KeyCode
-
-        If tKey = Keys.Escape Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 

@@ -16,8 +16,7 @@ Public Class frmCancelarComanda
     Private Sub frmCancelarComanda_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' This only fires for key presses inside the combo or the buttons because KeyPreview is
         ' set on the form.
-        Dim KeyFeed As Short = e.KeyCode
-        If KeyFeed = System.Windows.Forms.Keys.Escape Then
+        If e.KeyCode = System.Windows.Forms.Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -25,9 +25,8 @@ Public Class frmComandaItem
     End Sub
 
     Private Sub frmComandaItem_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim nTecla As Short = e.KeyCode
-        ' 27 is Keys.Escape. KeyPreview on the form lets this fire whichever control has focus.
-        If nTecla = 27 Then
+        ' KeyPreview on the form lets this fire whichever control has focus.
+        If e.KeyCode = Keys.Escape Then
             Close()
         End If
 

@@ -17,10 +17,9 @@ Partial Public Class frmConfiguracao
     End Sub
 
     Private Sub frmConfiguracao_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim teclas = CShort(e.KeyCode)
-        Select Case teclas
+        Select Case e.KeyCode
             ' Esc closes the form without saving.
-            Case 27 '27 = Tecla ESC
+            Case Keys.Escape
                 Me.Close()
         End Select
     End Sub

@@ -23,10 +23,10 @@ Public Class frmConsultaComanda
 
 
     Private Sub frmConsultaComanda_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is set on the form, so Escape (key code 27) closes the screen even while a
-        ' filter control has focus.
-        Select Case CShort(e.KeyCode)
-            Case 27
+        ' KeyPreview is set on the form, so Escape closes the screen even while a filter control
+        ' has focus.
+        Select Case e.KeyCode
+            Case Keys.Escape
                 Me.Close()
         End Select
 

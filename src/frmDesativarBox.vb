@@ -40,9 +40,7 @@ Public Class frmDesativarBox
     Private Sub frmCancelarComanda_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview on the form lets Escape close it even while a combo has focus.
-        Dim A As Short = CShort(e.KeyCode)
-
-        Select Case A
+        Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()
 

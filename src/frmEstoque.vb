@@ -90,9 +90,8 @@ Public Class frmEstoque
     End Sub
 
     Private Sub frmPatioBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim iKeyCode As Short = CShort(e.KeyCode)
         ' This fires from any focused control because the form has KeyPreview set.
-        If iKeyCode = Keys.Escape Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

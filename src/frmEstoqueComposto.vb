@@ -143,8 +143,8 @@ Public Class frmEstoqueComposto
 
     Private Sub frmPatioBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
-            ' 27 is Escape. KeyPreview is on, so the form sees the key before the focused control.
-            Case 27
+            ' KeyPreview is on, so the form sees Escape before the focused control.
+            Case Keys.Escape
                 Me.Close()
         End Select
     End Sub

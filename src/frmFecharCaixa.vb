@@ -17,8 +17,7 @@ Public Class frmFecharCaixa
     Private Sub frmFecharCaixa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' The form receives this before the focused control because KeyPreview is on, so ESC
         ' closes it from any field.
-        Dim KeyCode As Short = e.KeyCode
-        If KeyCode = System.Windows.Forms.Keys.Escape Then
+        If e.KeyCode = System.Windows.Forms.Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -176,9 +176,7 @@ Public Class frmItem
     ''' KeyPreview is on, so Escape reaches the form even while a child control has focus.
     ''' </summary>
     Private Sub frmItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim Args = e.KeyCode
-
-        If Args = Keys.Escape Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 

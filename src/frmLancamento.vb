@@ -71,9 +71,8 @@ Public Class frmLancamento
     Private Sub frmItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Trata o escape para fechar o form
         Select Case e.KeyCode
-            ' 27 is the Escape key code. It reaches the form before the focused control because
-            ' KeyPreview is on.
-            Case 27
+            ' Escape reaches the form before the focused control because KeyPreview is on.
+            Case Keys.Escape
                 Me.Close()
         End Select
     End Sub

@@ -95,8 +95,8 @@ Public Class frmPatioBox
     Private Sub frmPatioBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' This handler sees Esc even when a child control has focus because KeyPreview is True on
         ' the form.
-        Select Case CShort(e.KeyCode)
-            Case 27 'ESC
+        Select Case e.KeyCode
+            Case Keys.Escape
                 Me.Close()
         End Select
     End Sub
