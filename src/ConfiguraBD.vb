@@ -75,7 +75,7 @@ Public Class ConfiguraBD
 
     End Sub
 
-    Private Sub btnAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCriarBD.Click
+    Private Sub btnCriarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCriarBD.Click
         txtErro.Text = ""
         If ExecutaComando("CREATE DATABASE " & BancoSistema, txtBD.Text) Then
             lblStaCriacao.Text = "Banco de dados " & BancoSistema & " criado com sucesso"
@@ -144,7 +144,7 @@ Public Class ConfiguraBD
 
     ''EXCLUI
 
-    Private Sub btnRemover_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluirBD.Click
+    Private Sub btnExcluirBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluirBD.Click
 
         If MsgBox("Deseja realmente executar esta ação?  voce ira excluir seu banco de dados, e está ação nao terá volta", _
                   MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then

@@ -119,7 +119,7 @@ Public Class frmBox
         End Select
     End Sub
 
-    Private Sub Teste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is set outside the Try so the label changes even if loading fails;
         ' CarregaConfigInicial then overwrites it.
         Inicial.lblTelaAtiva.Text = "Cadastro de box"
@@ -161,7 +161,7 @@ Public Class frmBox
         Limpar()
     End Sub
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             ' A RowIndex of -1 is the column header row.
             If e.RowIndex > -1 Then

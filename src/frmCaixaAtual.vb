@@ -2,11 +2,11 @@ Imports System.Data.OleDb
 Imports Manager.ClassSqlDB.ClassSqlDB
 Imports Manager.ClassManagerDAO.ClassManagerDAO
 Public Class frmCaixaAtual
-    Private Sub frmFecharCaixa_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmCaixaAtual_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
     End Sub
 
-    Private Sub frmFecharCaixa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmCaixaAtual_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview on the form lets Escape close it whichever control has focus.
         If e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -14,7 +14,7 @@ Public Class frmCaixaAtual
 
     End Sub
 
-    Private Sub frmFecharCaixavb_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCaixaAtual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Cleared before loading so the counters read 0 even if loading fails.
         limpar()
         Try

@@ -317,7 +317,7 @@ Public Class frmComandaItem
                        New SqlClient.SqlParameter("@CodComanda", CInt(lblComanda.Text)))
     End Sub
 
-    Private Sub dtgPedido_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgPedido.CellDoubleClick
+    Private Sub dtgPedido_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dtgPedido.CellDoubleClick
         ' Like a double-click on the item list adds, a double-click on the order removes its line.
         If btnRemover.Enabled Then btnRemover_Click(Nothing, Nothing)
     End Sub
@@ -499,7 +499,7 @@ Public Class frmComandaItem
     End Sub
 
 
-    Private Sub chkPorcentagem_CheckedChanged(sender As Object, e As EventArgs) Handles chkPorcentagemD.CheckedChanged
+    Private Sub chkPorcentagemD_CheckedChanged(sender As Object, e As EventArgs) Handles chkPorcentagemD.CheckedChanged
         chkPorcentagemD.Enabled = True
         ' When checked, the discount is entered as a percentage and the amount box is locked. The
         ' designer starts it checked.

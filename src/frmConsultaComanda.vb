@@ -114,7 +114,7 @@ Public Class frmConsultaComanda
 
     End Sub
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
         ' Opens the comanda read-only, as the Manager Explorer does.
         frmComandaItem.lblComanda.Text = dtgPesquisa.Rows(e.RowIndex).Cells("CodComanda").Value

@@ -31,13 +31,13 @@ Public Class frmDesativarBox
 
     End Sub
 
-    Private Sub frmCancelarComanda_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmDesativarBox_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Resets the main window's label on every close, including the one from Load.
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
 
     End Sub
 
-    Private Sub frmCancelarComanda_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDesativarBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview on the form lets Escape close it even while a combo has focus.
         Select Case e.KeyCode
@@ -48,7 +48,7 @@ Public Class frmDesativarBox
 
     End Sub
 
-    Private Sub frmCancelarComanda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDesativarBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Inicial.lblTelaAtiva.Text = "Ativar / Desativar Box"
 

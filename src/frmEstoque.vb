@@ -84,19 +84,19 @@ Public Class frmEstoque
     Private Sub Consultar(ByVal CodigoPatio As Integer, ByVal CodigoBox As Integer)
     End Sub
 
-    Private Sub frmPatioBox_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmEstoque_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Restores the main screen's status text when this screen closes.
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
     End Sub
 
-    Private Sub frmPatioBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmEstoque_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' This fires from any focused control because the form has KeyPreview set.
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub Teste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEstoque_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Inicial.lblTelaAtiva.Text = "Estoque de Itens"
         Try
             CarregarItens()

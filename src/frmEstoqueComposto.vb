@@ -137,11 +137,11 @@ Public Class frmEstoqueComposto
         cboComposto.Enabled = False
     End Sub
 
-    Private Sub frmPatioBox_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmEstoqueComposto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
     End Sub
 
-    Private Sub frmPatioBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmEstoqueComposto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             ' KeyPreview is on, so the form sees Escape before the focused control.
             Case Keys.Escape
@@ -149,7 +149,7 @@ Public Class frmEstoqueComposto
         End Select
     End Sub
 
-    Private Sub Teste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEstoqueComposto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Inicial.lblTelaAtiva.Text = "Cadastro de Estoque composto"
 

@@ -23,7 +23,7 @@ Public Class frmFecharCaixa
     End Sub
 
     'Carrega Combo e o grid
-    Private Sub frmFecharCaixavb_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmFecharCaixa_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Runs before the Try so labels and grids are reset even if loading fails.
         limpar()
         Try

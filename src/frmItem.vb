@@ -182,7 +182,7 @@ Public Class frmItem
 
     End Sub
 
-    Private Sub Teste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Inicial.lblTelaAtiva.Text = "Cadastro de Itens"
         Try
             Call CarregaCombo()
@@ -225,7 +225,7 @@ Public Class frmItem
         Call Limpar()
     End Sub
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             ' A RowIndex of -1 is the column header row.
             If e.RowIndex > -1 Then

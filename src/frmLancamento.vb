@@ -63,12 +63,12 @@ Public Class frmLancamento
         End If
     End Sub
 
-    Private Sub frmItem_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmLancamento_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Sets the main window caption back to the home screen, undoing the caption set at load.
         Inicial.lblTelaAtiva.Text = "Tela inicial Sistema"
     End Sub
 
-    Private Sub frmItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmLancamento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Trata o escape para fechar o form
         Select Case e.KeyCode
             ' Escape reaches the form before the focused control because KeyPreview is on.
@@ -77,7 +77,7 @@ Public Class frmLancamento
         End Select
     End Sub
 
-    Private Sub Teste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLancamento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Inicial.lblTelaAtiva.Text = "Cadastro de Lançamentos"
 
         Try
@@ -128,7 +128,7 @@ Public Class frmLancamento
         Movimentos = cboMovimentoAtual.SelectedValue
     End Function
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             If e.RowIndex > -1 Then
                 ' A header double-click gives row index -1 and is ignored.

@@ -151,7 +151,7 @@ Public Class frmPatio
     End Sub
 
 
-    Private Sub Teste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPatio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Inicial.lblTelaAtiva.Text = "Cadastro de Patio"
         ' A failure in any of these steps is logged and shown, and the form still opens.
         Try
@@ -196,7 +196,7 @@ Public Class frmPatio
 
     End Sub
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             ' A RowIndex of -1 is the column header row.
             If e.RowIndex > -1 Then

@@ -106,7 +106,7 @@ Public Class frmPatioBox
     ''' CarregaConfigInicial then replaces it with the form's own title. Load errors are logged and
     ''' shown, and the form stays open.
     ''' </summary>
-    Private Sub Teste_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPatioBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Inicial.lblTelaAtiva.Text = "Cadastro de Patio x Box"
         Try
             CarregaConfigInicial()
@@ -143,7 +143,7 @@ Public Class frmPatioBox
         Limpar()
 
     End Sub
-    Private Sub dtgPesquisa_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             ' A RowIndex of -1 is the column header row.
             If e.RowIndex > -1 Then

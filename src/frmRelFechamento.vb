@@ -151,7 +151,7 @@ Public Class frmRelFechamento
         btnPesquisar_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub dtgFechamento_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgFechamento.CellDoubleClick
+    Private Sub dtgFechamento_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgFechamento.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
         ' The grids beside show the double-clicked session alone.
         CodMovimento = dtgFechamento.Rows(e.RowIndex).Cells("CodMovimento").Value

@@ -102,7 +102,7 @@ Public Class frmtipoPagamento
         End Select
     End Sub
 
-    Private Sub Teste_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmtipoPagamento_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Caption is reset in FormClosed; the two must stay paired.
         Inicial.lblTelaAtiva.Text = "Cadastro de tipo de pagamento"
         Try
@@ -147,7 +147,7 @@ Public Class frmtipoPagamento
         Limpar()
     End Sub
 
-    Private Sub dtgPesquisa_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
+    Private Sub dtgPesquisa_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPesquisa.CellDoubleClick
         Try
             ' A RowIndex of -1 is the column header row.
             If e.RowIndex > -1 Then
