@@ -364,7 +364,7 @@ Public Class frmComandaItem
     End Sub
     Private Sub txtValor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValor.KeyPress
 
-        Dim objMask As classeMascaraJa = atribuiMascara(CChar(e.KeyChar), txtValor.Text)
+        Dim objMask As classeMascaraJa = atribuiMascara(e.KeyChar, txtValor.Text)
         ' The caret is kept at the end so each new digit is appended on the right, which the KeyUp
         ' mask relies on.
         txtValor.SelectionStart = txtValor.Text.Length + 1
@@ -374,7 +374,7 @@ Public Class frmComandaItem
         ' Declaração da Classe
         Dim objMask As New classeMascaraJa
 
-        objMask.recebeTecla(CChar(caractere))
+        objMask.recebeTecla(caractere)
         objMask.recebePalavra(texto)
 
         Return objMask
@@ -427,7 +427,7 @@ Public Class frmComandaItem
     End Sub
     Private Sub txtDesconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDesconto.KeyPress
 
-        Dim objMask As classeMascaraJa = atribuiMascara(CChar(e.KeyChar), txtDesconto.Text)
+        Dim objMask As classeMascaraJa = atribuiMascara(e.KeyChar, txtDesconto.Text)
         txtDesconto.SelectionStart = txtDesconto.Text.Length + 1
     End Sub
     Private Sub txtDesconto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDesconto.Click
@@ -458,7 +458,7 @@ Public Class frmComandaItem
     End Sub
     Private Sub txtAcrescimo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAcrescimo.KeyPress
 
-        Dim objMask As classeMascaraJa = atribuiMascara(CChar(e.KeyChar), txtAcrescimo.Text)
+        Dim objMask As classeMascaraJa = atribuiMascara(e.KeyChar, txtAcrescimo.Text)
         txtAcrescimo.SelectionStart = txtAcrescimo.Text.Length + 1
     End Sub
 
@@ -737,44 +737,44 @@ Public Class frmComandaItem
         Retorno = ""
 
         If Retorno = "-" Then
-            Imprimir("----------------------------------------", CType(0, TextoFormatado.TamanhoCaracter))
+            Imprimir("----------------------------------------", TextoFormatado.TamanhoCaracter.Normal)
 
         End If
 
         For i As Integer = 1 To 3
-            If LerConfiguracao("txtLinhaCabecalho" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaCabecalho" & i), CType(0, TextoFormatado.TamanhoCaracter))
+            If LerConfiguracao("txtLinhaCabecalho" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaCabecalho" & i), TextoFormatado.TamanhoCaracter.Normal)
         Next
 
-        Imprimir("Data: " & Date.Now, CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir("Comanda Nº: " & Comanda, CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir("Patio: " & Patio & "  Box: " & Box, CType(0, TextoFormatado.TamanhoCaracter))
-        If txtNome.Text <> "" Then Imprimir("Cliente: " & txtNome.Text, CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Data: " & Date.Now, TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir("Comanda Nº: " & Comanda, TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir("Patio: " & Patio & "  Box: " & Box, TextoFormatado.TamanhoCaracter.Normal)
+        If txtNome.Text <> "" Then Imprimir("Cliente: " & txtNome.Text, TextoFormatado.TamanhoCaracter.Normal)
         Dim Tempo As Decimal
         Imprimir("Permanência: " & calculaTempo(Tempo, ExecutaEscalar("SELECT DatEntrada FROM Comanda WHERE CodComanda = @CodComanda", _
-                                                                        New SqlClient.SqlParameter("@CodComanda", CInt(Comanda)))), CType(0, TextoFormatado.TamanhoCaracter))
+                                                                        New SqlClient.SqlParameter("@CodComanda", CInt(Comanda)))), TextoFormatado.TamanhoCaracter.Normal)
 
-        Imprimir("----------------------------------------", CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("----------------------------------------", TextoFormatado.TamanhoCaracter.Normal)
         ' One line per item: name, quantity, unit value and line total.
         For Each Item As DataRow In ConsultaTabela("SELECT I.NomItem, CI.QtdItem, CI.ValItem FROM ComandaItem CI INNER JOIN Item I ON I.CodItem = CI.CodItem " & _
                                                    "WHERE CI.CodComanda = @CodComanda ORDER BY CI.CodComandaItem", New SqlClient.SqlParameter("@CodComanda", CInt(Comanda))).Rows
             Imprimir(CompletaEspaco(Mid(Item("NomItem").ToString, 1, 16), 16, ".") & CompletaZero(CInt(Item("QtdItem")), 1) & " x " & _
-                     FormatNumber(Item("ValItem"), 2) & " = " & FormatNumber(Item("QtdItem") * Item("ValItem"), 2), CType(0, TextoFormatado.TamanhoCaracter))
+                     FormatNumber(Item("ValItem"), 2) & " = " & FormatNumber(Item("QtdItem") * Item("ValItem"), 2), TextoFormatado.TamanhoCaracter.Normal)
         Next
-        Imprimir("----------------------------------------", CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir("Desconto: R$ " & FormatNumber(nullToZero(txtDesconto.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir(lblAcrescimo.Text & ": R$ " & FormatNumber(nullToZero(txtAcrescimo.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir("Total: R$ " & FormatNumber(CalcularTotal(), 2), CType(0, TextoFormatado.TamanhoCaracter))
-        Imprimir("Valor Pago: R$ " & FormatNumber(nullToZero(txtValor.Text), 2), CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("----------------------------------------", TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir("Desconto: R$ " & FormatNumber(nullToZero(txtDesconto.Text), 2), TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir(lblAcrescimo.Text & ": R$ " & FormatNumber(nullToZero(txtAcrescimo.Text), 2), TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir("Total: R$ " & FormatNumber(CalcularTotal(), 2), TextoFormatado.TamanhoCaracter.Normal)
+        Imprimir("Valor Pago: R$ " & FormatNumber(nullToZero(txtValor.Text), 2), TextoFormatado.TamanhoCaracter.Normal)
         txtValor_Leave(Nothing, Nothing) ' the change of the total just printed
-        Imprimir("Troco: R$ " & lblTroco.Text, CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir("Troco: R$ " & lblTroco.Text, TextoFormatado.TamanhoCaracter.Normal)
 
         For i As Integer = 1 To 3
-            If LerConfiguracao("txtLinhaRodape" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaRodape" & i), CType(0, TextoFormatado.TamanhoCaracter))
+            If LerConfiguracao("txtLinhaRodape" & i) <> "" Then Imprimir(LerConfiguracao("txtLinhaRodape" & i), TextoFormatado.TamanhoCaracter.Normal)
         Next
 
 
         ' Blank lines are fed after the receipt and before the paper is cut.
-        Imprimir(vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf, CType(0, TextoFormatado.TamanhoCaracter))
+        Imprimir(vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf, TextoFormatado.TamanhoCaracter.Normal)
 
 
     End Sub
@@ -866,8 +866,8 @@ Public Class frmComandaItem
     End Function
 
     Private Sub Imprimir(ByVal Valor As String, ByVal TamanhoCaracter As Texto.TextoFormatado.TamanhoCaracter, _
-                          Optional ByVal formato As Texto.TextoFormatado.FormatoCaracter = CType(0, Texto.TextoFormatado.FormatoCaracter), _
-                          Optional ByVal alinhamento As Texto.TextoFormatado.TipoAlinhamento = CType(2, Texto.TextoFormatado.TipoAlinhamento))
+                          Optional ByVal formato As Texto.TextoFormatado.FormatoCaracter = Texto.TextoFormatado.FormatoCaracter.Normal, _
+                          Optional ByVal alinhamento As Texto.TextoFormatado.TipoAlinhamento = Texto.TextoFormatado.TipoAlinhamento.Centro)
 
         ' A line break is appended so that each call prints one line.
         Dim texto As New TextoFormatado((Valor & vbCrLf), _
@@ -900,16 +900,7 @@ Public Class frmComandaItem
     Private Sub btnFecharComanda_Click(sender As Object, e As EventArgs) Handles btnFecharComanda.Click
 
 
-        Dim botao As New Windows.Forms.Button
-        botao = sender
-
-        Dim CodBox As Integer = 1
-        Dim CodComanda As Integer = 1
         Dim ComandaVal As Integer = CInt(lblComanda.Text)
-        Dim BoxVal As String = lblBox.Text
-        Dim PatioVal As String = lblPatio.Text
-        Dim Total As Double = lblTotal.Text
-        Dim Pagamento As String = cboTipoPagamento.SelectedValue
         Dim Valor As Decimal
         If txtValor.Text = "" Then
             Valor = 0

@@ -343,7 +343,7 @@ Partial Public Class frmConfiguracao
         Try
             miniPrinter.NomePorta = CStr(cboPortaComunicacao.SelectedItem)
 
-            DefineModelo(miniPrinter, CInt(cboImpressora.SelectedIndex))
+            DefineModelo(miniPrinter, cboImpressora.SelectedIndex)
         Catch ex As Exception
             Dim metodos As New oUtil
             Call metodos.GravaErro("Tela Inicial - ConfiguraImpressora() ", ex.Message, ex.StackTrace)
