@@ -62,7 +62,6 @@ Public Class frmBuscaCliente
 
         Dim sSQL As String
 
-        sSQL = ""
         sSQL = "SELECT C.CodComanda, P.NomPatio, B.NomBox, C.NomCliente, C.DesPlaca, C.DatEntrada FROM Comanda C " & _
                "INNER JOIN Patio P ON P.CodPatio = C.CodPatio INNER JOIN Box B ON B.CodBox = C.CodBox WHERE C.StaComanda = 1 AND "
         If optPlaca.Checked Then

@@ -149,8 +149,7 @@ Public Class frmDesativarBox
 
 
             Try
-                Dim s As String = cboPatioPara.SelectedValue.ToString
-                Dim lista() As String = s.Split("|"c)
+                Dim lista() As String = cboPatioPara.SelectedValue.ToString.Split("|"c)
 
                 Dim iPatio, iBox As Integer
 

@@ -50,13 +50,13 @@ Public Class frmEstoque
     End Sub
 
     Private Sub CriarColuna()
-        Dim colImg As New DataGridViewTextBoxColumn()
-        colImg.Name = "Estoque"
-        colImg.HeaderText = "Estoque"
-        colImg.Visible = True
-        colImg.Width = 120
-        colImg.DisplayIndex = 5
-        dtgPesquisa.Columns.Add(colImg)
+        Dim colEstoque As New DataGridViewTextBoxColumn()
+        colEstoque.Name = "Estoque"
+        colEstoque.HeaderText = "Estoque"
+        colEstoque.Visible = True
+        colEstoque.Width = 120
+        colEstoque.DisplayIndex = 5
+        dtgPesquisa.Columns.Add(colEstoque)
     End Sub
 
     Private Sub Listar(ByVal Codigo As Integer)

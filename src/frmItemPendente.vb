@@ -126,10 +126,10 @@ Public Class frmItemPendente
         ' A value of "0" marks the item as still pending; any other value is rejected.
         If dtgPesquisa.Rows(dtgPesquisa.SelectedRows(0).Index).Cells("StaItemEntregue").Value.ToString = "0" Then
 
-            Dim comanda As String = dtgPesquisa.Rows(dtgPesquisa.SelectedRows(0).Index).Cells("CodComandaItem").Value.ToString()
+            Dim CodComandaItem As String = dtgPesquisa.Rows(dtgPesquisa.SelectedRows(0).Index).Cells("CodComandaItem").Value.ToString()
             Try
                 ExecutaComando("UPDATE ComandaItem SET StaItemEntregue = 1 WHERE CodComandaItem = @CodComandaItem",
-                    New SqlClient.SqlParameter("@CodComandaItem", CInt(comanda)))
+                    New SqlClient.SqlParameter("@CodComandaItem", CInt(CodComandaItem)))
             Catch ex As Exception
                 Dim oUtil As New oUtil
                 oUtil.GravaErro("Item Pendente - btnGravar Click", ex.Message, ex.StackTrace)

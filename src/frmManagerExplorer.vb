@@ -29,8 +29,8 @@ Public Class frmManagerExplorer
             CarregaTreeview()
         Catch ex As Exception
             ' Failures are written to the error log before being shown to the user.
-            Dim oUti As New oUtil
-            oUti.GravaErro("Manager Explorer - Form Load", ex.Message, ex.StackTrace)
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Manager Explorer - Form Load", ex.Message, ex.StackTrace)
 
             MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -222,8 +222,8 @@ Public Class frmManagerExplorer
         Try
             CarregaTreeview()
         Catch ex As Exception
-            Dim oUti As New oUtil
-            oUti.GravaErro("Manager Explorer - btnAtualizar Click", ex.Message, ex.StackTrace)
+            Dim oUtil As New oUtil
+            oUtil.GravaErro("Manager Explorer - btnAtualizar Click", ex.Message, ex.StackTrace)
 
             MsgBox("Ocorreu um erro: " & ex.Message, MsgBoxStyle.Critical)
         End Try
