@@ -7,7 +7,7 @@ Public Class CaixaTests
 
     ''' <summary>
     ''' A day made through the yard and the comanda: box 1 left open, box 2 Dinheiro 2 × 20 less 5 plus 3
-    ''' paid 50, box 3 Cartão 20 paid 20, box 4 canceled (frmCancelarComanda is another issue's), an entry of 10.
+    ''' paid 50, box 3 Cartão 20 paid 20, box 4 canceled, an entry of 10.
     ''' </summary>
     Private Shared Sub Dia()
         Banco.Novo()
