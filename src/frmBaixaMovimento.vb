@@ -42,21 +42,16 @@ Public Class frmBaixaMovimento
 
     Private Sub AtualizaCombos()
 
-        Try
-            ' Limpa Combo Antes
-            Me.cboMovimento.Items.Clear()
+        ' A failure reaches the callers' handlers, which log and show it.
+        ' Limpa Combo Antes
+        Me.cboMovimento.Items.Clear()
 
-            ' Index 0 holds no session; the closed sessions follow as "Data / Codigo / Qtd Carros"
-            Me.cboMovimento.Items.Add("Selecione um movimento")
-            For Each Linha As DataRow In Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos(2).Rows
-                Me.cboMovimento.Items.Add(Format(Linha("DatFechamento"), "dd/MM/yyyy") & " / " & Linha("CodMovimento") & " / " & Linha("QtdCarros"))
-            Next
-            Me.cboMovimento.SelectedIndex = 0
-
-        Catch ex As Exception
-            ' Passed up to the caller's handler, which logs and shows it.
-            Throw
-        End Try
+        ' Index 0 holds no session; the closed sessions follow as "Data / Codigo / Qtd Carros"
+        Me.cboMovimento.Items.Add("Selecione um movimento")
+        For Each Linha As DataRow In Global.Manager.ClassManagerDAO.ClassManagerDAO.Movimentos(2).Rows
+            Me.cboMovimento.Items.Add(Format(Linha("DatFechamento"), "dd/MM/yyyy") & " / " & Linha("CodMovimento") & " / " & Linha("QtdCarros"))
+        Next
+        Me.cboMovimento.SelectedIndex = 0
 
     End Sub
 
